@@ -1,0 +1,202 @@
+Namespace Utilities
+    ''' <summary>
+    ''' Members take implicit values by position from 0, so UsoCFDI is 24. Inserting or reordering a
+    ''' member shifts every later value. The Byte base limits values to 0-255.
+    ''' </summary>
+    Public Enum CatalogoEnum As Byte
+        Almacenes
+        Categorias
+        CategoriasCliente
+        Comisiones
+        Conceptos
+        ConceptosAsistencia
+        Estados
+        Estatus
+        EstatusCliente
+        EstatusProducto
+        Fabricantes
+        Familias
+        FormasPago
+        Lineas
+        Sucursales
+        TiposMovimiento
+        DireccionesEntrega
+        Anaqueles
+        MarcasTradeIn
+        Financiamiento
+        TiposEtiqueta
+        DepartamentosPersonal
+        PaqueteriasEnvio
+        PersonalReportaA
+        UsoCFDI
+    End Enum
+
+    Public Enum CategoriaCliente As Byte
+        Usuario
+        Asociado
+    End Enum
+
+    ''' <summary>
+    ''' Values run by position from Nota 0 to Servicio 7, so new members belong at the end to keep
+    ''' existing numbers.
+    ''' </summary>
+    Public Enum MovimientoVentas As Byte
+        Nota
+        Factura
+        FacturaElectronica
+        Pedido
+        Cotizacion
+        Devolucion
+        DevolucionElectronica
+        Servicio
+    End Enum
+
+    Public Enum MovimientoInventarios As Byte
+        OrdenTraspaso
+        SalidaTraspaso
+        Transito
+        ReciboTraspaso
+        Transferencia
+        EntradaDiversa
+        SalidaDiversa
+        Garantia
+    End Enum
+
+    Public Enum MovimientoCompras As Byte
+        Orden
+        Entrada
+        Devolucion
+    End Enum
+
+    ''' <summary>
+    ''' Indica los estado en que puede terminar la modificacion de la password
+    ''' </summary>
+    Public Enum ChangePasswordResult
+        ''' <summary>
+        ''' Value 2 is not defined, so a result of 2 matches no member.
+        ''' </summary>
+        ChangeSucced = 0
+        WrongPassword = 1
+        ExceptionError = 3
+    End Enum
+
+    ''' <summary>
+    ''' Indica los estado en que puede terminar la validacion de seguridad del usuario
+    ''' </summary>
+    Public Enum ValidateUserResult
+        LoginSucceed
+        IncorrectLogin
+        IncorrectPassword
+        ExceptionError
+        NoPermission
+    End Enum
+
+    ''' <summary>
+    ''' Indica los permisos definidos para los modulos de esta aplicacion
+    ''' </summary>
+    Public Enum ModulePermission
+        View = 0
+        Add = 1
+        Delete = 2
+        Modify = 3
+        Print = 4
+    End Enum
+
+    ''' <summary>
+    ''' Administración de Centros Operativos -> Centro Comercial
+    ''' Administracion de Centros Operativos -> Centro de Servicio
+    ''' </summary>
+    ''' <remarks>
+    ''' TTR 3 Centro comercial
+    ''' TTR 4 Centro de servicio
+    ''' </remarks>
+    Public Enum StoreType As Byte
+        Tienda
+        Mayoreo
+        ''' <summary>
+        ''' Value 2 is skipped. CentroServicio follows this one and so becomes 4.
+        ''' </summary>
+        CentroComercial = 3
+        CentroServicio
+    End Enum
+
+    Public Enum PosType
+        Sucursal
+        Franquicia
+    End Enum
+
+    ''' <summary>
+    ''' TipoFormaPago donde los dos primeros son para bancomer en  donde se pide la referncia
+    ''' ya que al hacer un cargo en Bancomer el sistema de Bancomer da una.
+    ''' </summary>
+    Public Enum TipoFormaPago
+        ''' <summary>
+        ''' Numbering starts at 1, so the default value 0 of a new variable is not a named member.
+        ''' </summary>
+        Referencia = 1
+        SinReferencia = 2
+        Devolucion = 3
+        TarjetaIntegrada = 4
+        TarjetaNoIntegrada = 5
+        Redencion = 6
+
+    End Enum
+
+    Public Enum TipoOperacion
+        ''' <summary>
+        ''' Numbering starts at 1, and 0 is not a member.
+        ''' </summary>
+        Cancelacion = 1
+        Reimpresion = 2
+        AutorizacionFlete = 3
+        AutorizacionMovimiento = 4
+        AutorizacionPermiso = 5
+        CancelacionPermiso = 6
+    End Enum
+
+    Public Enum TipoIntegracion
+        NoIntegrado = 0
+        ''' <summary>
+        ''' Follows NoIntegrado, so Bancomer is 1 and Verifone 2.
+        ''' </summary>
+        Bancomer
+        Verifone
+
+    End Enum
+
+    Public Enum ListaPrecios
+        PrecioLista
+        Precio3
+        ''' <summary>
+        ''' Precio5 is declared before Precio4, so Precio5 is 2 and Precio4 is 3.
+        ''' </summary>
+        Precio5
+        Precio4
+        PrecioFrontera
+
+    End Enum
+
+    Public Enum FormatoImpresion
+        Paralelo
+        Laser
+
+    End Enum
+
+    Public Enum TipoReporteInventario
+        Auditor = 1
+        PersonalTienda = 2
+
+    End Enum
+
+    Public Enum ProcessResult
+        Correcto
+        Incorrecto
+        GeneroMovimiento
+    End Enum
+
+    Public Enum OperationMode
+        Local
+        Remoto
+    End Enum
+
+End Namespace

@@ -1,0 +1,49 @@
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.[Shared].ExportOptions), "report.bmp")> _
+Public Class CachedcrFacturaTermicaOutlet
+    Inherits Global.System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+    
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return true
+        End Get
+        Set
+            'do nothing here
+        End Set
+    End Property
+    
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return false
+        End Get
+        Set
+            'do nothing here
+        End Set
+    End Property
+    
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+            'do nothing here
+        End Set
+    End Property
+    
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rpt As crFacturaTermicaOutlet
+        
+        rpt = New crFacturaTermicaOutlet
+        rpt.Site = Me.Site
+        
+        Return rpt
+    End Function
+    
+    Public Overridable Function GetCustomizedCacheKey(request As CrystalDecisions.[Shared].RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String
+        
+        key = Nothing
+        
+        Return key
+    End Function
+End Class

@@ -1,0 +1,3 @@
+Public Class VerifoneIntegration
+
+End Class
