@@ -3,6 +3,7 @@
 #   scripts/db.sh start <datadir> [port]   starts it (first start: creates it and loads db/*.sql in order)
 #   scripts/db.sh stop <datadir>           stops it
 set -euo pipefail
+shopt -s nullglob
 root="$(cd "$(dirname "$0")/.." && pwd)"
 cmd="$1"; dir="$(mkdir -p "$2" && cd "$2" && pwd)"; port="${3:-3310}"
 sock="$dir/mysqld.sock"

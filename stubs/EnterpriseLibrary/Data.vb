@@ -2,7 +2,7 @@
 ' MySqlConnector against MariaDB. The default database comes from the program's .config in the shape
 ' that 004 frmOptions.2.vb reads and writes: <dataConfiguration defaultDatabase="X"/> and
 ' <connectionStrings><add name="X" connectionString="..."/></connectionStrings>.
-Imports System.IO
+Imports System.Collections.Concurrent
 Imports System.Xml
 Imports MySqlConnector
 
@@ -41,6 +41,7 @@ Namespace Microsoft.Practices.EnterpriseLibrary.Data
 
     Public Class Database
         Private ReadOnly _connectionString As String
+        Private Shared ReadOnly ProcedureParameters As New ConcurrentDictionary(Of String, String())(StringComparer.OrdinalIgnoreCase)
 
         Public Sub New(connectionString As String)
             _connectionString = connectionString
@@ -84,22 +85,52 @@ Namespace Microsoft.Practices.EnterpriseLibrary.Data
             Return command.Parameters(name).Value
         End Function
 
+        ''' <summary>Runs the command on the connection given. A call may leave out parameters that have a
+        ''' default on the server; MariaDB has no defaults, so they go as NULL and the procedure applies its
+        ''' default.</summary>
+        Private Shared Function Attach(command As DbCommand, cn As DbConnection, tx As DbTransaction) As MySqlCommand
+            If command Is Nothing Then Return Nothing
+            command.Connection = cn
+            command.Transaction = tx
+            Dim names As String() = ProcedureParameters.GetOrAdd(command.CommandText,
+                Function(procedure)
+                    Using query As New MySqlCommand("SELECT PARAMETER_NAME FROM information_schema.PARAMETERS WHERE SPECIFIC_SCHEMA = DATABASE() AND SPECIFIC_NAME = @name AND PARAMETER_MODE = 'IN'", DirectCast(cn, MySqlConnection), DirectCast(tx, MySqlTransaction))
+                        query.Parameters.AddWithValue("@name", procedure)
+                        Dim found As New List(Of String)
+                        Using reader As DbDataReader = query.ExecuteReader()
+                            While reader.Read()
+                                found.Add(reader.GetString(0))
+                            End While
+                        End Using
+                        Return found.ToArray()
+                    End Using
+                End Function)
+            For Each name As String In names
+                If Not command.Parameters.Contains("@" & name) Then
+                    AddParameter(command, "@" & name, DbType.Object, ParameterDirection.Input).Value = DBNull.Value
+                End If
+            Next
+            Return DirectCast(command, MySqlCommand)
+        End Function
+
+        Private Function Open() As DbConnection
+            Dim cn As DbConnection = CreateConnection()
+            cn.Open()
+            Return cn
+        End Function
+
         ''' <summary>Fills the named table; rows whose primary key is already there are refreshed, as a DataAdapter fill does.</summary>
         Public Sub LoadDataSet(command As DbCommand, dataSet As DataSet, tableName As String)
-            Using cn As DbConnection = CreateConnection()
-                cn.Open()
-                command.Connection = cn
-                Using da As New MySqlDataAdapter(DirectCast(command, MySqlCommand))
+            Using cn As DbConnection = Open()
+                Using da As New MySqlDataAdapter(Attach(command, cn, Nothing))
                     da.TableMappings.Add("Table", tableName)
                     da.Fill(dataSet)
                 End Using
-                command.Connection = Nothing
             End Using
         End Sub
 
         Public Function UpdateDataSet(dataSet As DataSet, tableName As String, insertCommand As DbCommand, updateCommand As DbCommand, deleteCommand As DbCommand, updateBehavior As UpdateBehavior) As Integer
-            Using cn As DbConnection = CreateConnection()
-                cn.Open()
+            Using cn As DbConnection = Open()
                 Dim tx As DbTransaction = If(updateBehavior = UpdateBehavior.Transactional, cn.BeginTransaction(), Nothing)
                 Try
                     Dim rows As Integer = Update(dataSet, tableName, insertCommand, updateCommand, deleteCommand, cn, tx)
@@ -125,42 +156,25 @@ Namespace Microsoft.Practices.EnterpriseLibrary.Data
             End Using
         End Function
 
-        Private Shared Function Attach(command As DbCommand, cn As DbConnection, tx As DbTransaction) As MySqlCommand
-            If command Is Nothing Then Return Nothing
-            command.Connection = cn
-            command.Transaction = tx
-            Return DirectCast(command, MySqlCommand)
-        End Function
-
         Public Function ExecuteScalar(command As DbCommand) As Object
-            Using cn As DbConnection = CreateConnection()
-                cn.Open()
-                command.Connection = cn
-                Return command.ExecuteScalar()
+            Using cn As DbConnection = Open()
+                Return Attach(command, cn, Nothing).ExecuteScalar()
             End Using
         End Function
 
         Public Function ExecuteScalar(command As DbCommand, transaction As DbTransaction) As Object
-            command.Connection = transaction.Connection
-            command.Transaction = transaction
-            Return command.ExecuteScalar()
+            Return Attach(command, transaction.Connection, transaction).ExecuteScalar()
         End Function
 
         Public Function ExecuteNonQuery(command As DbCommand) As Integer
-            Using cn As DbConnection = CreateConnection()
-                cn.Open()
-                command.Connection = cn
-                Return command.ExecuteNonQuery()
+            Using cn As DbConnection = Open()
+                Return Attach(command, cn, Nothing).ExecuteNonQuery()
             End Using
         End Function
 
         ''' <summary>The reader closes its connection when it is closed.</summary>
         Public Function ExecuteReader(command As DbCommand) As IDataReader
-            Dim cn As DbConnection = CreateConnection()
-            cn.Open()
-            command.Connection = cn
-            Return command.ExecuteReader(CommandBehavior.CloseConnection)
+            Return Attach(command, Open(), Nothing).ExecuteReader(CommandBehavior.CloseConnection)
         End Function
     End Class
 End Namespace
-
