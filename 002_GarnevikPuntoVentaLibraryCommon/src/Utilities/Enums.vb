@@ -29,11 +29,20 @@ Namespace Utilities
         PaqueteriasEnvio
         PersonalReportaA
         UsoCFDI
+        ' Names the program uses for the same catalogs (the table keeps the first name).
+        Almacen = Almacenes
+        Categoria = CategoriasCliente
+        Comision = Comisiones
+        FormaPago = FormasPago
+        SucursalesMatriz = Sucursales
+        TIPOS_MOVIMIENTO_INVENTARIOS = TiposMovimiento
+        ConfAppNet = 25
     End Enum
 
     Public Enum CategoriaCliente As Byte
         Usuario
         Asociado
+        VIP
     End Enum
 
     ''' <summary>
@@ -49,6 +58,20 @@ Namespace Utilities
         Devolucion
         DevolucionElectronica
         Servicio
+        Tickets = Nota
+        Venta = Nota
+        Facturas = Factura
+        FacturaManual = Factura
+        FacturasElectronicas = FacturaElectronica
+        Pedidos = Pedido
+        Cotizaciones = Cotizacion
+        Devoluciones = Devolucion
+        DevolucionesElectronicas = DevolucionElectronica
+        Servicios = Servicio
+        DevolucionParcial = 8
+        NotaCargo
+        FacturaSaldo
+        EntradaDevolucion
     End Enum
 
     Public Enum MovimientoInventarios As Byte
@@ -60,12 +83,19 @@ Namespace Utilities
         EntradaDiversa
         SalidaDiversa
         Garantia
+        Pedido = OrdenTraspaso
+        SalidaDeTraspaso = SalidaTraspaso
+        TraspasoInterAlmacen = Transferencia
     End Enum
 
     Public Enum MovimientoCompras As Byte
         Orden
         Entrada
         Devolucion
+        OrdenCompra = Orden
+        Pedido = Orden
+        EntradaCompra = Entrada
+        DevolucionCompra = Devolucion
     End Enum
 
     ''' <summary>
@@ -78,6 +108,7 @@ Namespace Utilities
         ChangeSucced = 0
         WrongPassword = 1
         ExceptionError = 3
+        WebError = ExceptionError
     End Enum
 
     ''' <summary>
@@ -89,6 +120,14 @@ Namespace Utilities
         IncorrectPassword
         ExceptionError
         NoPermission
+        Succed = LoginSucceed
+        Success = LoginSucceed
+        ValidPassword = LoginSucceed
+        InvalidLogin = IncorrectLogin
+        InvalidPassword = IncorrectPassword
+        WebError = ExceptionError
+        WebServiceFailed = ExceptionError
+        PasswordExpired = 5
     End Enum
 
     ''' <summary>
@@ -100,6 +139,12 @@ Namespace Utilities
         Delete = 2
         Modify = 3
         Print = 4
+        None = View
+        Accesar = View
+        CanView = View
+        Read = View
+        AddNew = Add
+        Update = Modify
     End Enum
 
     ''' <summary>
@@ -123,6 +168,13 @@ Namespace Utilities
     Public Enum PosType
         Sucursal
         Franquicia
+        Branch = Sucursal
+        Corporativo = Sucursal
+        Mueble = Sucursal
+        Cliente = Franquicia
+        Evrara = 2
+        MiniPu
+        PistolAllLocalCash
     End Enum
 
     ''' <summary>
@@ -139,6 +191,13 @@ Namespace Utilities
         TarjetaIntegrada = 4
         TarjetaNoIntegrada = 5
         Redencion = 6
+        ChequePersonal = Referencia
+        Transferencia = Referencia
+        NotaCredito = Devolucion
+        TarjetaDeCredito = TarjetaIntegrada
+        Tarjeta_de_credito = TarjetaIntegrada
+        Pinpad = TarjetaIntegrada
+        Donativo = Redencion
 
     End Enum
 
@@ -152,6 +211,14 @@ Namespace Utilities
         AutorizacionMovimiento = 4
         AutorizacionPermiso = 5
         CancelacionPermiso = 6
+        Canelacion = Cancelacion
+        CancelaTransaccion = Cancelacion
+        Impresion = Reimpresion
+        Flete = AutorizacionFlete
+        AUTORIZAR = AutorizacionPermiso
+        CANCELAR = CancelacionPermiso
+        Otro = 7
+        Venta_DescuentoLinea = 8
     End Enum
 
     Public Enum TipoIntegracion
@@ -161,6 +228,17 @@ Namespace Utilities
         ''' </summary>
         Bancomer
         Verifone
+        None = NoIntegrado
+        Ninguna = NoIntegrado
+        TerminalBancaria = NoIntegrado
+        BBVA = Bancomer
+        BancomerApplinet = Bancomer
+        ECR = Bancomer
+        FirstData = 3
+        Banorte = FirstData
+        PinPad = FirstData
+        BANDPASS = FirstData
+        Prosa = FirstData
 
     End Enum
 
@@ -192,11 +270,29 @@ Namespace Utilities
         Correcto
         Incorrecto
         GeneroMovimiento
+        Exito = Correcto
+        OK = Correcto
+        Fail = Incorrecto
+        Failed = Incorrecto
+        Cancelado = 3
+        CANCELED = Cancelado
+        ErrorDeOrigenDeDatos = 4
+        Information = 5
     End Enum
 
     Public Enum OperationMode
         Local
         Remoto
+        LocalMode = Local
+        Standalone = Local
+        RemoteMode = Remoto
+        Web = Remoto
+        WebService = Remoto
+    End Enum
+
+    Public Enum SearchModes
+        Filtered
+        Incremental
     End Enum
 
 End Namespace

@@ -42,6 +42,20 @@ Public Class SucursalesFactory
 
 End Class
 
+''' <summary>
+''' The name of a catalog's table in the catalog DataSet. Several CatalogoEnum names may share one
+''' value (Almacen and Almacenes), and ToString may give any of them, so the name is the one the
+''' DataSet holds.
+''' </summary>
+Friend Module CatalogTables
+    Friend Function CatalogTable(ByVal ds As DataSet, ByVal CatalogName As CatalogoEnum) As String
+        For Each name As String In [Enum].GetNames(GetType(CatalogoEnum))
+            If ds.Tables.Contains(name) AndAlso CType([Enum].Parse(GetType(CatalogoEnum), name), CatalogoEnum) = CatalogName Then Return name
+        Next
+        Return CatalogName.ToString
+    End Function
+End Module
+
 #Region "Clases Locales"
 ''' <summary>
 ''' Catalogs read straight from the local database into one in-memory DataSet.
@@ -84,7 +98,7 @@ Public Class LCatalogos : Implements ICatalogos
     ''' name given in RefreshCatalogs.
     ''' </summary>
     Public Function GetCatalog(ByVal CatalogName As CatalogoEnum) As DataTable Implements ICatalogos.GetCatalog
-        Return _dsCatalogos.Tables.Item(CatalogName.ToString)
+        Return _dsCatalogos.Tables.Item(CatalogTable(_dsCatalogos, CatalogName))
     End Function
 
     ''' <summary>
@@ -92,7 +106,7 @@ Public Class LCatalogos : Implements ICatalogos
     ''' sort.
     ''' </summary>
     Public Function GetCatalog(ByVal CatalogName As CatalogoEnum, ByVal FilterCriteria As String) As DataView Implements ICatalogos.GetCatalog
-        Return New DataView(_dsCatalogos.Tables.Item(CatalogName.ToString), FilterCriteria, "", DataViewRowState.CurrentRows)
+        Return New DataView(_dsCatalogos.Tables.Item(CatalogTable(_dsCatalogos, CatalogName)), FilterCriteria, "", DataViewRowState.CurrentRows)
     End Function
 
     ''' <summary>
@@ -143,15 +157,15 @@ Public Class LCatalogos : Implements ICatalogos
     Public Function GetItem(ByVal CatalogName As CatalogoEnum, ByVal Primarykey As String) As DataRow Implements ICatalogos.GetItem
         Dim dr As DataRow = Nothing
 
-        If _dsCatalogos.Tables(CatalogName.ToString()).Rows.Contains(Primarykey) Then
-            dr = _dsCatalogos.Tables(CatalogName.ToString()).Rows.Find(Primarykey)
+        If _dsCatalogos.Tables(CatalogTable(_dsCatalogos, CatalogName)).Rows.Contains(Primarykey) Then
+            dr = _dsCatalogos.Tables(CatalogTable(_dsCatalogos, CatalogName)).Rows.Find(Primarykey)
         End If
 
         Return dr
     End Function
 
     Public Function ItemExists(ByVal catalogName As CatalogoEnum, ByVal PrimaryKey As String) As Boolean Implements ICatalogos.ItemExists
-        Return _dsCatalogos.Tables(catalogName.ToString()).Rows.Contains(PrimaryKey)
+        Return _dsCatalogos.Tables(CatalogTable(_dsCatalogos, catalogName)).Rows.Contains(PrimaryKey)
     End Function
 End Class
 
@@ -205,11 +219,11 @@ Public Class RCatalogos : Implements ICatalogos
     End Sub
 
     Public Function GetCatalog(ByVal CatalogName As CatalogoEnum) As DataTable Implements ICatalogos.GetCatalog
-        Return _dsCatalogos.Tables.Item(CatalogName.ToString)
+        Return _dsCatalogos.Tables.Item(CatalogTable(_dsCatalogos, CatalogName))
     End Function
 
     Public Function GetCatalog(ByVal CatalogName As CatalogoEnum, ByVal FilterCriteria As String) As DataView Implements ICatalogos.GetCatalog
-        Return New DataView(_dsCatalogos.Tables.Item(CatalogName.ToString), FilterCriteria, String.Empty, DataViewRowState.CurrentRows)
+        Return New DataView(_dsCatalogos.Tables.Item(CatalogTable(_dsCatalogos, CatalogName)), FilterCriteria, String.Empty, DataViewRowState.CurrentRows)
     End Function
 
     Public Sub RefreshCatalogs() Implements ICatalogos.RefreshCatalogs
@@ -221,15 +235,15 @@ Public Class RCatalogos : Implements ICatalogos
     Public Function GetItem(ByVal CatalogName As CatalogoEnum, ByVal Primarykey As String) As DataRow Implements ICatalogos.GetItem
         Dim dr As DataRow = Nothing
 
-        If _dsCatalogos.Tables(CatalogName.ToString()).Rows.Contains(Primarykey) Then
-            dr = _dsCatalogos.Tables(CatalogName.ToString()).Rows.Find(Primarykey)
+        If _dsCatalogos.Tables(CatalogTable(_dsCatalogos, CatalogName)).Rows.Contains(Primarykey) Then
+            dr = _dsCatalogos.Tables(CatalogTable(_dsCatalogos, CatalogName)).Rows.Find(Primarykey)
         End If
 
         Return dr
     End Function
 
     Public Function ItemExists(ByVal catalogName As CatalogoEnum, ByVal PrimaryKey As String) As Boolean Implements ICatalogos.ItemExists
-        Return _dsCatalogos.Tables(catalogName.ToString()).Rows.Contains(PrimaryKey)
+        Return _dsCatalogos.Tables(CatalogTable(_dsCatalogos, catalogName)).Rows.Contains(PrimaryKey)
     End Function
 End Class
 

@@ -67,4 +67,42 @@ Public Class LGrupoUsuario
 End Class
 #End Region
 
+#Region "Remote"
+''' <summary>
+''' User groups read and saved through the web service at the given URL.
+''' </summary>
+Public Class RGrupoUsuario
+    Implements IDataClass
+
+    Private ws As proxy.pos
+
+    Public Sub New(ByVal url As String)
+        Try
+            ws = New proxy.pos With {.Url = url}
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet _
+            Implements IDataClass.GetDataSet
+        Return ws.GruposUsuarioGetDataSet(FilterCriteria)
+    End Function
+
+    Public Function GetRecord(ByVal PrimaryKey As String) As DataSet _
+            Implements IDataClass.GetRecord
+        Return ws.GruposUsuarioGetRecord(PrimaryKey)
+    End Function
+
+    Public Function SaveDataSet(ByRef ds As DataSet) As Integer _
+            Implements IDataClass.SaveDataSet
+        Return ws.GruposUsuarioSaveDataSet(ds)
+    End Function
+
+    Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As DataSet) As Boolean _
+            Implements IDataClass.SaveRecord
+        Return ws.GruposUsuarioSaveRecord(PrimaryKey, ds)
+    End Function
+End Class
+#End Region
+
 End Namespace

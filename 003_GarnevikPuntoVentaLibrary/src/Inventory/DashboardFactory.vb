@@ -11,7 +11,7 @@ Namespace Inventory
         ''' Creates the inventory dashboard for one date and branch. Both are fixed per instance, so
         ''' a different day or branch needs a new object.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As OperationMode, ByVal fecha As Date, ByVal sucursal As Integer, ByVal url As String) As Garnevik.PuntoVenta.Library.Common.Utilities.IDashboard
+        Public Shared Function Create(ByVal OperationMode As OperationMode, ByVal fecha As Date, ByVal sucursal As Integer, ByVal url As String) As IDashboard
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LDashboard(fecha, sucursal)
@@ -33,7 +33,7 @@ Namespace Inventory
     ''' the date and branch from construction.
     ''' </summary>
     Public Class LDashboard
-        Implements Common.Utilities.IDashboard
+        Implements IDashboard
 
         Private _Fecha As Date
         Private _Sucursal As Integer
@@ -43,11 +43,11 @@ Namespace Inventory
             _Sucursal = sucursal
         End Sub
 
-        Public Function GetResumen() As DataSet Implements Common.Utilities.IDashboard.GetResumen
+        Public Function GetResumen() As DataSet Implements IDashboard.GetResumen
             Return Common.Inventory.Inventarios.GetResumen(_Fecha, _Sucursal)
         End Function
 
-        Public Function GetDefaultChartDataSource() As DataSet Implements Common.Utilities.IDashboard.GetDefaultChartDataSource
+        Public Function GetDefaultChartDataSource() As DataSet Implements IDashboard.GetDefaultChartDataSource
             Return Common.Inventory.Inventarios.GetDefaultChartDataSource(_Fecha, _Sucursal)
         End Function
 
@@ -57,7 +57,7 @@ Namespace Inventory
     ''' Remote dashboard that sends the same date and branch with every call.
     ''' </summary>
     Public Class RDashboard
-        Implements Common.Utilities.IDashboard
+        Implements IDashboard
         Private ws As pos
         Private _Fecha As Date
         Private _Sucursal As Integer
@@ -74,11 +74,11 @@ Namespace Inventory
 
         End Sub
 
-        Public Function GetResumen() As DataSet Implements Common.Utilities.IDashboard.GetResumen
+        Public Function GetResumen() As DataSet Implements IDashboard.GetResumen
             Return ws.InventariosGetResumen(_Fecha, _Sucursal)
         End Function
 
-        Public Function GetDefaultChartDataSource() As DataSet Implements Common.Utilities.IDashboard.GetDefaultChartDataSource
+        Public Function GetDefaultChartDataSource() As DataSet Implements IDashboard.GetDefaultChartDataSource
             Return ws.InventariosGetChartDefaultDataSource(_Fecha, _Sucursal)
         End Function
 

@@ -10,7 +10,7 @@ Namespace Inventory
         ''' Creates the stock minimum/maximum data class for one warehouse. Here almacen comes
         ''' before url, unlike most factories; both are strings, so swapping them still compiles.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As OperationMode, ByVal almacen As String, ByVal url As String) As Garnevik.PuntoVenta.Library.Common.Utilities.IDataClass
+        Public Shared Function Create(ByVal OperationMode As OperationMode, ByVal almacen As String, ByVal url As String) As IDataClass
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LMaximosMinimos(almacen)
@@ -34,7 +34,7 @@ Namespace Inventory
     ''' SaveRecord returns False.
     ''' </summary>
     Public Class LMaximosMinimos
-        Implements Common.Utilities.IDataClass
+        Implements IDataClass
 
         Private _Almacen As String
         Public Sub New(ByVal Almacen As String)
@@ -45,19 +45,19 @@ Namespace Inventory
             End Try
         End Sub
 
-        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements Common.Utilities.IDataClass.GetDataSet
+        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements IDataClass.GetDataSet
             Return Common.Inventory.MaximosMinimos.GetTableDataSet(FilterCriteria, _Almacen, "MaximosMinimos", False)
         End Function
 
-        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements Common.Utilities.IDataClass.GetRecord
+        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements IDataClass.GetRecord
             Return Nothing
         End Function
 
-        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements Common.Utilities.IDataClass.SaveDataSet
+        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements IDataClass.SaveDataSet
             Return Common.Inventory.MaximosMinimos.Save(ds, "MaximosMinimos")
         End Function
 
-        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements Common.Utilities.IDataClass.SaveRecord
+        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements IDataClass.SaveRecord
             Return False
         End Function
     End Class
@@ -67,7 +67,7 @@ Namespace Inventory
     ''' dataset.
     ''' </summary>
     Public Class RMaximosMinimos
-        Implements Common.Utilities.IDataClass
+        Implements IDataClass
 
         Private ws As pos
         Private _Almacen As String
@@ -81,19 +81,19 @@ Namespace Inventory
             End Try
         End Sub
 
-        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements Common.Utilities.IDataClass.GetDataSet
+        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements IDataClass.GetDataSet
             Return ws.MaximosMinimosGetDataSet(FilterCriteria, _Almacen)
         End Function
 
-        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements Common.Utilities.IDataClass.GetRecord
+        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements IDataClass.GetRecord
             Return Nothing
         End Function
 
-        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements Common.Utilities.IDataClass.SaveDataSet
+        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements IDataClass.SaveDataSet
             Return ws.MaximosMinimosSaveDataSet(ds)
         End Function
 
-        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements Common.Utilities.IDataClass.SaveRecord
+        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements IDataClass.SaveRecord
             Return False
         End Function
     End Class

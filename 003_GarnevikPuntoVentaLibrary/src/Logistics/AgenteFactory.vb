@@ -11,7 +11,7 @@ Namespace Logistics
         ''' <summary>
         ''' Creates the agent data class scoped to one branch.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal sucursal As Integer, ByVal url As String) As Common.Utilities.IDataClass
+        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal sucursal As Integer, ByVal url As String) As IDataClass
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LAgente(sucursal)
@@ -30,22 +30,22 @@ Namespace Logistics
     ''' Also implements IPostalCode, so the same object can look up postal codes.
     ''' </summary>
     Public Class LAgente
-        Implements Common.Utilities.IDataClass, IPostalCode
+        Implements IDataClass, IPostalCode
         Private _sucursal As Integer = 0
         Public Sub New(ByVal sucursal As Integer)
             _sucursal = sucursal
         End Sub
 
-        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements Common.Utilities.IDataClass.GetDataSet
+        Public Function GetDataSet(ByVal FilterCriteria As String) As DataSet Implements IDataClass.GetDataSet
             ' The list is limited to this branch, but GetRecord below fetches by key alone.
             Return Common.Logistics.Agentes.GetTableDataSet(_sucursal, FilterCriteria, "Agente", True)
         End Function
 
-        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements Common.Utilities.IDataClass.GetRecord
+        Public Function GetRecord(ByVal PrimaryKey As String) As DataSet Implements IDataClass.GetRecord
             Return Common.Logistics.Agentes.GetRecord(PrimaryKey, "Agente", True)
         End Function
 
-        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements Common.Utilities.IDataClass.SaveDataSet
+        Public Function SaveDataSet(ByRef ds As System.Data.DataSet) As Integer Implements IDataClass.SaveDataSet
             ' Saves under "Agente", the same table name the reads use.
             Return Common.Logistics.Agentes.Save(ds, "Agente")
         End Function
@@ -54,7 +54,7 @@ Namespace Logistics
             Return Common.Utilities.Utility.GetCodigoPostal(CodigoPostal)
         End Function
 
-        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements Common.Utilities.IDataClass.SaveRecord
+        Public Function SaveRecord(ByRef PrimaryKey As String, ByRef ds As System.Data.DataSet) As Boolean Implements IDataClass.SaveRecord
             ' Nothing converts to False. Agent saves go through SaveDataSet instead.
             Return Nothing
         End Function

@@ -10,7 +10,7 @@ Namespace Logistics
         ''' <summary>
         ''' Customer data class, with the branch fixed at construction.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal Sucursal As Integer, ByVal url As String) As Common.Utilities.IDataClass
+        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal Sucursal As Integer, ByVal url As String) As IDataClass
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LCliente(Sucursal)

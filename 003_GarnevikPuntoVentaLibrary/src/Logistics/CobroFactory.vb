@@ -11,7 +11,7 @@ Namespace Logistics
         ''' <summary>
         ''' Payment data class. Neither implementation is given a branch or any other scope.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal url As String) As Common.Utilities.IDataClass
+        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal url As String) As IDataClass
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LCobro

@@ -49,7 +49,7 @@ Public Class RVenta
         Return ws.VentasValidate(ID, Mensaje)
     End Function
 
-    Public Function Process(ID As Integer, ByRef mensaje As String, ByRef HasToPrint As Boolean, Optional ByRef OtorgaPuntos As Boolean = False, Optional GeneraMov As String = "") As ProcessResult Implements IMovimiento.Process
+    Public Function Process(ID As Integer, ByRef mensaje As String, ByRef HasToPrint As Boolean, Optional ByRef OtorgaPuntos As Boolean = False, Optional GeneraMov As String = "") As Common.Utilities.ProcessResult Implements IMovimiento.Process
         ' mensaje, HasToPrint and OtorgaPuntos are ByRef. The proxy's values for them come back to
         ' the caller along with the ProcessResult.
         Return ws.VentasProcesar(ID, mensaje, HasToPrint, OtorgaPuntos, GeneraMov)

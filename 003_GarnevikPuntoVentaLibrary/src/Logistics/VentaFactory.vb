@@ -12,7 +12,7 @@ Namespace Logistics
         ''' Sales data class bound to a branch and price list. Both are fixed at construction, so a
         ''' different price list needs a new instance.
         ''' </summary>
-        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal Sucursal As Integer, ByVal ListaPrecios As Integer, ByVal url As String) As Common.Utilities.IDataClass
+        Public Shared Function Create(ByVal OperationMode As Utilities.OperationMode, ByVal Sucursal As Integer, ByVal ListaPrecios As Integer, ByVal url As String) As IDataClass
             Select Case OperationMode
                 Case Utilities.OperationMode.LocalMode
                     Return New LVenta(Sucursal, ListaPrecios)
