@@ -18,7 +18,5 @@ work="$(mktemp -d)"
 trap 'scripts/db.sh stop "$work/db"; rm -rf "$work"' EXIT
 scripts/db.sh start "$work/db" "$port"
 dotnet build GarnevikPuntoVenta.sln -nologo -v q
-if [ "$port" != 3310 ]; then
-    find tests -path '*/bin/*' -name '*.dll.config' -exec sed -i "s/Port=3310;/Port=$port;/" {} +
-fi
+find tests -path '*/bin/*' -name '*.dll.config' -exec sed -i "s/Port=[0-9]*;/Port=$port;/" {} +
 xvfb-run -a dotnet test GarnevikPuntoVenta.sln --no-build -nologo "$@"
