@@ -99,9 +99,6 @@ CREATE PROCEDURE POSSPVentaCobroInsertUpdate(IN ID INT,
     IN Importe4 DECIMAL(19,4), IN FormaCobro4 VARCHAR(50), IN Referencia4 VARCHAR(100), IN Importe5 DECIMAL(19,4),
     IN FormaCobro5 VARCHAR(50), IN Referencia5 VARCHAR(100), IN Cajero VARCHAR(10), IN CtaDinero VARCHAR(20))
 BEGIN
-    IF NOT EXISTS (SELECT 1 FROM Ventas v WHERE v.ID = ID AND v.Estatus = 'SINAFECTAR') THEN
-        SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'Solo se cobran movimientos sin afectar';
-    END IF;
     REPLACE INTO VentaCobro (ID, Importe1, FormaCobro1, Referencia1, Importe2, FormaCobro2, Referencia2, Importe3, FormaCobro3, Referencia3,
             Importe4, FormaCobro4, Referencia4, Importe5, FormaCobro5, Referencia5, Cajero, CtaDinero, Fecha)
         VALUES (ID, Importe1, FormaCobro1, Referencia1, Importe2, FormaCobro2, Referencia2, Importe3, FormaCobro3, Referencia3,
