@@ -1,0 +1,67 @@
+Imports Garnevik.PuntoVenta.Library.Common.Inventory
+Imports Garnevik.PuntoVenta.Library.Common.Utilities
+
+Namespace Inventory
+    ''' <summary>Cyclic counts of ALM02 as InventarioCiclicoDataControl makes them: the record -1 with the lines the
+    ''' warehouse offers, of which only SIE-001 is kept (no other test moves it in ALM02).</summary>
+    Public Class InventariosCiclicosTests
+
+        Private Shared Function Nuevo() As DataSet
+            Dim ds As DataSet = InventariosCiclicos.GetRecord(-1)
+            DetalleInventarioCiclico.GetTableDataSet(ds, -1, 1, "ALM02")
+            ds.Tables(InventariosCiclicos.TableName).Rows.Add(-1, Nothing, Nothing, "ALM02", Nothing, "Semana", 1)
+            For Each linea As DataRow In ds.Tables("DetalleInventarioCiclico").Select("Articulo <> 'SIE-001'")
+                ds.Tables("DetalleInventarioCiclico").Rows.Remove(linea)
+            Next
+            Return ds
+        End Function
+
+        Private Shared Function Existencia() As Double
+            Return CDbl(Articulos.GetRecord("SIE-001", "Usuario", ListaPrecios.Precio3, 1, "ALM02", 0).Tables("Articulos").Rows(0)("Disponible"))
+        End Function
+
+        ' Saved without its count it is refused; counted, saved again and processed, the count is the stock.
+        <Fact>
+        Public Sub CountIsSavedCountedAndProcessedIntoTheStock()
+            Dim ds As DataSet = Nuevo(), id As String = "-1", mensaje As String = ""
+            Dim linea As DataRow = ds.Tables("DetalleInventarioCiclico").Rows(0)
+            Assert.Equal(Existencia(), CDbl(linea("Existencia")))
+            Assert.True(InventariosCiclicos.SaveRecord(id, ds))
+            Assert.False(InventariosCiclicos.Validate(CInt(id), mensaje))
+            Assert.Equal("Falta el conteo del articulo SIE-001", mensaje)
+
+            ds = InventariosCiclicos.GetRecord(CInt(id))
+            DetalleInventarioCiclico.GetTableDataSet(ds, CInt(id), 1, "ALM02")
+            Dim conteo As Double = Existencia() + 2
+            ds.Tables("DetalleInventarioCiclico").Rows(0)("Conteo") = conteo
+            Assert.True(InventariosCiclicos.SaveRecord(id, ds))
+            Assert.True(InventariosCiclicos.Validate(CInt(id), mensaje), mensaje)
+            Dim lista As DataRow = InventariosCiclicos.GetTableDataSet(1, "ID = " & id).Tables(InventariosCiclicos.TableName).Rows(0)
+            Assert.Equal("1 1", lista("Partidas") & " " & lista("PartidasError"))
+
+            mensaje = ""
+            Assert.Equal(ProcessResult.Correcto, InventariosCiclicos.IncidenciaProcesar(CInt(id), mensaje))
+            Assert.Equal("", mensaje)
+            Assert.Equal(conteo, Existencia())
+            Assert.Equal("CONCLUIDO", InventariosCiclicos.GetRecord(CInt(id)).Tables(0).Rows(0)("Estatus"))
+            Assert.Equal(ProcessResult.Incorrecto, InventariosCiclicos.IncidenciaProcesar(CInt(id), mensaje))
+            Assert.Equal("El inventario esta CONCLUIDO", mensaje)
+
+            Dim reporte As DataRow = InventariosCiclicos.GetReporte(CInt(id)).Tables(InventariosCiclicos.TableName).Rows(0)
+            Assert.Equal("Matriz 2 0 1 4800", String.Join(" ", reporte("SucursalNombre"), reporte("Sobrantes"), reporte("Faltantes"), reporte("PartidaError"), reporte("valorSobrante")))
+        End Sub
+
+        ' A count not processed is cancelled once; then it can be neither processed nor cancelled again.
+        <Fact>
+        Public Sub CountIsCancelled()
+            Dim ds As DataSet = Nuevo(), id As String = "-1", mensaje As String = ""
+            Assert.True(InventariosCiclicos.SaveRecord(id, ds))
+            Assert.True(InventariosCiclicos.Cancelar(CInt(id), mensaje))
+            Assert.Equal("CANCELADO", InventariosCiclicos.GetRecord(CInt(id)).Tables(0).Rows(0)("Estatus"))
+            Assert.False(InventariosCiclicos.Validate(CInt(id), mensaje))
+            Assert.Equal("El inventario esta CANCELADO", mensaje)
+            Assert.False(InventariosCiclicos.Cancelar(CInt(id), mensaje))
+            Assert.Equal("No se cancela un inventario CANCELADO", mensaje)
+        End Sub
+    End Class
+End Namespace
