@@ -334,7 +334,7 @@ BEGIN
 END //
 
 CREATE PROCEDURE POSSPVentasGetFromOrigen(IN ID INT)
-SELECT v.ID FROM Ventas v WHERE v.Origen = ID ORDER BY v.ID DESC LIMIT 1 //
+SELECT (SELECT MAX(v.ID) FROM Ventas v WHERE v.Origen = ID) AS ID //
 
 CREATE PROCEDURE POSSPVentaEmbarque(IN ID INT)
 SELECT e.ID, e.Paqueteria, e.Guia, e.FechaEmbarque, e.LinkRastreo FROM Embarques e WHERE e.ID = ID ORDER BY e.FechaEmbarque //
