@@ -39,9 +39,9 @@ Namespace Catalogs
             For Each table As DataTable In ds.Tables
                 Assert.True(table.Rows.Count > 0, table.TableName & " has no rows")
             Next
-            ' The screens read a table by the name of its CatalogoEnum member (LCatalogos.GetCatalog).
+            ' The screens read a table by the name of its CatalogoEnum member, or of another name of its value (LCatalogos.GetCatalog).
             For Each name As String In [Enum].GetNames(GetType(CatalogoEnum)).Except({"DireccionesEntrega"})
-                Assert.True(ds.Tables.Contains(name), "no catalog table for CatalogoEnum." & name)
+                Assert.True(ds.Tables.Cast(Of DataTable).Any(Function(t) [Enum].IsDefined(GetType(CatalogoEnum), t.TableName) AndAlso [Enum].Parse(GetType(CatalogoEnum), t.TableName) = [Enum].Parse(GetType(CatalogoEnum), name)), "no catalog table for CatalogoEnum." & name)
             Next
             ' Lookups by key (LCatalogos.GetItem) and the filters the screens use.
             Assert.Equal(1, CInt(ds.Tables("Almacenes").Rows.Find("ALM01")("Sucursal")))

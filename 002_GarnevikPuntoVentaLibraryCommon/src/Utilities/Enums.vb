@@ -36,7 +36,7 @@ Namespace Utilities
         FormaPago = FormasPago
         SucursalesMatriz = Sucursales
         TIPOS_MOVIMIENTO_INVENTARIOS = TiposMovimiento
-        ConfAppNet = 25
+        ConfAppNet = Financiamiento
     End Enum
 
     Public Enum CategoriaCliente As Byte
