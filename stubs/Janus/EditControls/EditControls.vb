@@ -76,6 +76,7 @@ Namespace Janus.Windows.EditControls
 
         Private mTip As ToolTip
         Private mToolTipText As String
+        Private mLastState As CheckState
 
         Public Event BindableValueChanged As EventHandler
 
@@ -130,9 +131,21 @@ Namespace Janus.Windows.EditControls
             End Set
         End Property
 
+        ''' <summary>Checked and CheckState changes both land here (not every runtime raises both).</summary>
+        Private Sub StateChanged()
+            If mLastState = CheckState Then Return
+            mLastState = CheckState
+            RaiseEvent BindableValueChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            StateChanged()
+        End Sub
+
         Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
             MyBase.OnCheckStateChanged(e)
-            RaiseEvent BindableValueChanged(Me, EventArgs.Empty)
+            StateChanged()
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -351,8 +351,9 @@ Namespace Janus.Windows.Ribbon
         Public Property AutoSize As StatusBarPanelAutoSize
     End Class
 
+    ''' <summary>A button whose commands drop down from it.</summary>
     Public Class DropDownCommand
-        Inherits CommandBase
+        Inherits ButtonCommand
 
         Public ReadOnly Property Commands As New CommandCollection
 

@@ -344,7 +344,10 @@ Namespace Janus.Windows.UI.Dock
             If IsTabbed Then Relayout()
         End Sub
 
-        ''' <summary>Puts the open panels into the body: the selected one under a tab strip, or all as tiles.</summary>
+        ''' <summary>
+        ''' Puts the panels into the body: as tabs (only the selected one shown) or as tiles in split
+        ''' containers. Closed panels stay in the body hidden, so their controls keep their bindings.
+        ''' </summary>
         Friend Sub Relayout()
             Dim open As List(Of UIPanelBase) = Panels.Where(Function(p) Not p.Closed).ToList()
             Dim old As Control() = Body.Controls.Cast(Of Control).ToArray()
@@ -365,13 +368,18 @@ Namespace Janus.Windows.UI.Dock
                     AddHandler tab.Click, Sub() SelectedPanel = panel
                     mTabs.Items.Add(tab)
                 Next
-                If mSelected IsNot Nothing Then
-                    mSelected.Dock = DockStyle.Fill
-                    Body.Controls.Add(mSelected)
-                End If
+                For Each p As UIPanelBase In Panels
+                    p.Dock = DockStyle.Fill
+                    p.Visible = p Is mSelected
+                    Body.Controls.Add(p)
+                Next
                 Body.Controls.Add(mTabs)
-            ElseIf open.Count > 0 Then
-                Body.Controls.Add(Tiles(open, If(mStyle = PanelGroupStyle.Vertical OrElse mStyle = PanelGroupStyle.VerticalTiles, Orientation.Vertical, Orientation.Horizontal)))
+            Else
+                If open.Count > 0 Then Body.Controls.Add(Tiles(open, If(mStyle = PanelGroupStyle.Vertical OrElse mStyle = PanelGroupStyle.VerticalTiles, Orientation.Vertical, Orientation.Horizontal)))
+                For Each p As UIPanelBase In Panels
+                    p.Visible = Not p.Closed
+                    If p.Closed Then Body.Controls.Add(p)
+                Next
             End If
             UpdateCaption()
         End Sub
