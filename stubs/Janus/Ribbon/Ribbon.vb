@@ -334,14 +334,39 @@ Namespace Janus.Windows.Ribbon
             If popup.Items.Count > 0 Then popup.Show(Me, New Point(0, mTop.Bottom))
         End Sub
 
-        ''' <summary>Runs the shown, enabled button command whose Shortcut is the pressed key.</summary>
-        Private Function ProcessShortcut(pressed As Keys) As Boolean
+        ''' <summary>The button commands of the menu, the quick access bar and the shown tabs, with the ribbon each belongs to.</summary>
+        Private Iterator Function ShortcutCommands() As IEnumerable(Of Tuple(Of ButtonCommand, Ribbon))
+            Dim lists As New List(Of Tuple(Of IEnumerable(Of CommandBase), Ribbon))
+            For Each l As CommandCollection In {ControlBoxMenu.LeftCommands, ControlBoxMenu.RightCommands, ControlBoxMenu.BottomCommands, QuickAccessCommands}
+                lists.Add(Tuple.Create(Of IEnumerable(Of CommandBase), Ribbon)(l, Me))
+            Next
+            For Each t As RibbonTab In DisplayTabs().Where(Function(x) x.Enabled)
+                For Each g As RibbonGroup In Groups(t)
+                    lists.Add(Tuple.Create(Of IEnumerable(Of CommandBase), Ribbon)(g.Commands, g.Tab.Ribbon))
+                Next
+            Next
+            For Each l As Tuple(Of IEnumerable(Of CommandBase), Ribbon) In lists
+                For Each c As CommandBase In l.Item1
+                    If TypeOf c Is DropDownCommand Then
+                        For Each d As ButtonCommand In DirectCast(c, DropDownCommand).Commands.OfType(Of ButtonCommand)()
+                            Yield Tuple.Create(d, l.Item2)
+                        Next
+                    ElseIf TypeOf c Is ButtonCommand Then
+                        Yield Tuple.Create(DirectCast(c, ButtonCommand), l.Item2)
+                    End If
+                Next
+            Next
+        End Function
+
+        ''' <summary>Runs the visible, enabled button command whose Shortcut is the key pressed in this ribbon's form.</summary>
+        Private Function ProcessShortcut(pressed As Keys, target As IntPtr) As Boolean
             Dim owner As Form = FindForm()
-            If Not Visible OrElse owner Is Nothing OrElse Form.ActiveForm IsNot owner Then Return False
-            For Each t As Tuple(Of CommandBase, ToolStripItem) In mCreated.ToArray()
-                Dim b As ButtonCommand = TryCast(t.Item1, ButtonCommand)
-                If b IsNot Nothing AndAlso b.Shortcut <> Shortcut.None AndAlso CType(b.Shortcut, Keys) = pressed AndAlso b.Visible AndAlso b.Enabled Then
-                    b.PerformClick(DirectCast(t.Item2.Tag, RenderContext).Owner)
+            Dim focused As Control = Control.FromChildHandle(target)
+            If Not Visible OrElse mParent IsNot Nothing OrElse owner Is Nothing OrElse focused Is Nothing OrElse focused.FindForm() IsNot owner Then Return False
+            For Each t As Tuple(Of ButtonCommand, Ribbon) In ShortcutCommands().ToArray()
+                Dim b As ButtonCommand = t.Item1
+                If b.Shortcut <> Shortcut.None AndAlso CType(b.Shortcut, Keys) = pressed AndAlso b.Visible AndAlso b.Enabled Then
+                    b.PerformClick(t.Item2)
                     Return True
                 End If
             Next
@@ -359,7 +384,7 @@ Namespace Janus.Windows.Ribbon
             Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
                 Const WM_KEYDOWN As Integer = &H100, WM_SYSKEYDOWN As Integer = &H104
                 If m.Msg <> WM_KEYDOWN AndAlso m.Msg <> WM_SYSKEYDOWN Then Return False
-                Return mRibbon.ProcessShortcut(CType(m.WParam.ToInt32() And &HFFFF, Keys) Or Control.ModifierKeys)
+                Return mRibbon.ProcessShortcut(CType(m.WParam.ToInt32() And &HFFFF, Keys) Or Control.ModifierKeys, m.HWnd)
             End Function
         End Class
 

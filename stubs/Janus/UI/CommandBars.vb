@@ -465,8 +465,13 @@ Namespace Janus.Windows.UI.CommandBars
         End Sub
 
         Friend Sub RefreshItems()
-            For Each item As ToolStripItem In Items
+            RefreshItems(Items)
+        End Sub
+
+        Private Sub RefreshItems(list As ToolStripItemCollection)
+            For Each item As ToolStripItem In list
                 If TypeOf item.Tag Is UICommand Then DirectCast(item.Tag, UICommand).ApplyTo(item, Images)
+                If TypeOf item Is ToolStripDropDownItem Then RefreshItems(DirectCast(item, ToolStripDropDownItem).DropDownItems)
             Next
         End Sub
 

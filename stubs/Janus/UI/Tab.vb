@@ -18,10 +18,6 @@ Namespace Janus.Windows.UI.Tab
 
     Public Class TabEventArgs
         Inherits EventArgs
-        Public Sub New(page As UITabPage)
-            Me.Page = page
-        End Sub
-        Public ReadOnly Property Page As UITabPage
     End Class
 
     Public Class UITabPageCollection
@@ -100,7 +96,7 @@ Namespace Janus.Windows.UI.Tab
             If page Is mSelected Then Return
             mSelected = page
             RefreshTabs()
-            RaiseEvent SelectedTabChanged(Me, New TabEventArgs(page))
+            RaiseEvent SelectedTabChanged(Me, New TabEventArgs())
         End Sub
 
         ''' <summary>One button per visible page; only the selected page is shown.</summary>

@@ -306,7 +306,7 @@ Namespace Janus.Windows.UI.Dock
                 If value Is mSelected Then Return
                 If Manager IsNot Nothing AndAlso Not Manager.OnGroupSelectedPanelChanging() Then Return
                 mSelected = value
-                Relayout()
+                If IsTabbed Then ShowSelected()
                 If Manager IsNot Nothing Then Manager.OnGroupSelectedPanelChanged(value)
             End Set
         End Property
@@ -331,17 +331,29 @@ Namespace Janus.Windows.UI.Dock
         End Sub
 
         Friend Sub ChildClosedChanged(child As UIPanelBase)
-            If child.Closed AndAlso child Is mSelected Then
-                mSelected = Panels.FirstOrDefault(Function(p) Not p.Closed)
-                Relayout()
-                If Manager IsNot Nothing AndAlso mSelected IsNot Nothing Then Manager.OnGroupSelectedPanelChanged(mSelected)
-            Else
-                Relayout()
-            End If
+            Dim reselect As Boolean = child.Closed AndAlso child Is mSelected
+            If reselect Then mSelected = Panels.FirstOrDefault(Function(p) Not p.Closed)
+            If IsTabbed Then ShowSelected() Else Relayout()
+            If reselect AndAlso Manager IsNot Nothing AndAlso mSelected IsNot Nothing Then Manager.OnGroupSelectedPanelChanged(mSelected)
         End Sub
 
         Friend Sub ChildTextChanged()
-            If IsTabbed Then Relayout()
+            If IsTabbed Then ShowSelected()
+        End Sub
+
+        ''' <summary>Tab buttons for the open panels; only the selected panel is visible.</summary>
+        Private Sub ShowSelected()
+            If mSelected Is Nothing OrElse mSelected.Closed Then mSelected = Panels.FirstOrDefault(Function(p) Not p.Closed)
+            mTabs.Items.Clear()
+            For Each p As UIPanelBase In Panels
+                Dim panel As UIPanelBase = p
+                p.Visible = p Is mSelected
+                If p.Closed Then Continue For
+                Dim tab As New ToolStripButton(If(p.Text = "", p.Name, p.Text)) With {.Checked = p Is mSelected, .Enabled = p.Enabled}
+                AddHandler tab.Click, Sub() SelectedPanel = panel
+                mTabs.Items.Add(tab)
+            Next
+            UpdateCaption()
         End Sub
 
         ''' <summary>
@@ -360,20 +372,12 @@ Namespace Janus.Windows.UI.Dock
                 If TypeOf c Is SplitContainer Then c.Dispose()
             Next
             If IsTabbed Then
-                If mSelected Is Nothing OrElse mSelected.Closed Then mSelected = open.FirstOrDefault()
-                mTabs.Items.Clear()
-                For Each p As UIPanelBase In open
-                    Dim panel As UIPanelBase = p
-                    Dim tab As New ToolStripButton(If(p.Text = "", p.Name, p.Text)) With {.Checked = p Is mSelected, .Enabled = p.Enabled}
-                    AddHandler tab.Click, Sub() SelectedPanel = panel
-                    mTabs.Items.Add(tab)
-                Next
                 For Each p As UIPanelBase In Panels
                     p.Dock = DockStyle.Fill
-                    p.Visible = p Is mSelected
                     Body.Controls.Add(p)
                 Next
                 Body.Controls.Add(mTabs)
+                ShowSelected()
             Else
                 If open.Count > 0 Then Body.Controls.Add(Tiles(open, If(mStyle = PanelGroupStyle.Vertical OrElse mStyle = PanelGroupStyle.VerticalTiles, Orientation.Vertical, Orientation.Horizontal)))
                 For Each p As UIPanelBase In Panels
