@@ -224,7 +224,10 @@ Namespace Janus.Windows.Ribbon
             If mMerged Is Nothing Then Return
             If mSelected IsNot Nothing AndAlso mSelected.Ribbon Is mMerged Then mSelected = Nothing
             mMerged.mParent = Nothing
-            If Not mMerged.IsDisposed Then mMerged.Visible = True
+            If Not mMerged.IsDisposed Then
+                mMerged.Visible = True
+                mMerged.StructureDirty()
+            End If
             mMerged = Nothing
             StructureDirty()
         End Sub

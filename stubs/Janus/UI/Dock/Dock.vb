@@ -216,10 +216,11 @@ Namespace Janus.Windows.UI.Dock
             Dim inTabs As Boolean = ParentGroup IsNot Nothing AndAlso ParentGroup.IsTabbed
             Dim shown As Boolean = Not inTabs AndAlso mCaptionVisible <> InheritableBoolean.False AndAlso
                 (mCaptionVisible = InheritableBoolean.True OrElse settings Is Nothing OrElse settings.CaptionVisible)
-            mCaption.Visible = shown
-            mCaptionLabel.Text = CaptionText
-            mCloseButton.Visible = ParentGroup Is Nothing AndAlso mCloseButtonVisible <> InheritableBoolean.False AndAlso
+            Dim closable As Boolean = ParentGroup Is Nothing AndAlso mCloseButtonVisible <> InheritableBoolean.False AndAlso
                 (mCloseButtonVisible = InheritableBoolean.True OrElse settings Is Nothing OrElse settings.CloseButtonVisible)
+            mCaption.Visible = shown AndAlso (closable OrElse CaptionText <> "")
+            mCaptionLabel.Text = CaptionText
+            mCloseButton.Visible = closable
             If settings IsNot Nothing AndAlso settings.CaptionFormatStyle.Font IsNot Nothing Then mCaptionLabel.Font = settings.CaptionFormatStyle.Font
         End Sub
 
