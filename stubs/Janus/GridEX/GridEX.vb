@@ -21,7 +21,7 @@ Namespace Janus.Windows.GridEX
         Private ReadOnly mUnbound As New Dictionary(Of Object, Dictionary(Of String, Object))
         Private ReadOnly mPainted As New Dictionary(Of Integer, GridEXRow)
         Private mTotalRow As GridEXRow
-        Private mInit, mQuiet, mLoading, mPainting As Boolean
+        Private mInit, mQuiet, mLoading, mPainting, mUpdated As Boolean
         Private mLastRow As Integer = -1
         Private mAllowEdit, mAllowAddNew, mAllowDelete, mColumnHeaders, mRowHeaders, mTotalRowOn As InheritableBoolean
         Private mTotalRowPosition As TotalRowPosition
@@ -71,6 +71,7 @@ Namespace Janus.Windows.GridEX
                 .DefaultCellStyle.SelectionBackColor = SystemColors.Control
                 .DefaultCellStyle.SelectionForeColor = SystemColors.ControlText
                 .DefaultCellStyle.BackColor = SystemColors.Control
+                .BackgroundColor = SystemColors.Control
             End With
             ' The grid is added first so that it fills what the docked total row leaves.
             Controls.Add(mView)
@@ -84,7 +85,7 @@ Namespace Janus.Windows.GridEX
             AddHandler mView.CellEndEdit, AddressOf View_CellEndEdit
             AddHandler mView.CellContentClick, AddressOf View_CellContentClick
             AddHandler mView.CurrentCellDirtyStateChanged, AddressOf View_CurrentCellDirtyStateChanged
-            AddHandler mView.RowValidating, AddressOf View_RowValidating
+            AddHandler mView.RowLeave, AddressOf View_RowLeave
             AddHandler mView.SelectionChanged, Sub(s, e) RaiseEvent SelectionChanged(Me, e)
             AddHandler mView.DataError, Sub(s, e) e.ThrowException = False
             AddHandler mView.KeyDown, AddressOf View_KeyDown
@@ -92,6 +93,7 @@ Namespace Janus.Windows.GridEX
             AddHandler mView.MouseUp, Sub(s, e) OnMouseUp(ToOwner(e))
             AddHandler mView.Click, Sub(s, e) OnClick(e)
             AddHandler mView.DoubleClick, Sub(s, e) OnDoubleClick(e)
+            AddHandler mView.MouseDoubleClick, AddressOf View_MouseDoubleClick
             AddHandler mView.ColumnWidthChanged, Sub(s, e) SyncFooterColumns()
             AddHandler mView.Scroll, Sub(s, e) If mFooter.Visible Then mFooter.HorizontalScrollingOffset = mView.HorizontalScrollingOffset
         End Sub
@@ -169,6 +171,7 @@ Namespace Janus.Windows.GridEX
                 mPainted.Clear()
                 mTotalRow = Nothing
                 mView.DataSource = Nothing
+                mView.DataMember = ""
                 Dim source As Object = Nothing, member As String = ""
                 Resolve(source, member)
                 If source IsNot Nothing Then
@@ -180,8 +183,8 @@ Namespace Janus.Windows.GridEX
                 BuildColumns()
                 If mManager IsNot Nothing Then
                     ApplyFilter()
-                    mView.DataMember = member
                     mView.DataSource = source
+                    mView.DataMember = member
                     AddHandler mManager.PositionChanged, AddressOf Manager_PositionChanged
                     AddHandler mManager.ListChanged, AddressOf Manager_ListChanged
                 End If
@@ -507,8 +510,6 @@ Namespace Janus.Windows.GridEX
         Public Sub UpdateData()
             If mManager Is Nothing Then Return
             mView.EndEdit()
-            ' A new row the user has not typed in yet is not added.
-            If mView.CurrentRow IsNot Nothing AndAlso mView.CurrentRow.IsNewRow Then Return
             If mManager.Count > 0 AndAlso IsNewItem(mManager.Current) Then
                 Dim e As New CancelEventArgs()
                 RaiseEvent AddingRecord(Me, e)
@@ -729,6 +730,7 @@ Namespace Janus.Windows.GridEX
         Private Sub View_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             Dim column As GridEXColumn = ColumnAt(e.ColumnIndex)
             If mQuiet OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
+            mUpdated = True
             RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
         End Sub
 
@@ -744,24 +746,45 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>A check box takes effect at once, not only when the cell is left.</summary>
         Private Sub View_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If mView.IsCurrentCellDirty AndAlso TypeOf mView.CurrentCell Is DataGridViewCheckBoxCell Then mView.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            If Not mView.IsCurrentCellDirty OrElse Not TypeOf mView.CurrentCell Is DataGridViewCheckBoxCell Then Return
+            mUpdated = False
+            mView.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            ' Not every DataGridView raises CellValueChanged for a commit made here.
+            If Not mUpdated Then View_CellValueChanged(mView, New DataGridViewCellEventArgs(mView.CurrentCell.ColumnIndex, mView.CurrentCell.RowIndex))
         End Sub
 
-        ''' <summary>A new record is about to be added to the list when its row is left.</summary>
-        Private Sub View_RowValidating(ByVal sender As Object, ByVal e As DataGridViewCellCancelEventArgs)
-            If mQuiet OrElse e.RowIndex < 0 OrElse e.RowIndex >= mView.Rows.Count Then Return
-            If mView.Rows(e.RowIndex).IsNewRow OrElse Not IsNewItem(ItemAt(e.RowIndex)) Then Return
+        ''' <summary>A new record is added to the list when its row is left; a cancelled AddingRecord drops it.</summary>
+        Private Sub View_RowLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+            If mQuiet OrElse Not IsNewItem(ItemAt(e.RowIndex)) Then Return
             Dim args As New CancelEventArgs()
             RaiseEvent AddingRecord(Me, args)
-            e.Cancel = args.Cancel
+            If args.Cancel Then mManager.CancelCurrentEdit()
         End Sub
 
         Private Sub View_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             OnKeyDown(e)
-            If Not e.Handled AndAlso e.KeyCode = Keys.Delete AndAlso mAllowDelete = InheritableBoolean.True AndAlso Not mView.IsCurrentCellInEditMode Then
+            If e.Handled OrElse mManager Is Nothing OrElse mView.IsCurrentCellInEditMode Then Return
+            If e.KeyCode = Keys.Delete AndAlso mAllowDelete = InheritableBoolean.True Then
                 Delete()
                 e.Handled = True
+            ElseIf e.KeyCode = Keys.Escape AndAlso mManager.Count > 0 AndAlso IsNewItem(mManager.Current) Then
+                mManager.CancelCurrentEdit()
+                e.Handled = True
+            ElseIf (e.KeyCode = Keys.Insert OrElse (e.KeyCode = Keys.Down AndAlso Row = RowCount - 1)) AndAlso AddNew() Then
+                e.Handled = True
             End If
+        End Sub
+
+        ''' <summary>Starts a new record at the bottom when the grid allows it and no new record is pending.</summary>
+        Private Function AddNew() As Boolean
+            If mAllowAddNew <> InheritableBoolean.True OrElse mManager Is Nothing OrElse Not TypeOf mManager.List Is IBindingList Then Return False
+            If mManager.Count > 0 AndAlso IsNewItem(mManager.Current) Then Return False
+            mManager.AddNew()
+            Return True
+        End Function
+
+        Private Sub View_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If mView.HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None Then AddNew()
         End Sub
 
         Private Function ToOwner(ByVal e As MouseEventArgs) As MouseEventArgs
@@ -810,14 +833,13 @@ Namespace Janus.Windows.GridEX
             End Set
         End Property
 
-        ''' <summary>True shows a row for new records at the bottom.</summary>
+        ''' <summary>True lets the user add a record: Insert, Down on the last row or a double-click below the rows.</summary>
         Public Property AllowAddNew As InheritableBoolean
             Get
                 Return mAllowAddNew
             End Get
             Set(ByVal value As InheritableBoolean)
                 mAllowAddNew = value
-                mView.AllowUserToAddRows = value = InheritableBoolean.True
             End Set
         End Property
 

@@ -26,6 +26,7 @@ Namespace Janus.Windows.GridEX
                 Dim g As Graphics = e.Graphics
                 Dim center As New StringFormat() With {.Alignment = StringAlignment.Center}
                 Dim right As New StringFormat() With {.Alignment = StringAlignment.Far}
+                Dim cellFormat As New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter}
                 g.DrawString(PageHeaderCenter, title, Brushes.Black, New RectangleF(area.Left, area.Top - title.Height - 10, area.Width, title.Height + 2), center)
                 g.DrawString(PageFooterRight, font, Brushes.Black, New RectangleF(area.Left, area.Bottom + 10, area.Width, font.Height + 2), right)
                 If GridEX Is Nothing Then Return
@@ -44,7 +45,7 @@ Namespace Janus.Windows.GridEX
                 Dim lineHeight As Single = font.GetHeight(g) + 4
                 Dim y As Single = area.Top
                 For i As Integer = 0 To columns.Count - 1
-                    g.DrawString(columns(i).Caption, bold, Brushes.Black, New RectangleF(lefts(i), y, widths(i), lineHeight))
+                    g.DrawString(columns(i).Caption, bold, Brushes.Black, New RectangleF(lefts(i), y, widths(i), lineHeight), cellFormat)
                 Next
                 y += lineHeight
                 g.DrawLine(Pens.Black, area.Left, y - 2, area.Right, y - 2)
@@ -52,7 +53,7 @@ Namespace Janus.Windows.GridEX
                     Dim row As GridEXRow = GridEX.GetRow(mNext)
                     If row.RowType = RowType.Record Then
                         For i As Integer = 0 To columns.Count - 1
-                            g.DrawString(row.Cells(columns(i).Key).Text, font, Brushes.Black, New RectangleF(lefts(i), y, widths(i), lineHeight))
+                            g.DrawString(row.Cells(columns(i).Key).Text, font, Brushes.Black, New RectangleF(lefts(i), y, widths(i), lineHeight), cellFormat)
                         Next
                         y += lineHeight
                     End If

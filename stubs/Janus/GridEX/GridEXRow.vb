@@ -93,7 +93,9 @@ Namespace Janus.Windows.GridEX
             Get
                 If mText IsNot Nothing Then Return mText
                 Dim v As Object = Value
-                Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
+                If v Is Nothing OrElse IsDBNull(v) Then Return ""
+                If TypeOf v Is Date AndAlso CDate(v).TimeOfDay = TimeSpan.Zero Then Return CDate(v).ToShortDateString()
+                Return v.ToString()
             End Get
             Set(ByVal value As String)
                 mText = value
