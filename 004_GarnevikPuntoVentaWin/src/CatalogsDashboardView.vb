@@ -38,7 +38,7 @@ Public NotInheritable Class CatalogsDashboardView
                 ' Image 0 marks loaded catalogs and image 1 marks an error. IIf evaluates both
                 ' branches, so both resource strings are always read.
                 DirectCast(frmMain.stbEstatusCatalogos, Janus.Windows.Ribbon.ButtonCommand).ImageIndex = CInt(IIf(ControlApplication.Catalogos.IsLoaded, 0, 1))
-                DirectCast(frmMain.stbEstatusCatalogos, Janus.Windows.Ribbon.ButtonCommand).SuperTipSettings.Text = CStr(IIf(ControlApplication.Catalogos.IsLoaded, ControlApplication.AppResources.GetString("CatalogsLoades"), ControlApplication.AppResources.GetString("CatalogsError")))
+                DirectCast(frmMain.stbEstatusCatalogos, Janus.Windows.Ribbon.ButtonCommand).SuperTipSettings.Text = CStr(IIf(ControlApplication.Catalogos.IsLoaded, ControlApplication.AppResources.GetString("CatalogsLoaded"), ControlApplication.AppResources.GetString("CatalogsError")))
 
                 frmMain.ResetStatusBarInfo("")
                 Cursor.Current = Cursors.Default

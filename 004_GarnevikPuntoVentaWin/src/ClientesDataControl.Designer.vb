@@ -2,7 +2,7 @@ Imports Garnevik.Controls.DynamicControls
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ClientesDataControl
-    Inherits Garnevik.Controls.DynamicControls.DataControl
+    Inherits DataControl
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

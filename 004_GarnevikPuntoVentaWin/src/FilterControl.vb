@@ -247,7 +247,7 @@ Public Class FilterControl
         If My.Settings.SerializeFilters Then
             If ContentControl IsNot Nothing Then
                 If ControlApp.ControlApplication.UserFilters.Contains(Me.ContentControl.GetType.FullName) Then
-                    Me.mBaseFilter = Newtonsoft.DeserializeJSON(Of BaseFilters)(CStr(ControlApp.ControlApplication.UserFilters.Item(Me.ContentControl.GetType.FullName)))
+                    Me.mBaseFilter = Serialization.Newtonsoft.DeserializeJSON(Of BaseFilters)(CStr(ControlApp.ControlApplication.UserFilters.Item(Me.ContentControl.GetType.FullName)))
                     SetSerializedFilterToControls()
                 End If
             End If

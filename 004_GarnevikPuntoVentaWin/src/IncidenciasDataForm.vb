@@ -10,7 +10,7 @@ Public NotInheritable Class IncidenciasDataForm
 
             Select Case Me.EditMode
                 Case Garnevik.PuntoVenta.Win.DataFormEditMode.AddNew
-                    Me.Text = ControlApp.ControlApplication.AppResources.GetString("NewIncidencias")
+                    Me.Text = ControlApp.ControlApplication.AppResources.GetString("NewIncidencia")
                 Case Garnevik.PuntoVenta.Win.DataFormEditMode.Edit
                     .CurrencyManager.Position = 0
                     Me.Text = ControlApp.ControlApplication.AppResources.GetString("EditIncidencias")

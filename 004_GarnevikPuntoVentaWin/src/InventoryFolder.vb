@@ -1,3 +1,4 @@
+Imports UserControls = Garnevik.PuntoVenta.Win
 ''' <summary>
 ''' Dashboard-only folder for inventory. It never gains the new-item feature and does not
 ''' override AddNew.

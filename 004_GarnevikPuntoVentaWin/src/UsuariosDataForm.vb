@@ -19,7 +19,7 @@ Public Class UsuariosDataForm
                     ' AddNew sets no position.
                     .CurrencyManager.Position = 0
 
-                    Me.Text = ControlApp.ControlApplication.AppResources.GetString("EditUsers")
+                    Me.Text = ControlApp.ControlApplication.AppResources.GetString("EditUseres")
             End Select
 
             .EditMode = Me.EditMode

@@ -15,8 +15,6 @@ Imports Garnevik.PuntoVenta.Library.Security
 Partial Public NotInheritable Class VentasDataControl
     Inherits DataControl
 
-    Public Property ListaPreciosMov As ListaPrecios
-
     Public Property TipoMovimiento() As MovimientoVentas
         Get
             Return mTipoMovimiento
@@ -27,8 +25,6 @@ Partial Public NotInheritable Class VentasDataControl
         End Set
 
     End Property
-
-    Public Property TipoSucursal As StoreType
 
     ''' <summary>
     ''' Loads the sale for the given key using the configured branch, operation mode and service

@@ -117,7 +117,7 @@ Partial Public NotInheritable Class VentasDataControl
             Dim ds As DataSet = CType(IVenta, IMovimiento).GetReporte(CInt(PrimaryKey))
 
             ' Sales still in SINAFECTAR status are not emailed and get a warning instead.
-            If Not ds.Tables(Logistics.Ventas.TableName).Rows(0)("Estatus") = "SINAFECTAR" Then
+            If Not ds.Tables(Ventas.TableName).Rows(0)("Estatus") = "SINAFECTAR" Then
 
                 Dim pdfPath As String = ExportPDF(ds)
                 Dim xmlPath As String = ExportXML(ds)
@@ -128,7 +128,7 @@ Partial Public NotInheritable Class VentasDataControl
                 With M
                     .IsBodyHtml = True
                     .From = New MailAddress("facturas@empresa.example")
-                    .Subject = ds.Tables(Logistics.Ventas.TableName).Rows(0)("Mov") & Space(1) & ds.Tables(Logistics.Ventas.TableName).Rows(0)("MovID")
+                    .Subject = ds.Tables(Ventas.TableName).Rows(0)("Mov") & Space(1) & ds.Tables(Ventas.TableName).Rows(0)("MovID")
                     .Body = GetBody(ds)
 
                     With E

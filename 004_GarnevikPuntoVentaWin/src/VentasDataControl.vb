@@ -28,13 +28,8 @@ Partial Public NotInheritable Class VentasDataControl
     ''' </summary>
     Private _AuthorizedUser      As ISecurity
     ''' <summary>
-    ''' A Property with no modifier is Public, so unlike the fields around it, this value can be
-    ''' read and written from outside the class. The language creates a hidden backing field named
-    ''' _ListaPreciosMov, so no other member may use that name.
-    ''' </summary>
-    Property ListaPreciosMov     As ListaPrecios
-    ''' <summary>
-    ''' This is also Public and auto-implemented, with a hidden backing field named _TipoSucursal.
+    ''' A Property with no modifier is Public and auto-implemented, with a hidden backing field
+    ''' named _TipoSucursal.
     ''' </summary>
     Property TipoSucursal        As StoreType
 

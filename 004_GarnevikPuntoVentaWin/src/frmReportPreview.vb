@@ -1,5 +1,5 @@
 Imports Base = Garnevik.PuntoVenta.Library
-Imports ControlApp = Garnevik.PuntoVenta.Library.Common
+Imports ControlApp = Garnevik.PuntoVenta.Win.ControlApp
 
 Public NotInheritable Class frmReportPreview
     Inherits System.Windows.Forms.Form

@@ -99,7 +99,7 @@ Public NotInheritable Class frmReportWizard
         Try
             Cursor.Current = Cursors.WaitCursor
 
-            Dim parameters = New Library.Common.ReportInfo
+            Dim parameters = New ReportInfo
             With parameters
                 .sp_name = Me._sp_name
                 .tablename = Me._tablename
@@ -108,7 +108,7 @@ Public NotInheritable Class frmReportWizard
 
             ' An empty message means the query succeeded. Any text stops the command before
             ' anything is printed, charted or saved.
-            Dim data = Me.IReportes.GetReportSource(Serialization.Newtonsoft.SerializeJSON(parameters), message)
+            Dim data = Me.IReportes.GetReportSource(Serialization.Newtonsoft.SerializeJSON(Of ReportInfo)(parameters), message)
 
             If Not message = String.Empty Then
                 ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("ErrorReport") & vbCrLf & message, "", ToolTipIcon.Warning)
