@@ -2,7 +2,6 @@
 ''' The settings the application keeps between sessions (ControlApp.ConfigDataSet): the views of
 ''' each folder, the layout of each content view and the main form's window and layouts.
 ''' </summary>
-<Serializable()> _
 Public Class ConfigDataSet
     Inherits DataSet
 
