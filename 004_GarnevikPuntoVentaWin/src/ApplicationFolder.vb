@@ -263,7 +263,7 @@ Public MustInherit Class ApplicationFolder
     Public Property CurrentView() As FolderView
         Get
             ' The first read falls back to DefaultView.
-            If mCurrentView Is Nothing Then CurrentView = DefaultView
+            If mCurrentView Is Nothing Then Me.CurrentView = DefaultView
             Return mCurrentView
         End Get
         Set(ByVal Value As FolderView)

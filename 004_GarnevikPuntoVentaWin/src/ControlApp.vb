@@ -99,6 +99,42 @@ Public Module ControlApp
         ControlApplication.BallonMsg(text, title, icon)
     End Sub
 
+#Region " Start "
+
+    ''' <summary>
+    ''' The program's start: the main form, the tray icon with its hide-when-minimized item, then the
+    ''' main form's settings and the login folder.
+    ''' </summary>
+    Public Sub Start()
+        MainForm = New frmMain
+        ControlApplication.mnuHideMinimized = New ToolStripMenuItem(MainForm.cmdHideMinimized.Text) With {.CheckOnClick = True}
+        AddHandler ControlApplication.mnuHideMinimized.Click, AddressOf mnuHideMinimized_Click
+        ControlApplication.iconTray = New NotifyIcon With {.Icon = MainForm.Icon, .Text = MessageCaption, .ContextMenuStrip = New ContextMenuStrip}
+        ControlApplication.iconTray.ContextMenuStrip.Items.Add(ControlApplication.mnuHideMinimized)
+        AddHandler ControlApplication.iconTray.DoubleClick, AddressOf iconTray_DoubleClick
+        MainForm.InitializeMainForm()
+        ControlApplication.iconTray.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The tray item and the ribbon command hold the same option.
+    ''' </summary>
+    Private Sub mnuHideMinimized_Click(ByVal sender As Object, ByVal e As EventArgs)
+        MainForm.cmdHideMinimized.Checked = ControlApplication.mnuHideMinimized.Checked
+        My.Settings.HideWhenMinimized = ControlApplication.mnuHideMinimized.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Brings back the main form that was hidden when minimized.
+    ''' </summary>
+    Private Sub iconTray_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+        MainForm.Show()
+        MainForm.WindowState = FormWindowState.Normal
+        MainForm.Activate()
+    End Sub
+
+#End Region
+
 #Region " Stored settings "
 
     Private mConfigDataSet As Global.Garnevik.PuntoVenta.Win.ConfigDataSet
@@ -188,3 +224,26 @@ Public Module ControlApp
     End Function
 
 End Module
+
+Namespace My
+
+    ''' <summary>
+    ''' The compiler's Main runs My.Application, which saves My.Settings on exit and whose main form
+    ''' is the one that ControlApp.Start creates.
+    ''' </summary>
+    Partial Friend Class MyApplication
+
+        Public Sub New()
+            MyBase.New(ApplicationServices.AuthenticationMode.Windows)
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+        End Sub
+
+        Protected Overrides Sub OnCreateMainForm()
+            ControlApp.Start()
+            Me.MainForm = ControlApp.MainForm
+        End Sub
+
+    End Class
+
+End Namespace

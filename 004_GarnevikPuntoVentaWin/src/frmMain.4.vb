@@ -245,6 +245,11 @@ Partial Public NotInheritable Class frmMain
       Case cmdNavigationPanel.Key
         Me.uipNavigator.Closed = Not (Me.uipNavigator.Closed)
 
+      Case cmdHideMinimized.Key
+        ' The tray item shows the same option, and the choice is kept for the next start.
+        ControlApplication.mnuHideMinimized.Checked = cmdHideMinimized.Checked
+        My.Settings.HideWhenMinimized = cmdHideMinimized.Checked
+
       Case cmdStatusBar.Key
         Me.uisbMainForm.Visible = Not (Me.uisbMainForm.Visible)
         ' Both are flipped together, so the check mark matches the bar only if they start in
