@@ -94,6 +94,69 @@ Partial Public NotInheritable Class frmOptions
 
 #Region "Control Events"
 
+    ''' <summary>
+    ''' Fills the lists and shows the operation mode and the POS type of the settings.
+    ''' </summary>
+    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        LoadCombos()
+        GetDatabaseList()
+        optLocal.Checked = (My.Settings.OperationMode = Library.Common.Utilities.OperationMode.Local)
+        optRemoto.Checked = Not optLocal.Checked
+        optSucursal.Checked = (My.Settings.PosType = Library.Common.Utilities.PosType.Sucursal)
+        optFranquicia.Checked = (My.Settings.PosType = Library.Common.Utilities.PosType.Franquicia)
+        lblKeysNoLoaded.Visible = Not My.Settings.BancomerKeysLoaded
+    End Sub
+
+    Private Sub optLocal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLocal.CheckedChanged
+        If optLocal.Checked Then My.Settings.OperationMode = Library.Common.Utilities.OperationMode.Local
+    End Sub
+
+    Private Sub optRemoto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optRemoto.CheckedChanged
+        If optRemoto.Checked Then My.Settings.OperationMode = Library.Common.Utilities.OperationMode.Remoto
+    End Sub
+
+    Private Sub optSucursal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSucursal.CheckedChanged
+        If optSucursal.Checked Then My.Settings.PosType = Library.Common.Utilities.PosType.Sucursal
+    End Sub
+
+    Private Sub optFranquicia_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optFranquicia.CheckedChanged
+        If optFranquicia.Checked Then My.Settings.PosType = Library.Common.Utilities.PosType.Franquicia
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the settings, which the fields change as they are edited, and the database chosen for
+    ''' the local mode.
+    ''' </summary>
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        My.Settings.Save()
+        SaveDatabase()
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub cmdFirstDataComponent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirstDataComponent.Click
+        If FirstDataDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            txtFDSComp.Text = FirstDataDialog.FileName
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Loads the pin pad keys as the sales list does; the request is saved whatever its result.
+    ''' </summary>
+    Private Sub cmdLoadKeys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoadKeys.Click
+        Try
+            Dim bancomer As New BancomerIntegration()
+            If bancomer.SendRequest() Then
+                My.Settings.BancomerKeysLoaded = True
+                lblKeysNoLoaded.Visible = False
+            Else
+                ControlApp.ControlApplication.BallonMsg(bancomer.Message, "Bancomer Applinet", ToolTipIcon.Warning)
+            End If
+            bancomer.SaveRequest()
+        Catch ex As Exception
+            ControlApp.ControlApplication.BallonMsg("Ocurrió un error al intentar cargar las llaves de manera manual" & vbCrLf & ex.Message, "", ToolTipIcon.Error)
+        End Try
+    End Sub
+
     Private Sub cmdReportPath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportPath.Click
         ' The default folder is only set when the box is empty. Otherwise the dialog opens at
         ' whatever path it held before. For a base directory of C:\App\, it opens at
