@@ -97,7 +97,7 @@ Partial Public NotInheritable Class frmOptions
     ''' <summary>
     ''' Fills the lists and shows the operation mode and the POS type of the settings.
     ''' </summary>
-    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadCombos()
         GetDatabaseList()
         optLocal.Checked = (My.Settings.OperationMode = Library.Common.Utilities.OperationMode.Local)
