@@ -305,6 +305,8 @@ Partial Public NotInheritable Class frmMain
       Case cmdDynamicHelp.Key
         Try
           ' Help errors go to a balloon message and are not raised further.
+          ' Mono's Help ignores this navigator, so an unset help file is refused here.
+          If Me.HelpProvider1.HelpNamespace = String.Empty Then Throw New ArgumentException()
           Help.ShowHelp(Me, Me.HelpProvider1.HelpNamespace, HelpNavigator.TopicId, Me.CurrentFolder.HelpTopicID.ToString)
         Catch ex As Exception
           ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("ErrorHelp") + " - " + ex.Message, "", ToolTipIcon.Error)
@@ -319,6 +321,8 @@ Partial Public NotInheritable Class frmMain
 
       Case cmdHelpIndex.Key
         Try
+          ' Mono's Help ignores this navigator, so an unset help file is refused here.
+          If Me.HelpProvider1.HelpNamespace = String.Empty Then Throw New ArgumentException()
           Help.ShowHelpIndex(Me, Me.HelpProvider1.HelpNamespace)
         Catch ex As Exception
           ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("ErrorHelp") + " - " + ex.Message, "", ToolTipIcon.Error)
@@ -326,6 +330,8 @@ Partial Public NotInheritable Class frmMain
 
       Case cmdHelpSearch.Key
         Try
+          ' Mono's Help ignores this navigator, so an unset help file is refused here.
+          If Me.HelpProvider1.HelpNamespace = String.Empty Then Throw New ArgumentException()
           Help.ShowHelp(Me, Me.HelpProvider1.HelpNamespace, HelpNavigator.Find, String.Empty)
         Catch ex As Exception
           ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("ErrorHelp") + " - " + ex.Message, "", ToolTipIcon.Error)
