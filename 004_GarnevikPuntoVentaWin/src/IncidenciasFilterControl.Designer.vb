@@ -90,9 +90,9 @@ Partial Class IncidenciasFilterControl
         '
         Me.dteFechaDesde.EditStyle = Janus.Windows.CalendarCombo.EditStyle.TextBox
         Me.dteFechaDesde.IsNullDate = True
-        Me.dteFechaDesde.Location = New System.Drawing.Point(390, 8)
+        Me.dteFechaDesde.Location = New System.Drawing.Point(400, 8)
         Me.dteFechaDesde.Name = "dteFechaDesde"
-        Me.dteFechaDesde.Size = New System.Drawing.Size(180, 21)
+        Me.dteFechaDesde.Size = New System.Drawing.Size(170, 21)
         Me.dteFechaDesde.Tag = "FechaEmision>="
         '
         'lblFechaHasta
@@ -106,9 +106,9 @@ Partial Class IncidenciasFilterControl
         '
         Me.dteFechaHasta.EditStyle = Janus.Windows.CalendarCombo.EditStyle.TextBox
         Me.dteFechaHasta.IsNullDate = True
-        Me.dteFechaHasta.Location = New System.Drawing.Point(390, 35)
+        Me.dteFechaHasta.Location = New System.Drawing.Point(400, 35)
         Me.dteFechaHasta.Name = "dteFechaHasta"
-        Me.dteFechaHasta.Size = New System.Drawing.Size(180, 21)
+        Me.dteFechaHasta.Size = New System.Drawing.Size(170, 21)
         Me.dteFechaHasta.Tag = "FechaEmision<="
         '
         'lblObservaciones
@@ -120,9 +120,9 @@ Partial Class IncidenciasFilterControl
         '
         'txtObservaciones
         '
-        Me.txtObservaciones.Location = New System.Drawing.Point(390, 62)
+        Me.txtObservaciones.Location = New System.Drawing.Point(400, 62)
         Me.txtObservaciones.Name = "txtObservaciones"
-        Me.txtObservaciones.Size = New System.Drawing.Size(180, 21)
+        Me.txtObservaciones.Size = New System.Drawing.Size(170, 21)
         Me.txtObservaciones.Tag = "Observaciones|Motivo"
         '
         'IncidenciasFilterControl
