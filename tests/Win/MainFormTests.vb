@@ -1,0 +1,142 @@
+Imports Garnevik.PuntoVenta.Library
+Imports Garnevik.PuntoVenta.Library.Common.Utilities
+Imports Garnevik.PuntoVenta.Library.Configuration
+Imports Garnevik.PuntoVenta.Win
+Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
+
+Namespace Win
+    ''' <summary>The program as its start joins it (ControlApp.Start, frmMain, the login folder), against the database
+    ''' and, in remote mode, the SOAP server stand-in at the WebServiceURL of tests/App.config.</summary>
+    Public Class MainFormTests
+
+        ' ControlApp.Start: frmMain on the login folder; the tray item and the ribbon command hold one option.
+        <Fact>
+        Public Sub StartOpensTheLoginFolder()
+            Ui.Run(Sub()
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Assert.IsType(Of LoginFolder)(main.CurrentFolder)
+                           Assert.IsType(Of LoginDashboardView)(main.CurrentContentView)
+                           Assert.True(main.uipNavigator.Closed)
+                           Assert.True(ControlApplication.iconTray.Visible)
+                           Assert.Contains(ControlApplication.mnuHideMinimized, ControlApplication.iconTray.ContextMenuStrip.Items.Cast(Of Object)())
+                           ControlApplication.mnuHideMinimized.PerformClick()
+                           Assert.True(main.cmdHideMinimized.Checked AndAlso Settings.Default.HideWhenMinimized)
+                           Ui.Click(main, "cmdHideMinimized")
+                           Assert.False(ControlApplication.mnuHideMinimized.Checked OrElse Settings.Default.HideWhenMinimized)
+                       Finally
+                           main.Close()
+                       End Try
+                   End Sub)
+        End Sub
+
+        ' LoginDashboardView: empty fields are refused, a wrong password or an unknown login is marked, the right one
+        ' builds the folder tree from the user's permission rows; the application menu's Close goes back to the login.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub LogInAndOut(mode As OperationMode)
+            Ui.Run(Sub()
+                       Settings.Default.OperationMode = mode
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Dim view As LoginDashboardView = DirectCast(main.CurrentContentView, LoginDashboardView)
+                           Ui.LogIn(view, "", "")
+                           Assert.Equal(Ui.Message("LoginRequired"), Ui.Balloon())
+                           Ui.LogIn(view, "admin", "otra")
+                           Assert.Equal(Ui.Message("InvalidPassword"), view.ErrorProvider1.GetError(view.txtPassword))
+                           Ui.LogIn(view, "nadie", "admin")
+                           Assert.Equal(Ui.Message("InvalidLogin"), view.ErrorProvider1.GetError(view.txtLogin))
+                           Assert.False(ControlApplication.isUserLogged)
+
+                           Ui.LogIn(view, "admin", "admin")
+                           Assert.True(ControlApplication.isUserLogged)
+                           Assert.StartsWith(If(mode = OperationMode.Local, "Local", "Remoto"), main.sbConnected.Text)
+                           Assert.Equal({"LogisticsFolder", "InventoryFolder", "CatalogsFolder", "ConfigurationFolder"},
+                                        ControlApp.RootFolder.Folders.Cast(Of ApplicationFolder)().Select(Function(f) f.GetType().Name))
+                           Assert.Equal({"UsuariosFolder", "GruposUsuarioFolder"},
+                                        ControlApp.RootFolder.ConfigurationFolder.Folders.Cast(Of ApplicationFolder)().Select(Function(f) f.GetType().Name))
+                           Assert.IsType(Of LogisticsFolder)(main.CurrentFolder)
+
+                           Ui.Click(main, "rcbClose")
+                           Assert.False(ControlApplication.isUserLogged)
+                           Assert.IsType(Of LoginFolder)(main.CurrentFolder)
+                       Finally
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                       End Try
+                   End Sub)
+        End Sub
+
+        ' frmPassword from the application menu: the current password is checked, then the new one logs in.
+        <Fact>
+        Public Sub ChangeOwnPassword()
+            Dim login As String = "clave" & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Dim usuarios As IDataClass = UsuarioFactory.Create(OperationMode.Local, "")
+            Dim ds As DataSet = usuarios.GetRecord("-1")
+            Dim row As DataRow = ds.Tables("Usuarios").NewRow()
+            row("clv_usuario") = -1
+            row("nombre") = "Prueba " & login
+            row("login") = login
+            row("password") = "secreto"
+            row("clv_grupousuario") = 1
+            row("habilitado") = True
+            row("cambia_password") = True
+            ds.Tables("Usuarios").Rows.Add(row)
+            Assert.True(usuarios.SaveRecord("-1", ds))
+
+            Ui.Run(Sub()
+                       Settings.Default.OperationMode = OperationMode.Local
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), login, "secreto")
+                           Ui.Answer(Of frmPassword)(Sub(f)
+                                                         f.txtPassword.Text = "mala"
+                                                         f.txtNewPassword.Text = "nueva"
+                                                         f.txtConfirmPassword.Text = "nueva"
+                                                         f.cmdOK.PerformClick()
+                                                         Assert.Equal(Ui.Message("PasswordChangePrevious"), f.ErrorProvider1.GetError(f.txtPassword))
+                                                         f.txtPassword.Text = "secreto"
+                                                         f.cmdOK.PerformClick()
+                                                     End Sub)
+                           Ui.Click(main, "rcbPassword")
+                           Assert.Equal(Ui.Message("PasswordChangeSuccess"), Ui.Balloon())
+                       Finally
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                       End Try
+                   End Sub)
+            Assert.Equal(ValidateUserResult.Success, UsuarioFactory.Create(OperationMode.Local, login, "nueva", "").LoginResult)
+        End Sub
+
+        ' frmOptions from the application menu: choosing local mode and OK saves OperationMode, and the next factory
+        ' call is local. The save is seen and stopped, so the user's settings file stays as it was.
+        <Fact>
+        Public Sub OptionsSaveTheLocalMode()
+            Ui.Run(Sub()
+                       Dim saved As OperationMode = OperationMode.Remoto
+                       Dim saving As System.Configuration.SettingsSavingEventHandler = Sub(s, e)
+                                                                                          saved = Settings.Default.OperationMode
+                                                                                          e.Cancel = True
+                                                                                      End Sub
+                       AddHandler Settings.Default.SettingsSaving, saving
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Ui.Answer(Of frmOptions)(Sub(f)
+                                                        Assert.True(f.optRemoto.Checked)
+                                                        f.optLocal.Checked = True
+                                                        f.btnOK.PerformClick()
+                                                    End Sub)
+                           Ui.Click(main, "cmdOptions")
+                           Assert.Equal(OperationMode.Local, saved)
+                           Assert.IsType(Of LUsuario)(UsuarioFactory.Create(Settings.Default.OperationMode, "admin", "admin", Settings.Default.WebServiceURL))
+                       Finally
+                           RemoveHandler Settings.Default.SettingsSaving, saving
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                       End Try
+                   End Sub)
+        End Sub
+
+    End Class
+End Namespace
