@@ -9,8 +9,14 @@ Imports Garnevik.PuntoVenta.Library.Logistics
 Imports Modo = Garnevik.PuntoVenta.Tests.Library.Modo
 
 Namespace Remote
+    ''' <summary>The server is another client of the test database: the remote tests run on their own, after the others.</summary>
+    <CollectionDefinition("Remote", DisableParallelization:=True)>
+    Public Class RemoteCollection
+    End Class
+
     ''' <summary>The R* adapters, created by the factories in remote mode with the address of the SOAP server
     ''' stand-in (stubs/PosServer) that scripts/test.sh starts, as the program passes My.Settings.WebServiceURL.</summary>
+    <Collection("Remote")>
     Public Class RemoteTests
         Private Shared ReadOnly Url As String = System.Configuration.ConfigurationManager.AppSettings("WebServiceURL")
 
@@ -67,7 +73,7 @@ Namespace Remote
         <Fact>
         Public Sub SaleIsSavedPaidAndPosted()
             Dim ventas As IDataClass = VentaFactory.Create(Modo.Remoto, 1, ListaPrecios.Precio3, Url)
-            Dim articulo As DataRow = ArticuloFactory.Create(Modo.Remoto, "ALM01", ListaPrecios.Precio3, "Usuario", 1, Url).GetRecord("SIE-001").Tables("Articulos").Rows(0)
+            Dim articulo As DataRow = ArticuloFactory.Create(Modo.Remoto, "ALM02", ListaPrecios.Precio3, "Usuario", 1, Url).GetRecord("TAL-001").Tables("Articulos").Rows(0)
             Dim ds As DataSet = ventas.GetRecord("-1")
             Dim linea As DataRow = ds.Tables("DetalleVenta").NewRow()
             linea("ID") = -1
@@ -82,7 +88,7 @@ Namespace Remote
             venta("ID") = -1
             venta("Mov") = "Nota"
             venta("Cliente") = "2087"
-            venta("Almacen") = "ALM01"
+            venta("Almacen") = "ALM02"
             venta("Sucursal") = 1
             venta("ListaPrecios") = ListaPrecios.Precio3
             venta("UsoCFDI") = "G01"
@@ -120,7 +126,7 @@ Namespace Remote
             Dim encabezado As DataRow = ds.Tables("Inventarios").NewRow()
             encabezado("ID") = -1
             encabezado("Mov") = "Entrada Diversa"
-            encabezado("Almacen") = "ALM01"
+            encabezado("Almacen") = "ALM02"
             encabezado("AlmacenDestino") = String.Empty
             encabezado("Sucursal") = 1
             ds.Tables("Inventarios").Rows.Add(encabezado)
@@ -137,8 +143,8 @@ Namespace Remote
             Assert.True(CType(inventarios, IMovimiento).Validate(id, mensaje, 1, 1), mensaje)
             Assert.Equal(ProcessResult.OK, CType(inventarios, IMovimiento).Process(id, mensaje, False, False, ""))
             Assert.Equal("CONCLUIDO", inventarios.GetRecord(id).Tables("Inventarios").Rows(0)("Estatus"))
-            Dim articulos As IExistencias = ArticuloFactory.Create(Modo.Remoto, "ALM01", ListaPrecios.Precio3, "Usuario", 1, Url)
-            Assert.Single(articulos.GetKardex("DES-001", "ALM01").Tables("Kardex").Select("Modulo = 'INV' AND ModuloID = " & id))
+            Dim articulos As IExistencias = ArticuloFactory.Create(Modo.Remoto, "ALM02", ListaPrecios.Precio3, "Usuario", 1, Url)
+            Assert.Single(articulos.GetKardex("DES-001", "ALM02").Tables("Kardex").Select("Modulo = 'INV' AND ModuloID = " & id))
         End Sub
 
         ' IncidenciasDataControl and IncidenciasGridEXView: an incident saved, validated and authorised.
