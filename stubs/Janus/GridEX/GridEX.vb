@@ -274,7 +274,9 @@ Namespace Janus.Windows.GridEX
                 Dim p As PropertyDescriptor = FindProperty(c)
                 Dim dc As DataGridViewColumn
                 If c.ColumnType = ColumnType.Link Then
-                    dc = New DataGridViewLinkColumn() With {.TrackVisitedState = False}
+                    ' Mono's column setter walks the grid's rows, so the cell template takes the setting.
+                    dc = New DataGridViewLinkColumn()
+                    DirectCast(dc.CellTemplate, DataGridViewLinkCell).TrackVisitedState = False
                 ElseIf p IsNot Nothing AndAlso (p.PropertyType Is GetType(Boolean) OrElse p.PropertyType Is GetType(Boolean?)) Then
                     dc = New DataGridViewCheckBoxColumn()
                 Else
