@@ -18,7 +18,8 @@ Namespace Remote
     ''' stand-in (stubs/PosServer) that scripts/test.sh starts, as the program passes My.Settings.WebServiceURL.</summary>
     <Collection("Remote")>
     Public Class RemoteTests
-        Private Shared ReadOnly Url As String = System.Configuration.ConfigurationManager.AppSettings("WebServiceURL")
+        ' Read from the test host's .config as a file: Mono's AppSettings may come back empty once screens have run.
+        Private Shared ReadOnly Url As String = Win.Ui.ServerUrl()
 
         ' LoginDashboardView: the key comes back ByRef, the permissions and reports are added to the same DataSet.
         <Fact>

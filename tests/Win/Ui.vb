@@ -50,9 +50,7 @@ Namespace Win
         ''' of the entry program's .config, here the test host's, so those of this machine are set first (the server's
         ''' address from tests/App.config, read as a file: Mono's AppSettings may come back empty to a second thread).</summary>
         Function Start() As frmMain
-            Dim config As New Xml.XmlDocument()
-            config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-            Settings.Default.WebServiceURL = config.SelectSingleNode("//appSettings/add[@key='WebServiceURL']/@value").Value
+            Settings.Default.WebServiceURL = ServerUrl()
             Settings.Default.Sucursal = 1
             Settings.Default.ShowBalloonMessages = True
             ControlApplication.isUserLogged = False
@@ -60,6 +58,12 @@ Namespace Win
             ControlApp.MainForm.Show()
             WaitFor(Function() ControlApp.MainForm.Visible)
             Return ControlApp.MainForm
+        End Function
+
+        Function ServerUrl() As String
+            Dim config As New Xml.XmlDocument()
+            config.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+            Return config.SelectSingleNode("//appSettings/add[@key='WebServiceURL']/@value").Value
         End Function
 
         Sub WaitFor(condition As Func(Of Boolean))
