@@ -4,13 +4,14 @@
 -- Devolucion Venta or Dev Electronica puts them back (each with its kardex lines); both end CONCLUIDO. A Pedido,
 -- Cotizacion or Servicio ends PENDIENTE, and posting it again generates the movement it names (GenerarMov) as a
 -- new unposted sale, closing the origin. Cancelling a concluded sale gives its stock back.
+-- FechaEmision is the document's date (the sales list filters on it); FechaRegistro the moment it was saved.
 
 CREATE TABLE Ventas (
     ID INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
     Mov VARCHAR(30) NOT NULL,
     MovID VARCHAR(20) NULL,
     Estatus VARCHAR(15) NOT NULL DEFAULT 'SINAFECTAR',
-    FechaEmision DATETIME NOT NULL,
+    FechaEmision DATE NOT NULL,
     FechaRegistro DATETIME NOT NULL,
     FechaRequerida DATETIME NULL,
     Cliente VARCHAR(32) NOT NULL,
@@ -107,7 +108,7 @@ BEGIN
     IF clave <= 0 THEN
         INSERT INTO Ventas (Mov, Estatus, FechaEmision, FechaRegistro, Cliente, EnviarA, Almacen, Agente, Condicion, Descuento, DescuentoGlobal,
                 Importe, Impuestos, Observaciones, Sucursal, Concepto, Sobreprecio, Autorizado, FacturaDevolucion, UsoCFDI, ListaPrecios)
-            VALUES (Mov, 'SINAFECTAR', NOW(), NOW(), Cliente, EnviarA, Almacen, Agente, Condicion, Descuento, porcentaje,
+            VALUES (Mov, 'SINAFECTAR', CURDATE(), NOW(), Cliente, EnviarA, Almacen, Agente, Condicion, Descuento, porcentaje,
                 IFNULL(Importe, 0), IFNULL(Impuestos, 0), Observaciones, Sucursal, Concepto, Sobreprecio, Autorizado, FacturaDevolucion,
                 ClaveUsoCFDI, ListaPrecios);
         SET clave = LAST_INSERT_ID();
@@ -229,7 +230,7 @@ CREATE PROCEDURE POSSPVentasGenera(IN pID INT, IN pMov VARCHAR(30), IN pOrigen I
 BEGIN
     INSERT INTO Ventas (Mov, Estatus, FechaEmision, FechaRegistro, Cliente, EnviarA, Almacen, Agente, Observaciones, Concepto, Sobreprecio,
             FacturaDevolucion, UsoCFDI, ListaPrecios, Sucursal, Condicion, Descuento, DescuentoGlobal, Importe, Impuestos, Origen)
-        SELECT pMov, 'SINAFECTAR', NOW(), NOW(), v.Cliente, v.EnviarA, v.Almacen, v.Agente, v.Observaciones, v.Concepto, v.Sobreprecio,
+        SELECT pMov, 'SINAFECTAR', CURDATE(), NOW(), v.Cliente, v.EnviarA, v.Almacen, v.Agente, v.Observaciones, v.Concepto, v.Sobreprecio,
                v.FacturaDevolucion, v.UsoCFDI, v.ListaPrecios, v.Sucursal, v.Condicion, v.Descuento, v.DescuentoGlobal, v.Importe,
                v.Impuestos, pOrigen
           FROM Ventas v WHERE v.ID = pID;
@@ -275,7 +276,7 @@ BEGIN
         ELSE
             SELECT CAST(IFNULL(MAX(CAST(v.MovID AS UNSIGNED)), 0) + 1 AS CHAR) INTO vMovID
               FROM Ventas v WHERE v.Mov = vMov AND v.Sucursal = vSucursal AND v.MovID IS NOT NULL FOR UPDATE;
-            UPDATE Ventas v SET v.MovID = vMovID, v.FechaEmision = NOW(),
+            UPDATE Ventas v SET v.MovID = vMovID, v.FechaEmision = CURDATE(),
                    v.Estatus = IF(vMov IN ('Pedido', 'Cotizacion', 'Servicio'), 'PENDIENTE', 'CONCLUIDO')
              WHERE v.ID = ID;
             IF vMov IN ('Nota', 'Factura', 'Factura Electronica') THEN

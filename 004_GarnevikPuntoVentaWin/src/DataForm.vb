@@ -269,8 +269,10 @@ Public Class DataForm
                             e.Cancel = True
                         Else
                             '**** Cerramos la forma ..
-                            Me.DialogResult = Windows.Forms.DialogResult.OK
+                            ' Commited comes before DialogResult on every path: under Mono, setting the
+                            ' DialogResult of a modal form runs the closing events at once.
                             Me.Commited = True
+                            Me.DialogResult = Windows.Forms.DialogResult.OK
                             Me.HasChanges = True
                         End If
                     Case Windows.Forms.DialogResult.No
@@ -327,8 +329,8 @@ Public Class DataForm
         If UpdateChanges(True) Then
 
             Cursor.Current = Cursors.Default
-            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Commited = True
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.HasChanges = True
 
             Select Case Me.mProcessResult
@@ -356,8 +358,8 @@ Public Class DataForm
 
                 Cursor.Current = Cursors.Default
                 'Update state for forms on closing event.
-                Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Commited = True
+                Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.HasChanges = True
                 Me.Close()
 
@@ -401,10 +403,10 @@ Public Class DataForm
 
     Protected Overridable Sub OnCancelCommand()
         Me.DataControl.CurrencyManager.CancelCurrentEdit()
-        DialogResult = Windows.Forms.DialogResult.Cancel
         ' PromptSaveAtCancel decides whether cancelling still asks to save. When it is true,
         ' Commited stays False, so OnClosing shows the save prompt before the form closes.
         Commited = Not My.Settings.PromptSaveAtCancel
+        DialogResult = Windows.Forms.DialogResult.Cancel
         HasChanges = False
         Close()
     End Sub
@@ -419,9 +421,9 @@ Public Class DataForm
         If Me.DeleteRow(strMessage) Then
 
             Cursor.Current = Cursors.Default
-            Me.DialogResult = Windows.Forms.DialogResult.OK
-            Me.HasChanges = True
             Me.Commited = True
+            Me.HasChanges = True
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
 
         Else

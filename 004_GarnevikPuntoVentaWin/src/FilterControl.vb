@@ -134,8 +134,9 @@ Public Class FilterControl
                         Case "Janus.Windows.CalendarCombo.CalendarCombo"
                             If Not CType(c, Janus.Windows.CalendarCombo.CalendarCombo).IsNullDate Then
                                 ' No operator is added, so the tag must carry both the column and
-                                ' the comparison.
-                                str &= IIf(str = String.Empty, " ", IIf(chkInclusiveSearch.Checked, " AND", " OR")) & " " & c.Tag & " '" & CType(c, Janus.Windows.CalendarCombo.CalendarCombo).BindableValue & "'"
+                                ' the comparison. The date is written as yyyy-MM-dd, which the
+                                ' database reads whatever the culture.
+                                str &= IIf(str = String.Empty, " ", IIf(chkInclusiveSearch.Checked, " AND", " OR")) & " " & c.Tag & " '" & Format(CType(c, Janus.Windows.CalendarCombo.CalendarCombo).BindableValue, "yyyy-MM-dd") & "'"
                                 mBaseFilter.ControlValuesCollection.Add(New ControlValues(c.Tag, CStr(CType(c, Janus.Windows.CalendarCombo.CalendarCombo).BindableValue)))
                             End If
                         Case "Janus.Windows.GridEX.EditControls.MaskedEditBox"

@@ -439,6 +439,80 @@ Partial Public NotInheritable Class VentasDataControl
     End Sub
 
     ''' <summary>
+    ''' The line menu, on the current line: delete it, its article's kardex and stock, a price from
+    ''' the price selector, or its trade-in price for an old tool handed in.
+    ''' </summary>
+    Private Sub CommandManagerVentas_CommandClick(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles CommandManagerVentas.CommandClick
+        If GridEX.GetRow() Is Nothing OrElse GridEX.GetRow().RowType <> Janus.Windows.GridEX.RowType.Record Then Exit Sub
+        Dim vdrow As DataRow = CType(GridEX.GetRow().DataRow, DataRowView).Row
+
+        Select Case e.Command.Key
+            Case cmdEliminar.Key
+                GridEX.Delete()
+
+            Case cmdKardex.Key
+                Dim frmKardex As New frmKardexArticulo
+                With frmKardex
+                    .Articulo = vdrow("Articulo")
+                    .Almacen = _Almacen
+                    .Cantidad = CInt(vdrow("Cantidad"))
+                    .ShowKardex()
+                End With
+
+            Case cmdPriceSelector.Key
+                IArticulo = ArticuloFactory.Create(My.Settings.OperationMode, _Almacen, ListaPreciosMov, _Categoria, My.Settings.Sucursal, My.Settings.WebServiceURL, numSubtotal.Value)
+                Dim frmPrecios As New frmPriceSelector
+                frmPrecios.drArticulo = IArticulo.GetRecord(vdrow("Articulo")).Tables(Articulos.TableName).Rows(0)
+                If frmPrecios.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    vdrow("Precio") = frmPrecios.Precio
+                    vdrow("PrecioNeto") = frmPrecios.Precio * (1 + SqlValidators.doZeroIfDBNull(vdrow("Impuesto")) / 100)
+                    CalculateDetailTotals(vdrow)
+                    CalculateTotals()
+                End If
+
+            Case cmdRenewOld.Key
+                IArticulo = ArticuloFactory.Create(My.Settings.OperationMode, _Almacen, ListaPreciosMov, _Categoria, My.Settings.Sucursal, My.Settings.WebServiceURL, numSubtotal.Value)
+                Dim dsTradeIn As DataSet = DirectCast(IArticulo, ITradeIn).GetTradeIn(vdrow("Articulo"), My.Settings.Sucursal)
+                ' Only an article with a trade-in price can be renewed.
+                If dsTradeIn.Tables("TradeIn").Rows.Count = 0 Then Exit Sub
+                Dim frmRenueva As New frmTradeIn
+                ControlApp.LoadCombo(frmRenueva.cmbMarcas, ControlApp.ControlApplication.Catalogos.GetCatalog(CatalogoEnum.MarcasTradeIn), "Marca", "Marca")
+                frmRenueva.DataSource = dsTradeIn
+                If frmRenueva.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    vdrow("Precio") = frmRenueva.Precio
+                    vdrow("PrecioNeto") = frmRenueva.Precio * (1 + SqlValidators.doZeroIfDBNull(vdrow("Impuesto")) / 100)
+                    vdrow("trd_Cantidad") = frmRenueva.Cantidad
+                    vdrow("trd_Marca") = frmRenueva.Marca
+                    vdrow("trd_SKU") = frmRenueva.SKU
+                    CalculateDetailTotals(vdrow)
+                    CalculateTotals()
+                End If
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The invoice being returned, picked from the customer's posted invoices; the text typed in
+    ''' txtFacturaDevolucion starts the search.
+    ''' </summary>
+    Private Sub cmdFacturaDevolucion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFacturaDevolucion.Click
+        If Not AllowEdit Then Exit Sub
+        Dim dsFacturas As DataSet = IVenta.GetDataSet("Cliente = '" & _Cliente.Replace("'", "''") & "' AND Mov IN ('Factura', 'Factura Electronica') AND Estatus = 'CONCLUIDO'")
+        If dsFacturas.Tables(Ventas.TableName).Rows.Count = 0 Then
+            ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("NonExistingInvoice"), "", ToolTipIcon.Warning)
+            Exit Sub
+        End If
+
+        Dim FrmSearch As New VentasSearchForm
+        With FrmSearch
+            .SearchMode = SearchModes.Incremental
+            .CanAddNew = False
+            If .Search(dsFacturas, Ventas.TableName, "MovID", txtFacturaDevolucion.Text.Trim) Then
+                txtFacturaDevolucion.Text = .ResultKey
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Reprices every current line for the given category. Lines with CambiaPrecio set keep their
     ''' price.
     ''' </summary>

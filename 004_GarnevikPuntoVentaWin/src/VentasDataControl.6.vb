@@ -57,6 +57,41 @@ Partial Public NotInheritable Class VentasDataControl
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An edited cell recalculates its line and the totals. A line discount needs the line-discount
+    ''' rights of an authorizing user (asked for when none is in force) on an article that permits
+    ''' discounts, up to that user's limit; otherwise it is taken off.
+    ''' </summary>
+    Private Sub GridEX_CellUpdated(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles GridEX.CellUpdated
+        Dim drDetalle As DataRow = CType(GridEX.GetRow().DataRow, DataRowView).Row
+
+        If e.Column.Key = "DescuentoLinea" AndAlso SqlValidators.doZeroIfDBNull(drDetalle("DescuentoLinea")) <> 0 Then
+            If Not blnOtorgaDescuento Then OnAuthorizeCommand()
+            If Not (blnOtorgaDescuento AndAlso SqlValidators.doFalseIfDBNull(drDetalle("PermiteDescuento")) AndAlso drDetalle("DescuentoLinea") <= dblPorcentaje) Then
+                ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequired"), "", ToolTipIcon.Warning)
+                drDetalle("DescuentoLinea") = DBNull.Value
+            End If
+        End If
+
+        CalculateDetailTotals(drDetalle)
+        CalculateTotals()
+    End Sub
+
+    Private Sub GridEX_RecordsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridEX.RecordsDeleted
+        CalculateTotals()
+    End Sub
+
+    Private Sub GridEX_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridEX.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Delete
+                ' The Delete key deletes lines only where the line menu's Eliminar is enabled.
+                e.Handled = Not cmdEliminar.IsEnabled
+            Case Keys.Enter
+                ' Back to the item box for the next code.
+                txtArticulo.Focus()
+        End Select
+    End Sub
+
     Private Sub cmdModifyCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdModifyCliente.Click
 
         If ControlApp.ControlApplication.UserLogged.CanModuleByAssembly("Garnevik.PuntoVenta.Win.ClientesFolder", ModulePermission.Modify) = True Then
@@ -213,6 +248,31 @@ Partial Public NotInheritable Class VentasDataControl
     End Sub
 
 
+    ''' <summary>
+    ''' The customer's fiscal data, as SetCustomerData put them together.
+    ''' </summary>
+    Private Sub lblClienteDetalle_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblClienteDetalle.DoubleClick
+        Dim frm As New frmDetail
+        frm.Data = _DireccionFiscal
+        frm.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The terms label puts the default terms back on an editable sale, so the sale is paid when it
+    ''' is processed.
+    ''' </summary>
+    Private Sub Label5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label5.Click
+        If Me.AllowEdit Then lblCondicion.Text = ControlApp.ControlApplication.AppResources.GetString("TermsDefault")
+    End Sub
+
+    ''' <summary>
+    ''' A new commission reprices the lines. Loading a sale binds the combo before its customer is
+    ''' read, which reprices nothing.
+    ''' </summary>
+    Private Sub cmbComision_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbComision.ValueChanged
+        If Me.AllowEdit AndAlso _Cliente <> String.Empty Then Me.CalculatePrices(_Categoria)
+    End Sub
+
     Friend Sub OnSearchCustomerCommand()
 
         Dim OK As Boolean = True
@@ -361,6 +421,14 @@ Partial Public NotInheritable Class VentasDataControl
         txtArticulo.Focus()
 
 
+    End Sub
+
+    Private Sub txtArticulo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtArticulo.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter
+                ' The typed or scanned code.
+                If txtArticulo.Text.Trim <> String.Empty Then Me.SearchArticulo(txtArticulo.Text.Trim)
+        End Select
     End Sub
 
     Friend Sub OnAuthorizeCommand()

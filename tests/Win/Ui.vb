@@ -80,10 +80,30 @@ Namespace Win
             WaitFor(Function() view.cmdLogin.Enabled)
         End Sub
 
-        ''' <summary>A click on a command of the main form's ribbon or application menu.</summary>
-        Sub Click(main As frmMain, command As String)
-            Dim cmd As Object = Member(main, command)
-            cmd.GetType().GetMethod("PerformClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cmd, {Member(main, "ribbon1")})
+        ''' <summary>A click on a command of the ribbon or application menu of the main form or of a view.</summary>
+        Sub Click(owner As Control, command As String)
+            Dim cmd As Object = Member(owner, command)
+            cmd.GetType().GetMethod("PerformClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cmd, {Member(owner, "ribbon1")})
+        End Sub
+
+        ''' <summary>A click on a command of a form's or a control's command manager, as its command bar gives it.</summary>
+        Sub Command(owner As Control, manager As String, key As String)
+            Dim m As Object = Member(owner, manager)
+            Dim cmd As Object = CType(m.Commands, IEnumerable).Cast(Of Object)().First(Function(c) c.Key = key)
+            m.GetType().GetMethod("OnCommandClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {cmd})
+        End Sub
+
+        ''' <summary>A click on the item of a control's context menu that stands for the command key.</summary>
+        Sub MenuClick(control As Control, key As String)
+            control.ContextMenuStrip.Show(control, Drawing.Point.Empty)
+            Dim item As ToolStripItem = control.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Tag IsNot Nothing AndAlso CObj(i.Tag).Key = key)
+            item.PerformClick()
+            control.ContextMenuStrip.Close()
+        End Sub
+
+        ''' <summary>A key pressed in a control, as its KeyDown handlers see it.</summary>
+        Sub Press(control As Control, key As Keys)
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(key)})
         End Sub
 
         Private Function Member(o As Object, name As String) As Object
@@ -105,6 +125,18 @@ Namespace Win
                                            Failure = ex
                                            dialog.Close()
                                        End Try
+                                   End Sub
+            timer.Start()
+        End Sub
+
+        ''' <summary>Answers the next message box with its button of that text.</summary>
+        Sub Reply(button As String)
+            Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                       If box Is Nothing Then Return
+                                       timer.Dispose()
+                                       box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
                                    End Sub
             timer.Start()
         End Sub

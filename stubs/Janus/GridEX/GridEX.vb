@@ -21,7 +21,7 @@ Namespace Janus.Windows.GridEX
         Private ReadOnly mUnbound As New Dictionary(Of Object, Dictionary(Of String, Object))
         Private ReadOnly mPainted As New Dictionary(Of Integer, GridEXRow)
         Private mTotalRow As GridEXRow
-        Private mInit, mQuiet, mLoading, mPainting, mUpdated As Boolean
+        Private mInit, mQuiet, mLoading, mPainting, mUpdated, mRaising As Boolean
         Private mLastRow As Integer = -1
         Private mAllowEdit, mAllowAddNew, mAllowDelete, mColumnHeaders, mRowHeaders, mTotalRowOn As InheritableBoolean
         Private mTotalRowPosition As TotalRowPosition
@@ -729,9 +729,15 @@ Namespace Janus.Windows.GridEX
 
         Private Sub View_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             Dim column As GridEXColumn = ColumnAt(e.ColumnIndex)
-            If mQuiet OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
+            If mQuiet OrElse mRaising OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
             mUpdated = True
-            RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
+            ' A handler that commits the grid again (UpdateData) raises no second CellUpdated.
+            mRaising = True
+            Try
+                RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
+            Finally
+                mRaising = False
+            End Try
         End Sub
 
         Private Sub View_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)

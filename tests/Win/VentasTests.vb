@@ -1,0 +1,93 @@
+Imports System.Windows.Forms
+Imports Garnevik.PuntoVenta.Library.Common.Utilities
+Imports Garnevik.PuntoVenta.Win
+Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
+
+Namespace Win
+    ''' <summary>The sale screen (VentasDataForm, VentasDataControl) as the sales list opens it after logging in.</summary>
+    Public Class VentasDataFormTests
+
+        ''' <summary>Logged in as admin in the mode given, on the sales list; the station's warehouse set.</summary>
+        Private Shared Function OpenSales(mode As OperationMode) As VentasGridEXView
+            Settings.Default.OperationMode = mode
+            Settings.Default.AlmacenPrimario = "ALM01"
+            Dim main As frmMain = Ui.Start()
+            Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+            main.CurrentFolder = ControlApp.RootFolder.LogisticsFolder.Folders(GetType(PuntoVentaFolder))
+            Return DirectCast(main.CurrentContentView, VentasGridEXView)
+        End Function
+
+        Private Shared Sub CloseSales()
+            ControlApp.MainForm.Close()
+            Settings.Default.OperationMode = OperationMode.Remoto
+            Settings.Default.AlmacenPrimario = ""
+        End Sub
+
+        Private Shared Sub Add(c As VentasDataControl, code As String)
+            c.txtArticulo.Text = code
+            Ui.Press(c.txtArticulo, Keys.Enter)
+        End Sub
+
+        Private Shared Function Lines(c As VentasDataControl) As String()
+            Return c.DataSet.Tables("DetalleVenta").Select().Select(Function(r) CStr(r("Articulo") & " " & r("Cantidad") & " " & r("Importe"))).ToArray()
+        End Function
+
+        ' A ticket: codes typed in txtArticulo (an unknown one adds nothing and says so), a quantity changed in the grid,
+        ' a line deleted from its menu, the totals after each; processed with a cash payment, the list shows it CONCLUIDO.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub TicketByCodePaidInCash(mode As OperationMode)
+            Ui.Run(Sub()
+                       Dim view As VentasGridEXView = OpenSales(mode)
+                       Try
+                           Dim id As String = Nothing
+                           Ui.Answer(Of VentasDataForm)(
+                               Sub(f)
+                                   Dim c As VentasDataControl = f.VentasDataControl1
+                                   Add(c, "NO-EXISTE")
+                                   Assert.Equal(Ui.Message("NoItemsWithCriteria") & " NO-EXISTE", Ui.Balloon())
+                                   Add(c, "DP-14")
+                                   Add(c, "7500000000042")
+                                   Assert.Equal({"DES-001 1 50", "LIJ-001 1 800"}, Lines(c))
+                                   Assert.Equal(850D, c.numImporte.Value)
+
+                                   Dim grid As DataGridView = c.GridEX.Controls.OfType(Of DataGridView)().First()
+                                   c.GridEX.Row = 0
+                                   grid.CurrentCell = grid.Rows(0).Cells("Cantidad")
+                                   grid.BeginEdit(True)
+                                   grid.EditingControl.Text = "3"
+                                   grid.EndEdit()
+                                   Assert.Equal({"DES-001 3 150", "LIJ-001 1 800"}, Lines(c))
+                                   Assert.Equal({950D, 152D, 1102D}, {c.numImporte.Value, c.numImpuestos.Value, c.numTotal.Value})
+
+                                   c.GridEX.Row = 1
+                                   Ui.MenuClick(c.GridEX, "cmdEliminar")
+                                   Assert.Equal({"DES-001 3 150"}, Lines(c))
+                                   Assert.Equal(174D, c.numTotal.Value)
+
+                                   c.cmbAgente.Value = "A001"
+                                   Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                                   cobro.CobroDataControl1.numImporte.Value = 200
+                                                                   cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   Ui.Command(cobro, "commandManager", "cmdSave")
+                                                               End Sub)
+                                   Ui.Reply("No")
+                                   Ui.Command(f, "commandManager", "cmdProcess")
+                                   id = c.PrimaryKey
+                               End Sub)
+                           Ui.Click(view, "cmdNota")
+                           With view.VentasFilterControl1
+                               .dteFecha.BindableValue = Date.Today
+                               .cmbTipoMovimiento.Value = "Nota"
+                               .cmdSearch.PerformClick()
+                           End With
+                           Assert.Equal("CONCLUIDO", view.DataSource.Tables("Ventas").Select("ID = " & id).Single()("Estatus"))
+                       Finally
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
+
+    End Class
+End Namespace
