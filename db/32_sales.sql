@@ -73,17 +73,18 @@ CREATE TABLE Embarques (
 DELIMITER //
 
 -- The header as the program reads it; WhereCondition is the filter the grids build (raw SQL on these columns).
+-- PinPad is worked out over the filtered rows, where it stays a Boolean column (the list compares it as "False").
 CREATE PROCEDURE POSSPVentasSelectDynamic(IN Sucursal INT, IN WhereCondition TEXT)
 BEGIN
-    SET @sql = CONCAT('SELECT * FROM (SELECT v.ID, v.Mov, v.MovID, ',
+    SET @sql = CONCAT('SELECT Ventas.*, fnBool(EXISTS (SELECT 1 FROM VentaCobro vc JOIN FormasPago f ON f.FormaPago IN (vc.FormaCobro1, ',
+        'vc.FormaCobro2, vc.FormaCobro3, vc.FormaCobro4, vc.FormaCobro5) WHERE vc.ID = Ventas.ID AND f.Tipo = 4)) AS PinPad ',
+        'FROM (SELECT v.ID, v.Mov, v.MovID, ',
         '(SELECT t.descripcion FROM TiposMovimiento t WHERE t.tipo_movimiento = v.Mov AND t.modulo = ''VTAS'' LIMIT 1) AS MovDesc, ',
         'v.Estatus, (SELECT e.Descripcion FROM Estatus e WHERE e.Estatus = v.Estatus) AS EstatusDesc, v.FechaEmision, v.FechaRegistro, ',
         'v.FechaRequerida, v.Cliente, c.Nombre, v.Almacen, (SELECT a.Nombre FROM Almacenes a WHERE a.Almacen = v.Almacen) AS NombreAlmacen, ',
         'v.EnviarA, v.Agente, v.Observaciones, v.Concepto, v.Sobreprecio, v.FacturaDevolucion, v.UsoCFDI, v.ListaPrecios, v.Sucursal, ',
         'v.Condicion, v.Descuento, v.DescuentoGlobal, v.Importe, v.Impuestos, v.Importe * (1 - v.DescuentoGlobal / 100) AS Subtotal, ',
         'v.Impuestos AS TotalImpuestos, v.Importe * (1 - v.DescuentoGlobal / 100) + v.Impuestos AS Total, v.Autorizado, v.Origen, ',
-        'fnBool(EXISTS (SELECT 1 FROM VentaCobro vc JOIN FormasPago f ON f.FormaPago IN (vc.FormaCobro1, vc.FormaCobro2, vc.FormaCobro3, ',
-        'vc.FormaCobro4, vc.FormaCobro5) WHERE vc.ID = v.ID AND f.Tipo = 4)) AS PinPad, ',
         'cu.clv_cupon AS CuponAplicado, cu.GUID AS CuponNo, p.descripcion AS Promocion, v.PuntosOtorgados, v.PuntosRedimidos, ',
         'v.ServicioArticulo FROM Ventas v LEFT JOIN Clientes c ON c.Cliente = v.Cliente ',
         'LEFT JOIN Cupones cu ON cu.ID = v.ID AND cu.aplicado = 1 LEFT JOIN Promociones p ON p.clv_promocion = cu.clv_promocion) Ventas ',

@@ -276,7 +276,10 @@ Namespace Utilities
         Failed = Incorrecto
         Cancelado = 3
         CANCELED = Cancelado
-        ErrorDeOrigenDeDatos = 4
+        ''' <summary>
+        ''' The post generated another movement, which DataForm opens (GetFromOrigen).
+        ''' </summary>
+        ErrorDeOrigenDeDatos = GeneroMovimiento
         Information = 5
     End Enum
 

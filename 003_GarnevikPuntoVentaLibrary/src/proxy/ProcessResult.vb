@@ -18,7 +18,7 @@ Namespace proxy
     Failed = 1
     Cancelado = 3
     CANCELED = 3
-    ErrorDeOrigenDeDatos = 4
+    ErrorDeOrigenDeDatos = 2
     Information = 5
   End Enum
 

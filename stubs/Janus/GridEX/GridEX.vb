@@ -274,7 +274,7 @@ Namespace Janus.Windows.GridEX
                 Dim p As PropertyDescriptor = FindProperty(c)
                 Dim dc As DataGridViewColumn
                 If c.ColumnType = ColumnType.Link Then
-                    dc = New DataGridViewLinkColumn() With {.TrackVisitedState = False}
+                    dc = New DataGridViewLinkColumn()
                 ElseIf p IsNot Nothing AndAlso (p.PropertyType Is GetType(Boolean) OrElse p.PropertyType Is GetType(Boolean?)) Then
                     dc = New DataGridViewCheckBoxColumn()
                 Else
@@ -288,6 +288,8 @@ Namespace Janus.Windows.GridEX
                 If mColumnAutoResize Then dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 c.View = dc
                 mView.Columns.Add(dc)
+                ' Mono's link column takes this only once it belongs to a grid.
+                If TypeOf dc Is DataGridViewLinkColumn Then CType(dc, DataGridViewLinkColumn).TrackVisitedState = False
             Next
             UpdateReadOnly()
             SyncFooterColumns()
@@ -506,10 +508,11 @@ Namespace Janus.Windows.GridEX
             End Get
         End Property
 
-        ''' <summary>Commits the cell being edited and the current row to the bound list.</summary>
+        ''' <summary>Commits the cell being edited (unless a CellUpdated handler asks while it is being committed) and the
+        ''' current row to the bound list.</summary>
         Public Sub UpdateData()
             If mManager Is Nothing Then Return
-            mView.EndEdit()
+            If Not mRaising Then mView.EndEdit()
             If mManager.Count > 0 AndAlso IsNewItem(mManager.Current) Then
                 Dim e As New CancelEventArgs()
                 RaiseEvent AddingRecord(Me, e)
@@ -731,7 +734,7 @@ Namespace Janus.Windows.GridEX
             Dim column As GridEXColumn = ColumnAt(e.ColumnIndex)
             If mQuiet OrElse mRaising OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
             mUpdated = True
-            ' A handler that commits the grid again (UpdateData) raises no second CellUpdated.
+            ' A handler that commits the grid again (UpdateData) commits no cell a second time.
             mRaising = True
             Try
                 RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
