@@ -21,7 +21,7 @@ Namespace Janus.Windows.GridEX
         Private ReadOnly mUnbound As New Dictionary(Of Object, Dictionary(Of String, Object))
         Private ReadOnly mPainted As New Dictionary(Of Integer, GridEXRow)
         Private mTotalRow As GridEXRow
-        Private mInit, mQuiet, mLoading, mPainting, mUpdated As Boolean
+        Private mInit, mQuiet, mLoading, mPainting, mUpdated, mRaising As Boolean
         Private mLastRow As Integer = -1
         Private mAllowEdit, mAllowAddNew, mAllowDelete, mColumnHeaders, mRowHeaders, mTotalRowOn As InheritableBoolean
         Private mTotalRowPosition As TotalRowPosition
@@ -508,10 +508,11 @@ Namespace Janus.Windows.GridEX
             End Get
         End Property
 
-        ''' <summary>Commits the cell being edited and the current row to the bound list.</summary>
+        ''' <summary>Commits the cell being edited (unless a CellUpdated handler asks while it is being committed) and the
+        ''' current row to the bound list.</summary>
         Public Sub UpdateData()
             If mManager Is Nothing Then Return
-            mView.EndEdit()
+            If Not mRaising Then mView.EndEdit()
             If mManager.Count > 0 AndAlso IsNewItem(mManager.Current) Then
                 Dim e As New CancelEventArgs()
                 RaiseEvent AddingRecord(Me, e)
@@ -731,9 +732,15 @@ Namespace Janus.Windows.GridEX
 
         Private Sub View_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
             Dim column As GridEXColumn = ColumnAt(e.ColumnIndex)
-            If mQuiet OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
+            If mQuiet OrElse mRaising OrElse e.RowIndex < 0 OrElse column Is Nothing Then Return
             mUpdated = True
-            RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
+            ' A handler that commits the grid again (UpdateData) commits no cell a second time.
+            mRaising = True
+            Try
+                RaiseEvent CellUpdated(Me, New ColumnActionEventArgs(column))
+            Finally
+                mRaising = False
+            End Try
         End Sub
 
         Private Sub View_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
