@@ -30,7 +30,7 @@ Partial Public NotInheritable Class VentasDataControl
                     ' In this single-line If, everything after Else (balloon, flag, Return) runs
                     ' only when SendRequest fails. On success the code falls through to the
                     ' receipt check.
-                    If bncm.SendRequest() Then bncm.SaveRequest() Else : ControlApplication.BallonMsg(bncm.Message, "Bancomer Applinet", ToolTipIcon.Warning) : blnCancel = True : Return
+                    If bncm.SendRequest() Then bncm.SaveRequest() Else ControlApplication.BallonMsg(bncm.Message, "Bancomer Applinet", ToolTipIcon.Warning) : blnCancel = True : Return
 
                     ' A receipt is printed only for response codes 00 and 05. With any other code
                     ' the request stays saved but nothing is printed.
