@@ -224,9 +224,11 @@ END //
 
 DELIMITER ;
 
+-- A sale from warehouse '01' may go to a delivery address of the customer (VentasDataControl.SetWarehouseData).
 INSERT INTO Almacenes (Almacen, Nombre, Sucursal) VALUES
     ('ALM01', 'Almacen General', 1),
-    ('ALM02', 'Almacen Exhibicion', 1);
+    ('ALM02', 'Almacen Exhibicion', 1),
+    ('01', 'Almacen de envios', 1);
 INSERT INTO Categorias (Categoria) VALUES ('Herramienta'), ('Maquinaria'), ('Refacciones');
 INSERT INTO CategoriasCliente (Categoria) VALUES ('Usuario'), ('Asociado'), ('VIP');
 INSERT INTO Comisiones (Comision, Porcentaje) VALUES ('Sin comision', 0), ('Comision 5%', 5), ('Comision 10%', 10);

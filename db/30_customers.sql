@@ -92,6 +92,8 @@ INSERT INTO Clientes (Cliente, Nombre, Estatus, RFC, Condicion, Categoria, Tarje
         Email, EmailStatus, Direccion, CodigoPostal, Colonia, Poblacion, Estado, Pais, Telefonos, UsoCFDI, Agente, SaldoPuntos, SucursalAfiliacion) VALUES
     ('1001', 'Cliente VIP de prueba', 'ALTA', 'VIPX800101AB1', 'Contado', 'VIP', '5000000000000001', 1, '2024-01-15', 2,
         'vip@example.com', 'CONFIRMADO', 'Av. Reforma 100', '06600', 'Juarez', 'Ciudad de Mexico', 'Ciudad de Mexico', 'Mexico', '5555555555', 'G03', 'A001', 500, 'Matriz');
+INSERT INTO DireccionesEntrega (Cliente, ID, Nombre, Direccion, Colonia, Poblacion, Estado, CodigoPostal, Pais) VALUES
+    ('1001', 1, 'Taller', 'Calle 5 de Mayo 20', 'Centro', 'Ciudad de Mexico', 'Ciudad de Mexico', '06600', 'Mexico');
 
 DELIMITER //
 
