@@ -89,5 +89,54 @@ Namespace Win
                    End Sub)
         End Sub
 
+        ' A ticket paid by card on the Bancomer pin pad, then cancelled with a supervisor's authorization: the pin pad
+        ' reverses the payment and the list shows the ticket CANCELADO.
+        <Fact>
+        Public Sub CardTicketCancelled()
+            Ui.Run(Sub()
+                       Dim view As VentasGridEXView = OpenSales(OperationMode.Local)
+                       Settings.Default.Integracion = TipoIntegracion.Bancomer
+                       Try
+                           Dim id As String = Nothing
+                           Ui.Answer(Of VentasDataForm)(
+                               Sub(f)
+                                   Add(f.VentasDataControl1, "DP-14")
+                                   f.VentasDataControl1.cmbAgente.Value = "A001"
+                                   Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                                   cobro.CobroDataControl1.cmbFormaPago.Value = "Tarjeta de Credito"
+                                                                   cobro.CobroDataControl1.numImporte.Value = 58
+                                                                   cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   Ui.Command(cobro, "commandManager", "cmdSave")
+                                                               End Sub)
+                                   Ui.Reply("No")
+                                   Ui.Command(f, "commandManager", "cmdProcess")
+                                   id = f.VentasDataControl1.PrimaryKey
+                               End Sub)
+                           Ui.Click(view, "cmdNota")
+                           view.VentasFilterControl1.chkShowAll.Checked = True
+                           view.VentasFilterControl1.cmdSearch.PerformClick()
+                           view.GridSelectedItem = id
+                           Ui.Answer(Of VentasDataForm)(
+                               Sub(f)
+                                   Ui.Answer(Of frmAuthorize)(Sub(a)
+                                                                  a.txtLogin.Text = "admin"
+                                                                  a.txtPassword.Text = "admin"
+                                                                  a.txtMotivo.Text = "prueba"
+                                                                  a.cmdOK.PerformClick()
+                                                              End Sub)
+                                   Ui.Reply("Yes")
+                                   Ui.Command(f, "commandManager", "cmdDelete")
+                                   If f.Visible Then Ui.Reply("No") : Ui.Command(f, "commandManager", "cmdCancel")
+                               End Sub)
+                           view.Edit()
+                           view.VentasFilterControl1.cmdSearch.PerformClick()
+                           Assert.Equal("CANCELADO", view.DataSource.Tables("Ventas").Select("ID = " & id).Single()("Estatus"))
+                       Finally
+                           Settings.Default.Integracion = TipoIntegracion.NoIntegrado
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
+
     End Class
 End Namespace
