@@ -115,7 +115,8 @@ Namespace Janus.Windows.GridEX.EditControls
         ''' <summary>A grid over the combo's rows; its current row is the selected item.</summary>
         Public ReadOnly Property DropDownList As Global.Janus.Windows.GridEX.GridEX
             Get
-                If mDrop Is Nothing Then mDrop = New Global.Janus.Windows.GridEX.GridEX()
+                ' Sized as a drop-down: a grid of no size fails under Mono when the selection moves to a middle row.
+                If mDrop Is Nothing Then mDrop = New Global.Janus.Windows.GridEX.GridEX() With {.Size = New Size(300, 200)}
                 If BindingContext IsNot Nothing AndAlso mDrop.BindingContext IsNot BindingContext Then
                     mDrop.BindingContext = BindingContext
                     mDrop.DataSource = Nothing
