@@ -6,11 +6,13 @@
 -- Tables
 -- ---------------------------------------------------------------------------------------------------
 
--- Tipo is the StoreType of the branch (0 Tienda, 1 Mayoreo, 3 CentroComercial, 4 CentroServicio).
+-- Tipo is the StoreType of the branch (0 Tienda, 1 Mayoreo, 3 CentroComercial, 4 CentroServicio);
+-- MinimoInventarios the cyclic counts it must make in a month.
 CREATE TABLE Sucursales (
     Sucursal INT NOT NULL PRIMARY KEY,
     Nombre VARCHAR(100) NOT NULL,
-    Tipo INT NOT NULL DEFAULT 0
+    Tipo INT NOT NULL DEFAULT 0,
+    MinimoInventarios INT NOT NULL DEFAULT 0
 );
 
 CREATE TABLE GruposUsuario (
@@ -561,7 +563,7 @@ DELIMITER ;
 -- the folder tree, and one report with one parameter.
 -- ---------------------------------------------------------------------------------------------------
 
-INSERT INTO Sucursales (Sucursal, Nombre, Tipo) VALUES (1, 'Matriz', 0);
+INSERT INTO Sucursales (Sucursal, Nombre, Tipo, MinimoInventarios) VALUES (1, 'Matriz', 0, 2);
 
 INSERT INTO GruposUsuario (clv_grupousuario, grupousuario, modifica_descuentolinea, monto_descuentolinea,
     imprime_facturas, genera_pedidos, aplica_devoluciones, aplica_notas, aplica_facturas, aplica_pedidos,

@@ -457,14 +457,22 @@ BEGIN
 END //
 
 -- The branch's month: its goal is the same month of the year before (Base); the bonus is the growth over it,
--- shared among the branch's active agents. The cyclic-count figures are not kept by the sales tables.
+-- shared among the branch's active agents. The cyclic counts processed in the month: their number against the
+-- branch's minimum, the value of the pieces short and of all differences, at the prices of the count's report.
 CREATE PROCEDURE POSSPVentasDashboardBonos(IN Sucursal INT, IN Fecha DATETIME)
 BEGIN
     DECLARE desde DATE DEFAULT DATE(Fecha) - INTERVAL DAYOFMONTH(Fecha) - 1 DAY;
     DECLARE hoy DATE DEFAULT DATE(Fecha);
     DECLARE dias INT DEFAULT DAY(LAST_DAY(Fecha));
-    DECLARE importe, importeHoy, piezas, piezasHoy, base, basePiezas, meta, metaPiezas DOUBLE;
-    DECLARE agentes, ranking INT;
+    DECLARE importe, importeHoy, piezas, piezasHoy, base, basePiezas, meta, metaPiezas, faltantes, diferencias DOUBLE;
+    DECLARE agentes, ranking, ciclicos INT;
+    SELECT COUNT(DISTINCT c.ID), IFNULL(SUM(GREATEST(d.Existencia - IFNULL(d.Conteo, d.Existencia), 0) * IFNULL(p.Precio, 0)), 0),
+           IFNULL(SUM(ABS(IFNULL(d.Conteo, d.Existencia) - d.Existencia) * IFNULL(p.Precio, 0)), 0)
+      INTO ciclicos, faltantes, diferencias
+      FROM InventariosCiclicos c
+      LEFT JOIN DetalleInventarioCiclico d ON d.ID = c.ID
+      LEFT JOIN Precios p ON p.Articulo = d.Articulo AND p.ListaPrecios = 0
+     WHERE c.Sucursal = Sucursal AND c.Estatus = 'CONCLUIDO' AND c.FechaEmision >= desde AND c.FechaEmision < hoy + INTERVAL 1 DAY;
     SET importe = fnVentasImporte(Sucursal, desde, hoy + INTERVAL 1 DAY), importeHoy = fnVentasImporte(Sucursal, hoy, hoy + INTERVAL 1 DAY),
         piezas = fnVentasPiezas(Sucursal, desde, hoy + INTERVAL 1 DAY), piezasHoy = fnVentasPiezas(Sucursal, hoy, hoy + INTERVAL 1 DAY),
         base = fnVentasImporte(Sucursal, desde - INTERVAL 1 YEAR, LAST_DAY(Fecha) + INTERVAL 1 DAY - INTERVAL 1 YEAR),
@@ -475,7 +483,8 @@ BEGIN
         ranking = 1 + (SELECT COUNT(*) FROM Sucursales s WHERE fnVentasCrecimiento(s.Sucursal, hoy) > fnVentasCrecimiento(Sucursal, hoy));
     SELECT Fecha AS Fecha, (SELECT s.Nombre FROM Sucursales s WHERE s.Sucursal = Sucursal) AS Nombre, dias - DAY(Fecha) AS DiasRestantes,
            agentes AS Agentes, importe AS ImporteTotal, base AS Base, base AS Historico, fnBool(importe >= base) AS BonosActivos,
-           GREATEST(base - importe, 0) AS Activar, 0 AS InventariosCiclicos, 0 AS MinimoInventarios,
+           GREATEST(base - importe, 0) AS Activar, ciclicos AS InventariosCiclicos,
+           (SELECT s.MinimoInventarios FROM Sucursales s WHERE s.Sucursal = Sucursal) AS MinimoInventarios,
            meta AS MetaDiariaImporte, importeHoy AS ImporteHoy, importeHoy - meta AS DiferenciaImporteHoy,
            importe AS Importe, base AS MetaMensualImporte, importe - base AS DiferenciaImporte,
            metaPiezas AS MetaDiariaPiezas, piezasHoy AS PiezasHoy, piezasHoy - metaPiezas AS DiferenciaPiezasHoy,
@@ -483,7 +492,8 @@ BEGIN
            ranking AS Ranking, fnVentasCrecimiento(Sucursal, hoy) AS Crecimiento,
            GREATEST(importe - base, 0) AS BonoXCrecimiento, GREATEST(importe - base, 0) / GREATEST(agentes, 1) AS BonoXCrecimientoXAgente,
            importe - base AS BonoXImporte, piezas - basePiezas AS BonoXPiezas,
-           0 AS Faltantes, 0 AS Diferencias, 0 AS FaltantesXAgente, 0 AS DiferenciasXAgente;
+           faltantes AS Faltantes, diferencias AS Diferencias, faltantes / GREATEST(agentes, 1) AS FaltantesXAgente,
+           diferencias / GREATEST(agentes, 1) AS DiferenciasXAgente;
 END //
 
 DELIMITER ;

@@ -464,7 +464,8 @@ BEGIN
 END //
 
 -- One row per line with its differences valued at the list price before tax; power tools (family
--- 'Herramienta electrica') are the machine tools the summary keeps apart. Lines not counted show no difference.
+-- 'Herramienta electrica') are the machine tools the summary keeps apart. Lines not counted show no difference;
+-- a count with no remark gives it as empty text.
 CREATE PROCEDURE POSSPInventariosCiclicosReporte(IN ID INT)
 SELECT r.SucursalNombre, r.ID, r.FechaEmision, r.Estatus, r.Almacen, r.AlmacenNombre, r.Observaciones, r.NumeroSemana, r.ClaveDetalle,
        r.Articulo, r.Descripcion, r.Familia, r.Existencia, r.Conteo, r.PartidaError, r.Faltantes, r.Faltantes * r.Precio AS valorFaltante,
@@ -472,7 +473,8 @@ SELECT r.SucursalNombre, r.ID, r.FechaEmision, r.Estatus, r.Almacen, r.AlmacenNo
        IF(r.MaquinaHerramienta, r.Faltantes, 0) AS FaltanteMaquinaHerramienta,
        IF(r.MaquinaHerramienta, r.Faltantes * r.Precio, 0) AS ValorFaltanteMaquinaHerramienta,
        IF(r.MaquinaHerramienta, r.Existencia * r.Precio, 0) AS valorMaquinaHerramienta
-  FROM (SELECT s.Nombre AS SucursalNombre, c.ID, c.FechaEmision, c.Estatus, c.Almacen, al.Nombre AS AlmacenNombre, c.Observaciones,
+  FROM (SELECT s.Nombre AS SucursalNombre, c.ID, c.FechaEmision, c.Estatus, c.Almacen, al.Nombre AS AlmacenNombre,
+               IFNULL(c.Observaciones, '') AS Observaciones,
                WEEK(c.FechaEmision, 3) AS NumeroSemana, d.ClaveDetalle, d.Articulo, a.Descripcion, a.Familia, d.Existencia, d.Conteo,
                IF(d.Conteo <> d.Existencia, 1, NULL) AS PartidaError,
                GREATEST(d.Existencia - IFNULL(d.Conteo, d.Existencia), 0) AS Faltantes,

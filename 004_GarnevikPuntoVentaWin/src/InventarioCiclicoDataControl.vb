@@ -275,8 +275,9 @@ Public NotInheritable Class InventarioCiclicoDataControl
             ICiclico = Inventory.InventariosCiclicosFactory.Create(My.Settings.OperationMode, My.Settings.WebServiceURL, My.Settings.Sucursal, CStr(cmbAlmacen.Value))
             Me.SetDataSource(Me.PrimaryKey)
             ' The reload replaces the data set, so a fresh header row is added for binding and
-            ' validation to work on.
+            ' validation to work on, and the remark is bound to it.
             Me.CurrencyManager.AddNew()
+            Me.AddBinding(txtObservaciones, "Text", "Observaciones", "")
             With grdArticulos
                 .DataSource = Me.DataSet()
                 .DataMember = DetalleInventarioCiclico.TableName

@@ -1,5 +1,11 @@
+Imports System.Reflection
+Imports Garnevik.PuntoVenta.Library
 Imports Garnevik.PuntoVenta.Library.Common.Inventory
+Imports Garnevik.PuntoVenta.Library.Common.Logistics
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
+Imports Garnevik.PuntoVenta.Library.Inventory
+Imports Garnevik.PuntoVenta.Win
+Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
 
 Namespace Inventory
     ''' <summary>Cyclic counts of ALM02 as InventarioCiclicoDataControl makes them: the record -1 with the lines the
@@ -62,6 +68,58 @@ Namespace Inventory
             Assert.Equal("El inventario esta CANCELADO", mensaje)
             Assert.False(InventariosCiclicos.Cancelar(CInt(id), mensaje))
             Assert.Equal("No se cancela un inventario CANCELADO", mensaje)
+        End Sub
+
+        ' A new count from the folder's New (InventariosFolder.AddNew): the remark typed is saved with it.
+        <Fact>
+        Public Sub RemarkOfANewCountIsSaved()
+            Win.Ui.Run(Sub()
+                           Settings.Default.OperationMode = OperationMode.Local
+                           Settings.Default.AlmacenPrimario = "ALM01"
+                           Dim main As frmMain = Win.Ui.Start()
+                           Try
+                               Win.Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                               Dim id As String = Nothing
+                               Win.Ui.Answer(Of InventarioCiclicoDataForm)(Sub(f)
+                                                                               f.InventarioCiclicoDataControl1.txtObservaciones.Text = "Pasillo 3"
+                                                                               Win.Ui.Command(f, "commandManager", "cmdSave")
+                                                                               id = f.InventarioCiclicoDataControl1.PrimaryKey
+                                                                           End Sub)
+                               Call New InventarioCiclicoDataForm().Edit(String.Empty, True, True, True, True)
+                               Assert.Equal("Pasillo 3", InventariosCiclicos.GetRecord(CInt(id)).Tables(0).Rows(0)("Observaciones"))
+                           Finally
+                               main.Close()
+                               Settings.Default.OperationMode = OperationMode.Remoto
+                               Settings.Default.AlmacenPrimario = ""
+                           End Try
+                       End Sub)
+        End Sub
+
+        ' Processed with a piece short: the month's bonus row counts it and values it (SIE-001 at 2400) against the
+        ' branch's minimum; the mail's body (remote mode) holds its figures and its empty remark.
+        <Fact>
+        Public Sub ProcessedCountIsInTheDashboardAndItsMail()
+            Dim antes As DataRow = Ventas.GetDefaultChartDataSource(Date.Today, 1).Tables(Ventas.DashboardTable).Rows(0)
+            Dim ds As DataSet = Nuevo(), id As String = "-1", mensaje As String = ""
+            ds.Tables(InventariosCiclicos.TableName).Rows(0)("Observaciones") = DBNull.Value
+            ds.Tables("DetalleInventarioCiclico").Rows(0)("Conteo") = Existencia() - 1
+            Assert.True(InventariosCiclicos.SaveRecord(id, ds))
+            Assert.Equal(ProcessResult.Correcto, InventariosCiclicos.IncidenciaProcesar(CInt(id), mensaje))
+
+            Dim bonos As DataRow = Ventas.GetDefaultChartDataSource(Date.Today, 1).Tables(Ventas.DashboardTable).Rows(0)
+            Dim cifras As Double() = {bonos("InventariosCiclicos") - antes("InventariosCiclicos"), bonos("Faltantes") - antes("Faltantes"),
+                                      bonos("Diferencias") - antes("Diferencias"), bonos("MinimoInventarios")}
+            Assert.Equal({1.0, 2400.0, 2400.0, 2.0}, cifras)
+            Assert.Equal({bonos("Faltantes") / bonos("Agentes"), bonos("Diferencias") / bonos("Agentes")}, {bonos("FaltantesXAgente"), bonos("DiferenciasXAgente")})
+
+            Win.Ui.Run(Sub()
+                           Dim reporte As DataSet = CType(InventariosCiclicosFactory.Create(OperationMode.Remoto, Win.Ui.ServerUrl(), 1, "ALM02"), IMovimiento).GetReporte(CInt(id))
+                           Dim body As String = GetType(InventarioCiclicoDataControl).GetMethod("GetBody", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(New InventarioCiclicoDataControl(), {reporte})
+                           Assert.Contains("Folio: " & id & "<", body)
+                           Assert.Contains("Piezas faltantes: 1<", body)
+                           Assert.Contains("Valor faltante: $ 2,400.00<", body)
+                           Assert.Contains("Observaciones: <", body)
+                       End Sub)
         End Sub
     End Class
 End Namespace
