@@ -130,9 +130,6 @@ Public NotInheritable Class BonosDataControl
     End Sub
 
     Private Sub lnkPoliticas_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkPoliticas.LinkClicked
-        ' On .NET Framework, Process.Start uses the shell by default, so the URL opens in the
-        ' default browser.
-        Dim info As ProcessStartInfo = New ProcessStartInfo("https://sites.example/pos/manual-de-operacion/bonos")
-        Process.Start(info)
+        OpenURL("https://sites.example/pos/manual-de-operacion/bonos")
     End Sub
 End Class

@@ -52,8 +52,7 @@ Public NotInheritable Class CatalogsDashboardView
                 If IO.File.Exists(appPath) Then
                     Shell(appPath, AppWinStyle.MinimizedFocus)
                 Else
-                    Dim ps As New ProcessStartInfo(My.Settings.HelpDeskURL)
-                    Process.Start(ps)
+                    OpenURL(My.Settings.HelpDeskURL)
                 End If
         End Select
     End Sub

@@ -99,6 +99,22 @@ Public Module ControlApp
         ControlApplication.BallonMsg(text, title, icon)
     End Sub
 
+    ''' <summary>
+    ''' Opens a web address in the browser through the shell or, where the shell refuses it (Mono's),
+    ''' through the system's URL opener, xdg-open. Where neither can start, the help message says so.
+    ''' </summary>
+    Public Sub OpenURL(ByVal url As String)
+        Try
+            Try
+                Process.Start(New ProcessStartInfo(url))
+            Catch ex As ComponentModel.Win32Exception
+                Process.Start(New ProcessStartInfo("xdg-open", ControlChars.Quote & url & ControlChars.Quote) With {.UseShellExecute = False})
+            End Try
+        Catch ex As Exception
+            BallonMsg(AppResources.GetString("ErrorHelp") & " - " & ex.Message, "", ToolTipIcon.Error)
+        End Try
+    End Sub
+
 #Region " Start "
 
     ''' <summary>

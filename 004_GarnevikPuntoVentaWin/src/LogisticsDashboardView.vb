@@ -70,9 +70,7 @@ Public NotInheritable Class LogisticsDashboardView
                 If File.Exists(IO.Path.Combine((System.AppDomain.CurrentDomain.BaseDirectory()), "Resources\helpdesk.exe")) Then
                     Shell(IO.Path.Combine((System.AppDomain.CurrentDomain.BaseDirectory()), "Resources\helpdesk.exe"))
                 Else
-                    Dim Proc As System.Diagnostics.Process
-                    Dim pi As New ProcessStartInfo(My.Settings.HelpDeskURL)
-                    Proc = Diagnostics.Process.Start(pi)
+                    OpenURL(My.Settings.HelpDeskURL)
                 End If
         End Select
     End Sub

@@ -73,8 +73,7 @@ Public NotInheritable Class frmKardexArticulo
 
   Private Sub lnkArticulo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkArticulo.LinkClicked
     If e.Link.LinkData.ToString <> String.Empty Then
-      Dim sInfo As New ProcessStartInfo(e.Link.LinkData.ToString)
-      Process.Start(sInfo)
+      OpenURL(e.Link.LinkData.ToString)
     End If
   End Sub
 

@@ -99,8 +99,7 @@ Public NotInheritable Class frmKardexVenta
         Select Case e.Column.Key
             Case "LinkRastreo"
                 ' The shell opens the cell value, so a URL goes to the default browser.
-                Dim startInfo As New System.Diagnostics.ProcessStartInfo(grdEmbarque.GetRow.Cells(e.Column.Key).Value)
-                System.Diagnostics.Process.Start(startInfo)
+                OpenURL(grdEmbarque.GetRow.Cells(e.Column.Key).Value)
         End Select
 
     End Sub

@@ -345,9 +345,7 @@ Partial Public NotInheritable Class frmMain
           Shell(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources\helpdesk.exe"), AppWinStyle.MinimizedFocus)
         Else
 
-          Dim psi = New ProcessStartInfo(My.Settings.HelpDeskURL)
-
-          Process.Start(psi)
+          OpenURL(My.Settings.HelpDeskURL)
 
         End If
 

@@ -68,6 +68,33 @@ Namespace Win
                    End Sub)
         End Sub
 
+        ' The application menu's help desk, without Resources\helpdesk.exe, opens HelpDeskURL: Mono's shell refuses a web
+        ' address, so xdg-open (here one that writes down what it is given) opens it; where none can start, the message.
+        <Fact>
+        Public Sub HelpDeskOpensItsAddress()
+            Dim dir As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+            Dim opener As String = IO.Path.Combine(dir, "xdg-open"), path As String = Environment.GetEnvironmentVariable("PATH")
+            IO.File.WriteAllText(opener, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & dir & "/a"" && mv """ & dir & "/a"" """ & dir & "/url""" & vbLf)
+            Process.Start("/bin/chmod", "+x " & opener).WaitForExit()
+            Ui.Run(Sub()
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Environment.SetEnvironmentVariable("PATH", dir & ":" & path)
+                           Ui.Click(main, "cmdHelpDesk")
+                           Ui.WaitFor(Function() IO.File.Exists(IO.Path.Combine(dir, "url")))
+                           Assert.Equal(Settings.Default.HelpDeskURL, IO.File.ReadAllText(IO.Path.Combine(dir, "url")).Trim())
+                           IO.File.Delete(opener)
+                           Environment.SetEnvironmentVariable("PATH", dir)
+                           Ui.Click(main, "cmdHelpDesk")
+                           Assert.StartsWith(Ui.Message("ErrorHelp"), Ui.Balloon())
+                       Finally
+                           Environment.SetEnvironmentVariable("PATH", path)
+                           main.Close()
+                           IO.Directory.Delete(dir, True)
+                       End Try
+                   End Sub)
+        End Sub
+
         ' frmPassword from the application menu: the current password is checked, then the new one logs in.
         <Fact>
         Public Sub ChangeOwnPassword()
