@@ -21,7 +21,7 @@ start)
     if [ "$fresh" = 1 ]; then
         mariadb --no-defaults -S "$sock" -uroot -e "CREATE DATABASE garnevik_pos CHARACTER SET utf8mb4; CREATE USER 'pos'@'127.0.0.1' IDENTIFIED BY 'pos'; GRANT ALL ON garnevik_pos.* TO 'pos'@'127.0.0.1';"
         for f in "$root"/db/*.sql; do
-            mariadb --no-defaults -S "$sock" -uroot garnevik_pos < "$f" || { echo "db: loading $f failed" >&2; exit 1; }
+            mariadb --no-defaults --default-character-set=utf8mb4 -S "$sock" -uroot garnevik_pos < "$f" || { echo "db: loading $f failed" >&2; exit 1; }
         done
     fi
     ;;

@@ -6,6 +6,8 @@ set -euo pipefail
 root="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$root"
 export MONO_IOMAP=all
+# The culture of a station in Mexico (es-MX), which Mono reads from LANG without a system locale.
+export LANG=es_MX.UTF-8
 data="$root/.dbdata"
 server=stubs/PosServer/bin/Debug/net48
 dotnet build GarnevikPuntoVenta.sln -nologo -v q -clp:'ErrorsOnly;NoSummary'

@@ -6,7 +6,7 @@ set -euo pipefail
 root="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$root"
 need=()
-for p in mono-complete xvfb xauth mariadb-server; do
+for p in mono-complete xvfb xauth mariadb-server xdg-utils; do
     dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
@@ -14,6 +14,8 @@ if [ ${#need[@]} -gt 0 ]; then
     DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null
 fi
 export MONO_IOMAP=all
+# The culture of a station in Mexico (es-MX), which Mono reads from LANG without a system locale.
+export LANG=es_MX.UTF-8
 port="${POS_DB_PORT:-3310}"
 wsport="${POS_WS_PORT:-$((port + 5500))}"
 work="$(mktemp -d)"
