@@ -122,10 +122,10 @@ Public NotInheritable Class IncidenciasDataControl
         MyBase.LoadCombos()
         ' "1=1" is an always-true filter, so the combo lists every row IPersonal returns.
         ControlApp.LoadCombo(cmbPersonal, IPersonal.GetDataSet("1=1").Tables(HumanResources.Personal.TableName), HumanResources.Personal.ValueMember, HumanResources.Personal.DisplayMember)
-        ControlApp.LoadCombo(cmbConcepto, ControlApp.ControlApplication.Catalogos.GetCatalog(Utilities.CatalogoEnum.Conceptos), Catalogs.Conceptos.ValueMember, Catalogs.Conceptos.DisplayMember)
+        ControlApp.LoadCombo(cmbConcepto, ControlApp.ControlApplication.Catalogos.GetCatalog(Utilities.CatalogoEnum.ConceptosAsistencia), Catalogs.Conceptos.ValueMember, Catalogs.Conceptos.DisplayMember)
 
         ControlApp.LoadCombo(cmbPersonal2, IPersonal.GetDataSet("1=1").Tables(HumanResources.Personal.TableName), HumanResources.Personal.ValueMember, HumanResources.Personal.DisplayMember)
-        ControlApp.LoadCombo(cmbConcepto2, ControlApp.ControlApplication.Catalogos.GetCatalog(Utilities.CatalogoEnum.Conceptos), Catalogs.Conceptos.ValueMember, Catalogs.Conceptos.DisplayMember)
+        ControlApp.LoadCombo(cmbConcepto2, ControlApp.ControlApplication.Catalogos.GetCatalog(Utilities.CatalogoEnum.ConceptosAsistencia), Catalogs.Conceptos.ValueMember, Catalogs.Conceptos.DisplayMember)
 
     End Sub
 

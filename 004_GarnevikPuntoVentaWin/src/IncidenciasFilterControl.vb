@@ -11,7 +11,7 @@ Public NotInheritable Class IncidenciasFilterControl
         MyBase.LoadCombos()
 
         With ControlApp.ControlApplication.Catalogos
-            ControlApp.LoadCombo(cmbConcepto, .GetCatalog(CatalogoEnum.Conceptos), Conceptos.ValueMember, Conceptos.DisplayMember)
+            ControlApp.LoadCombo(cmbConcepto, .GetCatalog(CatalogoEnum.ConceptosAsistencia), Conceptos.ValueMember, Conceptos.DisplayMember)
             ControlApp.LoadCombo(cmbEstatus, .GetCatalog(CatalogoEnum.Estatus), Estatus.ValueMember, Estatus.DisplayMember)
         End With
     End Sub

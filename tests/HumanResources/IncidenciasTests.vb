@@ -1,5 +1,7 @@
 Imports Garnevik.PuntoVenta.Library.Common.HumanResources
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
+Imports Garnevik.PuntoVenta.Win
+Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
 
 Namespace HumanResources
     Public Class IncidenciasTests
@@ -72,6 +74,53 @@ Namespace HumanResources
             Dim formato As DataRow = Incidencias.GetReporteVacaciones(id).Tables("FormatoVacaciones").Rows(0)
             Assert.Equal(5, CInt(formato("Dias")))
             Assert.Equal("Juan Perez Lopez", formato("NombreCompleto"))
+        End Sub
+
+        ' IncidenciasDataForm from the list's New, as admin in local mode: the attendance concept and the dates picked in
+        ' the empty date boxes reach the saved incident (after its attendance search) and the saved vacation.
+        <Fact>
+        Public Sub IncidentAndVacationSavedFromTheirScreen()
+            Dim tag As String = Guid.NewGuid().ToString("N")
+            Win.Ui.Run(Sub()
+                           Settings.Default.OperationMode = OperationMode.Local
+                           Dim main As frmMain = Win.Ui.Start()
+                           Try
+                               Win.Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                               main.CurrentFolder = ControlApp.RootFolder.CatalogsFolder.Folders(GetType(IncidenciasFolder))
+                               For Each vacacion As Boolean In {False, True}
+                                   Win.Ui.Answer(Of IncidenciasDataForm)(
+                                       Sub(f)
+                                           With f.IncidenciasDataControl1
+                                               If vacacion Then
+                                                   .TabPageVacaciones.Selected = True
+                                                   .cmbPersonal2.Value = 1
+                                                   .cmbFechaDe.Value = #3/4/2024#
+                                                   .cmbFechaA.Value = #3/8/2024#
+                                                   .cmbConcepto2.Value = "Vacaciones"
+                                                   .txtObservaciones2.Text = tag & "V"
+                                               Else
+                                                   .cmbPersonal.Value = 1
+                                                   .CalendarCombo1.Value = #1/15/2024#
+                                                   .cmdSearch.PerformClick()
+                                                   .cmbConcepto.Value = "Enfermedad"
+                                                   .txtObservaciones.Text = tag & "I"
+                                               End If
+                                           End With
+                                           Win.Ui.Command(f, "commandManager", "cmdSave")
+                                           If f.Visible Then Win.Ui.Reply("No") : Win.Ui.Command(f, "commandManager", "cmdCancel")
+                                       End Sub)
+                                   Win.Ui.Click(main, "cmdRecordsNew")
+                               Next
+                           Finally
+                               main.Close()
+                               Settings.Default.OperationMode = OperationMode.Remoto
+                           End Try
+                       End Sub)
+            Dim saved As Func(Of String, DataRow) = Function(t) Incidencias.GetRecord(CStr(Incidencias.GetTableDataSet("Observaciones = '" & tag & t & "'").Tables(0).Rows(0)("ID"))).Tables("Incidencias").Rows(0)
+            Dim incidencia As DataRow = saved("I"), vacaciones As DataRow = saved("V")
+            Assert.Equal({"Enfermedad", "Falta"}, {incidencia("Concepto"), incidencia("Mov")})
+            Assert.Equal(#1/15/2024#, CDate(incidencia("FechaEmision")).Date)
+            Assert.Equal({"Vacaciones", "Vacaciones", #3/4/2024#, #3/8/2024#}, {vacaciones("Concepto"), vacaciones("Movimiento"), vacaciones("FechaD"), vacaciones("FechaA")})
         End Sub
     End Class
 End Namespace

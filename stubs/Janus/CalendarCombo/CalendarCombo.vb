@@ -13,7 +13,8 @@ Namespace Janus.Windows.CalendarCombo
         Public Event BindableValueChanged As EventHandler
 
         Public Sub New()
-            Format = DateTimePickerFormat.Short
+            Format = DateTimePickerFormat.Custom
+            CustomFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
             mLast = Value
         End Sub
 
@@ -25,12 +26,10 @@ Namespace Janus.Windows.CalendarCombo
             Set(ByVal value As Boolean)
                 If value = mNull Then Return
                 mNull = value
-                If value Then
-                    Format = DateTimePickerFormat.Custom
-                    CustomFormat = " "
-                Else
-                    Format = DateTimePickerFormat.Short
-                End If
+                ' Only the custom format switches: under Mono a change of Format rebuilds the control, and its
+                ' bindings would push the record's value back over a date just picked.
+                CustomFormat = If(value, " ", Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern)
+                Invalidate()
                 RaiseEvent BindableValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
