@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports Garnevik.PuntoVenta.Library
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
 Imports Garnevik.PuntoVenta.Library.Configuration
@@ -136,6 +137,41 @@ Namespace Win
                            Settings.Default.OperationMode = OperationMode.Remoto
                        End Try
                    End Sub)
+        End Sub
+
+        ' GruposUsuarioDataForm from the list's New: a report ticked in its grid, left as the grid's pending edit when
+        ' Save is clicked, is saved with the group.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub GroupSavedWithATickedReport(mode As OperationMode)
+            Dim nombre As String = "Grupo " & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Ui.Run(Sub()
+                       Settings.Default.OperationMode = mode
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                           main.CurrentFolder = ControlApp.RootFolder.ConfigurationFolder.Folders(GetType(GruposUsuarioFolder))
+                           Ui.Answer(Of GruposUsuarioDataForm)(
+                               Sub(f)
+                                   f.GruposUsuarioDataControl1.txtGrupoUsuario.Text = nombre
+                                   Dim grid As DataGridView = f.GruposUsuarioDataControl1.grdReportesXGrupoUsuario.Controls.OfType(Of DataGridView)().First()
+                                   grid.CurrentCell = grid.Rows(0).Cells(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = "permiso").Index)
+                                   grid.BeginEdit(True)
+                                   DirectCast(grid.CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = True
+                                   grid.NotifyCurrentCellDirty(True)
+                                   Ui.Command(f, "commandManager", "cmdSave")
+                                   If f.Visible Then Ui.Reply("No") : Ui.Command(f, "commandManager", "cmdCancel")
+                               End Sub)
+                           Ui.Click(main, "cmdRecordsNew")
+                       Finally
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                       End Try
+                   End Sub)
+            Dim grupos As IDataClass = GrupoUsuarioFactory.Create(OperationMode.Local, "")
+            Dim clv As Object = grupos.GetDataSet("grupousuario = '" & nombre & "'").Tables("GruposUsuario").Rows(0)("clv_grupousuario")
+            Assert.Single(grupos.GetRecord(CStr(clv)).Tables("ReportesXGrupoUsuario").Select("permiso = true"))
         End Sub
 
     End Class

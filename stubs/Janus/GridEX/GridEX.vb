@@ -801,6 +801,12 @@ Namespace Janus.Windows.GridEX
             Return New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta)
         End Function
 
+        ''' <summary>The row being edited is committed when the grid is validated (left, or validated with its form).</summary>
+        Protected Overrides Sub OnValidated(ByVal e As EventArgs)
+            UpdateData()
+            MyBase.OnValidated(e)
+        End Sub
+
         Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
             MyBase.OnGotFocus(e)
             mView.Focus()
