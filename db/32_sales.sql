@@ -96,7 +96,10 @@ BEGIN
 END //
 
 CREATE PROCEDURE POSSPVentasSelect(IN ID INT)
-CALL POSSPVentasSelectDynamic(NULL, CONCAT('ID = ', IFNULL(ID, -1))) //
+BEGIN
+    SET @VentasID = IFNULL(ID, -1);
+    CALL POSSPVentasSelectDynamic(NULL, 'ID = @VentasID');
+END //
 
 -- Key -1 (or none) inserts an unposted sale; returns the sale's ID. The global discount is the customer's.
 CREATE PROCEDURE POSSPVentasInsertUpdate(IN ID INT, IN Mov VARCHAR(30), IN Cliente VARCHAR(32), IN EnviarA INT, IN Almacen VARCHAR(10),

@@ -81,7 +81,10 @@ BEGIN
 END //
 
 CREATE PROCEDURE POSSPInventariosSelect(IN ID INT)
-CALL POSSPInventariosSelectDynamic(NULL, CONCAT('ID = ', IFNULL(ID, -1))) //
+BEGIN
+    SET @InventariosID = IFNULL(ID, -1);
+    CALL POSSPInventariosSelectDynamic(NULL, 'ID = @InventariosID');
+END //
 
 -- Key -1 (or none) inserts an unposted movement; returns its ID.
 CREATE PROCEDURE POSSPInventariosInsertUpdate(IN ID INT, IN Mov VARCHAR(30), IN Almacen VARCHAR(10), IN AlmacenDestino VARCHAR(10),
@@ -374,7 +377,10 @@ BEGIN
 END //
 
 CREATE PROCEDURE POSSPInventariosCiclicosSelect(IN ID INT)
-CALL POSSPInventariosCiclicosSelectDynamic(NULL, CONCAT('ID = ', IFNULL(ID, -1))) //
+BEGIN
+    SET @InventariosCiclicosID = IFNULL(ID, -1);
+    CALL POSSPInventariosCiclicosSelectDynamic(NULL, 'ID = @InventariosCiclicosID');
+END //
 
 CREATE PROCEDURE POSSPInventariosCiclicosInsertUpdate(IN ID INT, IN Almacen VARCHAR(10), IN Observaciones VARCHAR(500), IN Sucursal INT)
 BEGIN

@@ -496,7 +496,11 @@ Partial Public NotInheritable Class VentasDataControl
     ''' </summary>
     Private Sub cmdFacturaDevolucion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFacturaDevolucion.Click
         If Not AllowEdit Then Exit Sub
-        Dim dsFacturas As DataSet = IVenta.GetDataSet("Cliente = '" & _Cliente.Replace("'", "''") & "' AND Mov IN ('Factura', 'Factura Electronica') AND Estatus = 'CONCLUIDO'")
+        ' The customer's key stays out of the filter's SQL text: the other customers' invoices are dropped here.
+        Dim dsFacturas As DataSet = IVenta.GetDataSet("Mov IN ('Factura', 'Factura Electronica') AND Estatus = 'CONCLUIDO'")
+        For Each drFactura As DataRow In dsFacturas.Tables(Ventas.TableName).Select()
+            If Not String.Equals(_Cliente, drFactura("Cliente").ToString(), StringComparison.OrdinalIgnoreCase) Then dsFacturas.Tables(Ventas.TableName).Rows.Remove(drFactura)
+        Next
         If dsFacturas.Tables(Ventas.TableName).Rows.Count = 0 Then
             ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("NonExistingInvoice"), "", ToolTipIcon.Warning)
             Exit Sub

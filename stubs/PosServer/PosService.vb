@@ -77,9 +77,7 @@ Namespace PosServer
         End Function
 
         Public Function GetReportInfo(clv_reporte As Long) As DataSet
-            Dim ds As DataSet = Reportes.GetTableDataSet(Reportes.PrimaryKeyName & "=" & clv_reporte, "Reportes", True)
-            ReporteParametros.GetTableDataSet(ds, clv_reporte, "ReporteParametros")
-            Return ds
+            Return New LReportes(clv_reporte).GetReportInfo()
         End Function
 
         Public Function GetReportSource(procedure As String, ByRef strMensaje As String) As DataSet
