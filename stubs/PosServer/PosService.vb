@@ -265,11 +265,6 @@ Namespace PosServer
             Return Cupones.Save(ds, "Cupones")
         End Function
 
-        ''' <summary>002 has no SaveRecord for coupons; as LCupon.SaveRecord, nothing is saved.</summary>
-        Public Function CuponesSaveRecord(ByRef PrimaryKey As String, ByRef ds As DataSet) As Boolean
-            Return False
-        End Function
-
         Public Function CuponesSearch(criteria As String) As DataSet
             Return Cupones.Search(criteria, "Cupones")
         End Function
@@ -394,11 +389,6 @@ Namespace PosServer
             Dim ds As DataSet = InventariosCiclicos.GetRecord(PrimaryKey, "InventariosCiclico", True)
             DetalleInventarioCiclico.GetTableDataSet(ds, PrimaryKey, Sucursal, Almacen, "DetalleInventarioCiclico")
             Return ds
-        End Function
-
-        ''' <summary>002 has no Save for cyclic counts; as LInventariosCiclicos.SaveDataSet, nothing is saved.</summary>
-        Public Function InventarioCiclicoSave(ByRef ds As DataSet) As Integer
-            Return 0
         End Function
 
         Public Function InventarioCiclicoSaveRecord(ByRef PrimaryKey As String, ByRef ds As DataSet) As Boolean
