@@ -1,4 +1,3 @@
-Imports UserControls = Garnevik.PuntoVenta.Win
 ''' <summary>
 ''' Dashboard-only folder for inventory. It never gains the new-item feature and does not
 ''' override AddNew.
