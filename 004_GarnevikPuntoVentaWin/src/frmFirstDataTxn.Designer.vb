@@ -149,7 +149,7 @@ Partial Class frmFirstDataTxn
         '
         Me.Label12.Location = New System.Drawing.Point(277, 32)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(89, 13)
+        Me.Label12.Size = New System.Drawing.Size(92, 13)
         Me.Label12.TabIndex = 21
         Me.Label12.Text = "Monto : "
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -266,7 +266,7 @@ Partial Class frmFirstDataTxn
         '
         Me.Label9.Location = New System.Drawing.Point(19, 214)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(105, 13)
+        Me.Label9.Size = New System.Drawing.Size(106, 13)
         Me.Label9.TabIndex = 8
         Me.Label9.Text = "Tarjetahabiente : "
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -329,7 +329,7 @@ Partial Class frmFirstDataTxn
         '
         Me.Label1.Location = New System.Drawing.Point(19, 32)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(105, 13)
+        Me.Label1.Size = New System.Drawing.Size(106, 13)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Operación : "
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopRight

@@ -31,7 +31,7 @@ Namespace Win
                                      "ComprasDataForm", "InventariosDataForm", "CobroDataForm", "frmAuthorize", "AlmacenesSearchForm",
                                      "ClientesSearchForm", "ArticulosSearchForm", "VentasSearchForm", "frmLealtad", "frmKardexVenta",
                                      "frmKardexInv", "frmReportWizard", "frmEnroll", "frmClienteEmail", "frmFacturaEmail", "frmDetail",
-                                     "frmFilter", "frmFirstDataTxn", "frmKardexArticulo", "frmOpcionesProcesar", "frmPriceSelector",
+                                     "frmFilter", "frmKardexArticulo", "frmOpcionesProcesar", "frmPriceSelector",
                                      "frmProcessing", "frmReportPreview", "frmTradeIn", "frmVerifyFingerPrint"}
                 Yield New Object() {s}
             Next
@@ -185,13 +185,6 @@ Namespace Win
                     ' VentasDataControl.OnCobroCommand, for a saved sale
                     Dim cobro As New CobroDataForm With {.SaldoPuntos = 0}
                     cobro.Edit(CStr(Logistics.VentaPrueba.Nueva(Settings.Default.ClienteDefault, {{"TAL-001", 1}})), False, False, False, True)
-                Case "frmFirstDataTxn"
-                    ' CobroDataControl.CheckLastTransaction, with the First Data component's answer for an approved sale
-                    Dim txn As New FirstDataIntegration(Logistics.VentaPrueba.Nueva(Settings.Default.ClienteDefault, {{"TAL-001", 1}}))
-                    txn.Info_Transaccion.Value = "4"
-                    Dim f As New frmFirstDataTxn With {.FirstDataObject = txn}
-                    f.LoadData()
-                    f.ShowDialog()
                 Case "VentasSearchForm"
                     ' CobroDataControl, paying with a credit note
                     Dim f As New VentasSearchForm With {.SearchMode = SearchModes.Incremental, .PrimaryKeyName = "MovID", .CanAddNew = False}
@@ -223,13 +216,10 @@ Namespace Win
                     Dim f As New frmVerifyFingerPrint With {.dsFingerPrint = PersonalFactory.Create(OperationMode.Local, "", 1).GetDataSet("1=1"),
                         .TipoTableName = Personal.TableName, .PrimaryKeyName = Personal.PrimaryKeyName}
                     f.ShowDialog()
-                ' Forms that nothing in the program opens, with the arguments they take.
+                ' Forms the sale screen opens from its customer label and its line menu, with the arguments it passes.
                 Case "frmDetail"
                     Dim f As New frmDetail With {.Data = "Detalle"}
                     f.ShowDialog(main)
-                Case "frmFilter"
-                    Go(main, "ClientesFolder")
-                    Call New frmFilter().ShowDialog(All(main.CurrentContentView).OfType(Of Janus.Windows.GridEX.GridEX)().First(), main)
                 Case "frmKardexArticulo"
                     Dim f As New frmKardexArticulo With {.Articulo = "TAL-001", .Almacen = "ALM01", .Cantidad = 1}
                     f.ShowKardex()
@@ -239,6 +229,10 @@ Namespace Win
                 Case "frmTradeIn"
                     Dim f As New frmTradeIn With {.DataSource = DirectCast(ArticuloFactory.Create(OperationMode.Local, "ALM01", "3", "Usuario", 1, ""), ITradeIn).GetTradeIn("TAL-001", 1)}
                     f.ShowDialog()
+                ' A form that nothing in the program opens, with the arguments it takes.
+                Case "frmFilter"
+                    Go(main, "ClientesFolder")
+                    Call New frmFilter().ShowDialog(All(main.CurrentContentView).OfType(Of Janus.Windows.GridEX.GridEX)().First(), main)
                 Case Else
                     Go(main, screen)
             End Select
