@@ -12,7 +12,6 @@ Public Class GruposUsuario
     Private Const cValueMember As String = "clv_grupousuario"
     Private Const cDisplayMember As String = "grupousuario"
     Private Const cTableName As String = "GruposUsuario"
-    Private Const cReportName As String = "crGruposUsuario.rpt"
     Private Const cPrimaryKey As String = "clv_grupousuario"
 #End Region
 
@@ -31,11 +30,6 @@ Public Class GruposUsuario
     Public Shared ReadOnly Property TableName() As String
         Get
             Return cTableName
-        End Get
-    End Property
-    Public Shared ReadOnly Property ReportName() As String
-        Get
-            Return cReportName
         End Get
     End Property
     Public Shared ReadOnly Property PrimaryKeyName() As String

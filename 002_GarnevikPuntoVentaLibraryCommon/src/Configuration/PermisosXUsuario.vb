@@ -16,43 +16,17 @@ Public Class PermisosXUsuario
 
 #Region " Constants "
 
-  Private Const cValueMember As String = "clv_permiso"
   Private Const cDisplayMember As String = "clv_usuario"
   Private Const cTableName As String = "PermisosXUsuario"
-  Private Const cReportName As String = "crPermisosXUsuario.rpt"
   Private Const cPrimaryKey As String = "clv_permiso"
 
 #End Region
 
 #Region " Properties "
 
-  Public Shared ReadOnly Property DisplayMember() As String
-    Get
-      Return cDisplayMember
-    End Get
-  End Property
-
-  Public Shared ReadOnly Property ValueMember() As String
-    Get
-      Return cValueMember
-    End Get
-  End Property
-
   Public Shared ReadOnly Property TableName() As String
     Get
       Return cTableName
-    End Get
-  End Property
-
-  Public Shared ReadOnly Property ReportName() As String
-    Get
-      Return cReportName
-    End Get
-  End Property
-
-  Public Shared ReadOnly Property PrimaryKeyName() As String
-    Get
-      Return cPrimaryKey
     End Get
   End Property
 

@@ -10,18 +10,6 @@ Namespace Logistics
         Private Const cTableName As String = "Bancomer"
         Private Const cPrimaryKey As String = "clv_bancomer"
 
-        Public Shared ReadOnly Property TableName() As String
-            Get
-                Return cTableName
-            End Get
-        End Property
-
-        Public Shared ReadOnly Property PrimaryKeyName() As String
-            Get
-                Return cPrimaryKey
-            End Get
-        End Property
-
         ''' <summary>
         ''' Key -1 opens a new record; an existing key gives that record back. The record is read back
         ''' as the database stored it, with the server's date in "hoy".
