@@ -1,9 +1,9 @@
-Imports Garnevik.PuntoVenta.Library.Common
 Imports Garnevik.PuntoVenta.Library.Common.Configuration
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
 
-' Users, groups, permissions and reports through the 002 Configuration classes, against the seed of
-' db/10_configuration.sql (administrator 1 'admin'/'admin' in group 1, report 1 with one parameter).
+' Users, groups and their permissions and reports through the 002 Configuration classes, against the seed of
+' db/10_configuration.sql (administrator 1 'admin'/'admin' in group 1, report 1). The log-in and a report's
+' definition and data: tests/Library/ConfigurationFactoryTests.vb (LUsuario and LReportes forward to these classes).
 Public Class ConfigurationTests
 
     ' A new user in group 1 as the user form leaves it: the record plus the permission and report grids.
@@ -21,26 +21,6 @@ Public Class ConfigurationTests
         ds.Tables(Usuarios.TableName).Rows.Add(row)
         Return ds
     End Function
-
-    <Fact>
-    Public Sub LogInLoadsTheFolderTreeAndReports()
-        Dim clv As Long
-        Assert.Equal(ValidateUserResult.IncorrectPassword, Usuarios.ValidateLogin("admin", "otra", clv))
-        Assert.Equal(-1L, clv)
-        Assert.Equal(ValidateUserResult.IncorrectLogin, Usuarios.ValidateLogin("nadie", "admin", clv))
-        Assert.Equal(ValidateUserResult.LoginSucceed, Usuarios.ValidateLogin("admin", "admin", clv))
-        Assert.Equal(1L, clv)
-
-        Dim ds As DataSet = Usuarios.GetRecord(CStr(clv))
-        Dim grupo As Long = Usuarios.GetGrupoUsuario(clv)
-        Assert.Equal("Administradores", ds.Tables(Usuarios.TableName).Rows(0)("grupousuario"))
-        PermisosXUsuario.GetDataSetLogin(ds, clv, grupo)
-        ReportesXUsuario.GetDataSetLogin(ds, clv, grupo)
-        Dim permisos As DataTable = ds.Tables(PermisosXUsuario.TableName)
-        Assert.Equal(4, permisos.Select("[parent] = 1").Length)
-        Assert.Single(permisos.Select("assembly_parent = 'Garnevik.PuntoVenta.Win.ConfigurationFolder' AND assembly_name = 'Garnevik.PuntoVenta.Win.UsuariosFolder'"))
-        Assert.Single(ds.Tables(ReportesXUsuario.TableName).Select("assembly_name = 'Garnevik.PuntoVenta.Win.LogisticsFolder'"))
-    End Sub
 
     <Fact>
     Public Sub ChangePasswordNeedsTheOldOne()
@@ -106,23 +86,6 @@ Public Class ConfigurationTests
         Assert.Equal("Cajeros", back.Tables(GruposUsuario.TableName).Rows(0)("grupousuario"))
         Assert.Equal(5L, Assert.Single(back.Tables(PermisosXGrupoUsuario.TableName).Select("permiso = true"))("clv_modulo"))
         Assert.Equal(2, GruposUsuario.GetTableDataSet("grupousuario IN ('Administradores', 'Cajeros')").Tables(GruposUsuario.TableName).Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub ReportParametersAndDataSource()
-        Dim ds As DataSet = Reportes.GetTableDataSet("clv_reporte=1")
-        ReporteParametros.GetTableDataSet(ds, 1)
-        Dim reporte As DataRow = ds.Tables(Reportes.TableName).Rows(0)
-        Dim parametro As DataRow = Assert.Single(ds.Tables(ReporteParametros.TableName).Rows.Cast(Of DataRow)())
-        Assert.NotNull(Type.GetType(parametro("tipo_control")))
-
-        Dim info As New ReportInfo With {.sp_name = reporte("stored_procedure"), .tablename = reporte("nombre_tabla"),
-            .params = New List(Of MyDbParameter) From {New MyDbParameter With {.param_name = parametro("nombre_parametro_sql"),
-                .type = [Enum].Parse(GetType(DbType), parametro("tipo_parametro_sql")), .value = "Admin"}}}
-        Dim msg As String = ""
-        Dim data As DataSet = Reportes.GetDataSource(Serialization.Newtonsoft.SerializeJSON(Of ReportInfo)(info), msg)
-        Assert.Equal("", msg)
-        Assert.Equal("admin", data.Tables(info.tablename).Rows(0)("login"))
     End Sub
 
 End Class

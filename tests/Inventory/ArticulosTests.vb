@@ -22,6 +22,8 @@ Namespace Inventory
             Dim existencias As DataTable = Articulos.GetExistencias("SIE-001", 1, 0).Tables("Existencias")
             Assert.Equal(2, existencias.Rows.Count)
             Assert.Equal("ALM01", existencias.Rows(0)("Almacen"))
+            ' frmKardexArticulo: only the warehouses with at least the quantity of the line.
+            Assert.Empty(Articulos.GetExistencias("SIE-001", 1, 100000).Tables("Existencias").Rows)
             Assert.Equal(2160D, CDec(Articulos.GetTradeIn("SIE-001", 1).Tables("TradeIn").Rows(0)("PrecioFinal")))
         End Sub
     End Class

@@ -22,6 +22,9 @@ Namespace Library
             Assert.True(usuario.CanModuleByAssembly("Garnevik.PuntoVenta.Win.UsuariosFolder"))
             Assert.True(usuario.CanModuleByAssembly("Garnevik.PuntoVenta.Win.UsuariosFolder", ModulePermission.AddNew))
             Assert.False(usuario.CanModuleByAssembly("Garnevik.PuntoVenta.Win.NoSuchFolder"))
+            Dim permisos As DataTable = usuario.Permisos.Tables("PermisosXUsuario")
+            Assert.Equal(4, permisos.Select("[parent] = 1").Length)
+            Assert.Single(permisos.Select("assembly_parent = 'Garnevik.PuntoVenta.Win.ConfigurationFolder' AND assembly_name = 'Garnevik.PuntoVenta.Win.UsuariosFolder'"))
             Assert.Single(usuario.Permisos.Tables("ReportesXUsuario").Select("assembly_name = 'Garnevik.PuntoVenta.Win.LogisticsFolder'"))
             Assert.StartsWith("Local - ", usuario.ConnectedTo)
             ' frmAuthorize: the logged user authorises an operation.
@@ -34,6 +37,7 @@ Namespace Library
         Public Sub WrongPasswordOrUnknownLoginIsRefused()
             Dim usuario As ISecurity = UsuarioFactory.Create(Modo.Local, "admin", "otra", "")
             Assert.Equal(ValidateUserResult.InvalidPassword, usuario.LoginResult)
+            Assert.Equal(-1L, usuario.clv_usuario)
             Assert.False(usuario.CanLogisticsFolder)
             Assert.Equal(ValidateUserResult.InvalidLogin, UsuarioFactory.Create(Modo.Local, "nadie", "admin", "").LoginResult)
         End Sub
@@ -46,14 +50,15 @@ Namespace Library
             Dim reporte As IReporte = ReporteFactory.Create(Modo.Local, clave, "")
             Dim info As DataSet = reporte.GetReportInfo()
             Dim fila As DataRow = info.Tables("Reportes").Rows(0)
-            Dim parametro As DataRow = info.Tables("ReporteParametros").Rows(0)
+            Dim parametro As DataRow = Assert.Single(info.Tables("ReporteParametros").Rows.Cast(Of DataRow)())
+            Assert.NotNull(Type.GetType(parametro("tipo_control")))
             Dim datos As New ReportInfo With {.sp_name = fila("stored_procedure"), .tablename = fila("nombre_tabla"),
                 .params = New List(Of MyDbParameter) From {New MyDbParameter With {.param_name = parametro("nombre_parametro_sql"),
                 .type = [Enum].Parse(GetType(DbType), parametro("tipo_parametro_sql")), .value = "admin"}}}
             Dim mensaje As String = ""
             Dim fuente As DataSet = reporte.GetReportSource(Common.Serialization.Newtonsoft.SerializeJSON(Of ReportInfo)(datos), mensaje)
             Assert.Equal("", mensaje)
-            Assert.True(fuente.Tables(datos.tablename).Rows.Count > 0)
+            Assert.Equal("admin", fuente.Tables(datos.tablename).Rows(0)("login"))
             Assert.Null(reporte.GetReportSource("{""sp_name"":""NoSuchProcedure"",""tablename"":""t"",""params"":[]}", mensaje))
             Assert.NotEqual("", mensaje)
         End Sub

@@ -145,7 +145,7 @@ Namespace Remote
             Assert.Equal(ProcessResult.OK, CType(inventarios, IMovimiento).Process(id, mensaje, False, False, ""))
             Assert.Equal("CONCLUIDO", inventarios.GetRecord(id).Tables("Inventarios").Rows(0)("Estatus"))
             Dim articulos As IExistencias = ArticuloFactory.Create(Modo.Remoto, "ALM02", ListaPrecios.Precio3, "Usuario", 1, Url)
-            Assert.Single(articulos.GetKardex("DES-001", "ALM02").Tables("Kardex").Select("Modulo = 'INV' AND ModuloID = " & id))
+            Assert.Equal(2.0, CDbl(Assert.Single(articulos.GetKardex("DES-001", "ALM02").Tables("Kardex").Select("Modulo = 'INV' AND ModuloID = " & id))("CargoU")))
         End Sub
 
         ' IncidenciasDataControl and IncidenciasGridEXView: an incident saved, validated and authorised.
