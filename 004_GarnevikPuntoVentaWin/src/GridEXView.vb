@@ -104,6 +104,7 @@ Public Class GridEXView
 
     Protected Overridable Sub GridEX_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridEX.SelectionChanged
         OnCurrentItemChanged(EventArgs.Empty)
+        If ControlApp.MainForm IsNot Nothing AndAlso ControlApp.MainForm.CurrentContentView Is Me Then ControlApp.MainForm.ResetStatusBarInfo()
     End Sub
 
 #End Region

@@ -138,5 +138,27 @@ Namespace Win
                    End Sub)
         End Sub
 
+        ' A grid view's status bar counts the rows a search of its filter panel gives (the customers' view).
+        <Fact>
+        Public Sub StatusBarCountsTheRowsOfASearch()
+            Ui.Run(Sub()
+                       Settings.Default.OperationMode = OperationMode.Local
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                           main.CurrentFolder = ControlApp.RootFolder.LogisticsFolder.Folders(GetType(ClientesFolder))
+                           Dim view As ClientesGridEXView = DirectCast(main.CurrentContentView, ClientesGridEXView)
+                           Dim shown As Func(Of String) = Function() CObj(GetType(frmMain).GetField("sbInfoText", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main)).Text
+                           Assert.Equal("0 " & Ui.Message("Elements"), shown())
+                           view.ClientesFilterControl1.txtCliente.Text = "1001"
+                           view.ClientesFilterControl1.cmdSearch.PerformClick()
+                           Assert.Equal("1 " & Ui.Message("Elements"), shown())
+                       Finally
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                       End Try
+                   End Sub)
+        End Sub
+
     End Class
 End Namespace
