@@ -15,7 +15,7 @@ Public NotInheritable Class AlmacenesGridEXView
             ' Rebinding DataSource resets the current row, so the selection is saved first and
             ' restored after the reload.
             Me.SelectedItem = Me.GridSelectedItem
-            .DataSource = ControlApp.ControlApplication.Catalogos.GetCatalog(CatalogoEnum.Sucursales, "Sucursal =" & My.Settings.Sucursal)
+            .DataSource = ControlApp.ControlApplication.Catalogos.GetCatalog(CatalogoEnum.Almacenes, "Sucursal =" & My.Settings.Sucursal)
             Me.GridSelectedItem = Me.SelectedItem
         End With
     End Sub

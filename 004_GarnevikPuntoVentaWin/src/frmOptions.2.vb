@@ -95,7 +95,8 @@ Partial Public NotInheritable Class frmOptions
 #Region "Control Events"
 
     ''' <summary>
-    ''' Fills the lists and shows the operation mode and the POS type of the settings.
+    ''' Fills the lists and shows the operation mode, the POS type, the integration, the price list and
+    ''' the branch of the settings.
     ''' </summary>
     Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadCombos()
@@ -105,6 +106,9 @@ Partial Public NotInheritable Class frmOptions
         optSucursal.Checked = (My.Settings.PosType = Library.Common.Utilities.PosType.Sucursal)
         optFranquicia.Checked = (My.Settings.PosType = Library.Common.Utilities.PosType.Franquicia)
         lblKeysNoLoaded.Visible = Not My.Settings.BancomerKeysLoaded
+        cmbIntegracion.SelectedItem = My.Settings.Integracion
+        cmbListaPrecios.SelectedItem = My.Settings.ListaPrecios
+        cmbSucursal.Value = My.Settings.Sucursal
     End Sub
 
     Private Sub optLocal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLocal.CheckedChanged
@@ -124,10 +128,14 @@ Partial Public NotInheritable Class frmOptions
     End Sub
 
     ''' <summary>
-    ''' Keeps the settings, which the fields change as they are edited, and the database chosen for
-    ''' the local mode.
+    ''' Keeps the settings, which the fields change as they are edited, the integration, the price list
+    ''' and the branch chosen (the branch list is empty unless a user is logged in), and the database
+    ''' chosen for the local mode.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        My.Settings.Integracion = cmbIntegracion.SelectedItem
+        My.Settings.ListaPrecios = cmbListaPrecios.SelectedItem
+        If cmbSucursal.Value IsNot Nothing Then My.Settings.Sucursal = cmbSucursal.Value
         My.Settings.Save()
         SaveDatabase()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -109,31 +109,70 @@ Namespace Win
             Assert.Equal(ValidateUserResult.Success, UsuarioFactory.Create(OperationMode.Local, login, "nueva", "").LoginResult)
         End Sub
 
-        ' frmOptions from the application menu: choosing local mode and OK saves OperationMode, and the next factory
-        ' call is local. The save is seen and stopped, so the user's settings file stays as it was.
+        ' frmOptions from the application menu, logged in: the fields show the station's settings (mode, integration,
+        ' price list, branch); choosing local mode, another integration and price list and OK saves them, and the next
+        ' factory call is local. The save is seen and stopped, so the user's settings file stays as it was.
         <Fact>
-        Public Sub OptionsSaveTheLocalMode()
+        Public Sub OptionsSaveTheStationSettings()
             Ui.Run(Sub()
-                       Dim saved As OperationMode = OperationMode.Remoto
+                       Dim saved As Object() = Nothing
                        Dim saving As System.Configuration.SettingsSavingEventHandler = Sub(s, e)
-                                                                                          saved = Settings.Default.OperationMode
+                                                                                          With Settings.Default
+                                                                                              saved = {.OperationMode, .Integracion, .ListaPrecios, .Sucursal}
+                                                                                          End With
                                                                                           e.Cancel = True
                                                                                       End Sub
-                       AddHandler Settings.Default.SettingsSaving, saving
+                       Settings.Default.Integracion = TipoIntegracion.Bancomer
+                       Settings.Default.ListaPrecios = ListaPrecios.Precio3
                        Dim main As frmMain = Ui.Start()
+                       AddHandler Settings.Default.SettingsSaving, saving
                        Try
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
                            Ui.Answer(Of frmOptions)(Sub(f)
                                                         Assert.True(f.optRemoto.Checked)
+                                                        Assert.Equal({TipoIntegracion.Bancomer, ListaPrecios.Precio3, 1},
+                                                                     {f.cmbIntegracion.SelectedItem, f.cmbListaPrecios.SelectedItem, f.cmbSucursal.Value})
                                                         f.optLocal.Checked = True
+                                                        f.cmbIntegracion.SelectedItem = TipoIntegracion.Verifone
+                                                        f.cmbListaPrecios.SelectedItem = ListaPrecios.Precio4
                                                         f.btnOK.PerformClick()
                                                     End Sub)
                            Ui.Click(main, "cmdOptions")
-                           Assert.Equal(OperationMode.Local, saved)
+                           Assert.Equal({OperationMode.Local, TipoIntegracion.Verifone, ListaPrecios.Precio4, 1}, saved)
                            Assert.IsType(Of LUsuario)(UsuarioFactory.Create(Settings.Default.OperationMode, "admin", "admin", Settings.Default.WebServiceURL))
                        Finally
                            RemoveHandler Settings.Default.SettingsSaving, saving
                            main.Close()
                            Settings.Default.OperationMode = OperationMode.Remoto
+                           Settings.Default.Integracion = TipoIntegracion.NoIntegrado
+                           Settings.Default.ListaPrecios = ListaPrecios.Precio3
+                       End Try
+                   End Sub)
+        End Sub
+
+        ' Catálogos → Almacenes: the view lists the branch's warehouses; cmdAlmacenDefault makes the chosen row's
+        ' warehouse the station's primary one.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub WarehousesSetThePrimaryOne(mode As OperationMode)
+            Ui.Run(Sub()
+                       Settings.Default.OperationMode = mode
+                       Settings.Default.AlmacenPrimario = "ALM01"
+                       Dim main As frmMain = Ui.Start()
+                       Try
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                           main.CurrentFolder = ControlApp.RootFolder.CatalogsFolder.Folders(GetType(AlmacenesFolder))
+                           Dim view As AlmacenesGridEXView = DirectCast(main.CurrentContentView, AlmacenesGridEXView)
+                           Dim grid As Janus.Windows.GridEX.GridEX = DirectCast(view.Controls.Find("GridEX", True).Single(), Janus.Windows.GridEX.GridEX)
+                           Assert.Equal({"01", "ALM01", "ALM02"}, Enumerable.Range(0, grid.RowCount).Select(Function(i) CStr(grid.GetRow(i).Cells("Almacen").Value)).OrderBy(Function(a) a))
+                           view.GridSelectedItem = "ALM02"
+                           Ui.Click(view, "cmdAlmacenDefault")
+                           Assert.Equal("ALM02", Settings.Default.AlmacenPrimario)
+                       Finally
+                           main.Close()
+                           Settings.Default.OperationMode = OperationMode.Remoto
+                           Settings.Default.AlmacenPrimario = ""
                        End Try
                    End Sub)
         End Sub
