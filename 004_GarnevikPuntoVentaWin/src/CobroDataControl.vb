@@ -71,7 +71,8 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
         AddBinding(lblImporte4, "Text", "Importe4", "c")
         AddBinding(lblImporte5, "Text", "Importe5", "c")
 
-        AddBinding(lblCuponAplicado, "Text", "clv_cupon", "")
+        ' Shown only, never written back: Mono's binding would put the label's empty text (no coupon) into the Int64 column.
+        AddBinding(lblCuponAplicado, New Binding("Text", DataSet, DataMember & ".clv_cupon", False, DataSourceUpdateMode.Never))
         AddBinding(cmdDeleteCupon, "Enabled", "Aplicado", "")
         AddBinding(txtCupon, "Enabled", "PorAplicar", "")
         AddBinding(cmdApply, "Enabled", "PorAplicar", "")

@@ -33,7 +33,8 @@ Namespace Win
         End Function
 
         ' A ticket: codes typed in txtArticulo (an unknown one adds nothing and says so), a quantity changed in the grid,
-        ' a line deleted from its menu, the totals after each; processed with a cash payment, the list shows it CONCLUIDO.
+        ' a line deleted from its menu, the totals after each; processed with a coupon applied and deleted, then a cash
+        ' payment, the list shows it CONCLUIDO.
         <Theory>
         <InlineData(OperationMode.Local)>
         <InlineData(OperationMode.Remoto)>
@@ -68,11 +69,16 @@ Namespace Win
 
                                    c.cmbAgente.Value = "A001"
                                    Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                                   cobro.CobroDataControl1.txtCupon.Text = "CUPON-0001"
+                                                                   cobro.CobroDataControl1.cmdApply.PerformClick()
+                                                                   Ui.Reply("Yes")
+                                                                   cobro.CobroDataControl1.cmdDeleteCupon.PerformClick()
+                                                                   Assert.Equal("Cupon CUPON-0001 cancelado", cobro.CobroDataControl1.lblAplicacion.Text)
                                                                    cobro.CobroDataControl1.numImporte.Value = 200
                                                                    cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   Ui.Reply("No")
                                                                    Ui.Command(cobro, "commandManager", "cmdSave")
                                                                End Sub)
-                                   Ui.Reply("No")
                                    Ui.Command(f, "commandManager", "cmdProcess")
                                    id = c.PrimaryKey
                                End Sub)
