@@ -222,14 +222,15 @@ BEGIN
     SET clv_firstdata = LAST_INSERT_ID();
 END //
 
+-- The response arrives as the program read it: the whole receive buffer, the frame followed by NUL padding.
 CREATE PROCEDURE POSSPFirstDataInsertUpdate(IN clv_firstdata BIGINT, IN id BIGINT, IN sucursal INT, IN clv_usuario BIGINT, IN request TEXT,
-    IN response TEXT, IN Operacion VARCHAR(100), IN Resultado VARCHAR(100), IN InfoTransaccion VARCHAR(255), IN ModoIngreso VARCHAR(50),
+    IN response MEDIUMTEXT, IN Operacion VARCHAR(100), IN Resultado VARCHAR(100), IN InfoTransaccion VARCHAR(255), IN ModoIngreso VARCHAR(50),
     IN Banco VARCHAR(100), IN Afiliacion VARCHAR(50), IN TerminalID VARCHAR(50), IN Pan VARCHAR(50), IN InfoEmisor VARCHAR(255),
     IN TarjetaHabiente VARCHAR(150), IN NumAutorizacion VARCHAR(50), IN NumOperacion VARCHAR(50), IN NumReferencia VARCHAR(50),
     IN MontoTotal VARCHAR(50), IN Promocion VARCHAR(100), IN EMV_AID VARCHAR(100), IN EMV_AppLabel VARCHAR(100), IN EMV_ARQC VARCHAR(100),
     IN EMV_TC VARCHAR(100), IN EMV_TSI VARCHAR(100), IN InfoAdquiriente VARCHAR(255), IN AppName VARCHAR(100), IN PinpadSN VARCHAR(100),
     IN Prosa_BDU VARCHAR(100), IN MerchID VARCHAR(100), IN ErrHost VARCHAR(255))
-UPDATE FirstData f SET f.id = id, f.sucursal = sucursal, f.clv_usuario = clv_usuario, f.request = request, f.response = response,
+UPDATE FirstData f SET f.id = id, f.sucursal = sucursal, f.clv_usuario = clv_usuario, f.request = request, f.response = TRIM(TRAILING CHAR(0) FROM response),
        f.Operacion = Operacion, f.Resultado = Resultado, f.InfoTransaccion = InfoTransaccion, f.ModoIngreso = ModoIngreso, f.Banco = Banco,
        f.Afiliacion = Afiliacion, f.TerminalID = TerminalID, f.Pan = Pan, f.InfoEmisor = InfoEmisor, f.TarjetaHabiente = TarjetaHabiente,
        f.NumAutorizacion = NumAutorizacion, f.NumOperacion = NumOperacion, f.NumReferencia = NumReferencia, f.MontoTotal = MontoTotal,

@@ -5,8 +5,10 @@
 ' SOAP 1.1, document/literal wrapped: each message is read and written with XmlSerializer from the signature and
 ' the SoapDocumentMethod attribute of the client's own proxy method (its SOAPAction, element names and XML
 ' namespace), as the client itself does; ByRef arguments go back in the response and DataSets travel with their
-' schema. The web methods (PosService, LoyaltyService) do the work through the 002 classes against the database
-' that the .config names. An error goes back as a SOAP fault, which the client raises with the error's message.
+' schema; characters that XML 1.0 forbids (the NUL padding of a First Data response) go as character references,
+' as the client writes and reads them. The web methods (PosService, LoyaltyService) do the work through the 002
+' classes against the database that the .config names. An error goes back as a SOAP fault, which the client
+' raises with the error's message.
 Imports System.Net
 Imports System.Reflection
 Imports System.Threading
@@ -85,7 +87,7 @@ Namespace PosServer
                     Throw New InvalidOperationException("No web method at " & context.Request.Url.AbsolutePath & " for SOAPAction " & action)
                 End If
                 Dim args() As Object
-                Using reader As XmlReader = XmlReader.Create(context.Request.InputStream)
+                Using reader As XmlReader = XmlReader.Create(context.Request.InputStream, New XmlReaderSettings With {.CheckCharacters = False})
                     reader.ReadToFollowing("Body", SoapNs)
                     reader.Read()
                     reader.MoveToContent()
@@ -127,7 +129,7 @@ Namespace PosServer
 
         Function Envelope(content As Action(Of XmlWriter)) As Byte()
             Dim stream As New IO.MemoryStream()
-            Using writer As XmlWriter = XmlWriter.Create(stream, New XmlWriterSettings With {.Encoding = New Text.UTF8Encoding(False)})
+            Using writer As XmlWriter = XmlWriter.Create(stream, New XmlWriterSettings With {.Encoding = New Text.UTF8Encoding(False), .CheckCharacters = False})
                 writer.WriteStartElement("soap", "Envelope", SoapNs)
                 writer.WriteStartElement("soap", "Body", SoapNs)
                 content(writer)

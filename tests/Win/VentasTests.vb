@@ -1,4 +1,5 @@
 Imports System.Windows.Forms
+Imports Garnevik.PuntoVenta.Library.Common.Logistics
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
 Imports Garnevik.PuntoVenta.Win
 Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
@@ -144,5 +145,27 @@ Namespace Win
                    End Sub)
         End Sub
 
+        ' A card payment on the First Data component (its stand-in): the approved transaction's record holds its values,
+        ' and the voucher reads them back with the sale.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub FirstDataPaymentSavesItsRecord(mode As OperationMode)
+            Ui.Run(Sub()
+                       OpenSales(mode)
+                       Dim component As Process = Process.Start(New ProcessStartInfo("mono", "FirstDataComponent.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                       Try
+                           component.StandardOutput.ReadLine()
+                           Dim pago As New FirstDataIntegration(TipoOperacionPinPad.Venta, Logistics.VentaPrueba.Nueva("2087", {{"DES-001", 1}}), 58.5)
+                           Assert.True(pago.sendRequest(), pago.Message)
+                           Assert.True(pago.SaveRequest())
+                           Dim voucher As DataRow = FirstData.GetReporte(pago.clv_firstdata).Tables("FirstData").Rows(0)
+                           Assert.Equal({pago.Num_autorizacion.Value, pago.Pan.Value, "5850", "Nota"}, {voucher("NumAutorizacion"), voucher("Pan"), voucher("MontoTotal"), voucher("Mov")})
+                       Finally
+                           If Not component.HasExited Then component.Kill()
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
     End Class
 End Namespace
