@@ -366,13 +366,14 @@ SELECT v.ID, v.Mov, v.MovID, v.Estatus, v.FechaEmision, v.Cliente, c.Nombre, c.R
 CREATE PROCEDURE POSSPVentaPedimentos(IN ID INT)
 SELECT d.ID, d.Renglon, d.Articulo, d.Cantidad, CAST(NULL AS CHAR(30)) AS Pedimento FROM DetalleVenta d WHERE d.ID = ID //
 
--- The customer's concluded returns with the balance that payments have not used yet.
+-- The customer's concluded returns with the balance that payments in a credit-note form (type 3) have not used yet.
 CREATE PROCEDURE POSSPVentasGetNotasCredito(IN Cliente VARCHAR(32))
 SELECT * FROM (
     SELECT v.ID, v.Mov, v.MovID, v.FechaEmision, v.Cliente,
-           v.Importe * (1 - v.DescuentoGlobal / 100) + v.Impuestos - IFNULL((SELECT SUM(IF(c.Referencia1 = v.MovID, c.Importe1, 0)
-               + IF(c.Referencia2 = v.MovID, c.Importe2, 0) + IF(c.Referencia3 = v.MovID, c.Importe3, 0)
-               + IF(c.Referencia4 = v.MovID, c.Importe4, 0) + IF(c.Referencia5 = v.MovID, c.Importe5, 0)) FROM VentaCobro c), 0) AS Total
+           v.Importe * (1 - v.DescuentoGlobal / 100) + v.Impuestos - IFNULL((SELECT SUM(IF(c.Referencia1 = v.MovID AND c.FormaCobro1 = f.FormaPago, c.Importe1, 0)
+               + IF(c.Referencia2 = v.MovID AND c.FormaCobro2 = f.FormaPago, c.Importe2, 0) + IF(c.Referencia3 = v.MovID AND c.FormaCobro3 = f.FormaPago, c.Importe3, 0)
+               + IF(c.Referencia4 = v.MovID AND c.FormaCobro4 = f.FormaPago, c.Importe4, 0) + IF(c.Referencia5 = v.MovID AND c.FormaCobro5 = f.FormaPago, c.Importe5, 0))
+               FROM VentaCobro c JOIN FormasPago f ON f.Tipo = 3), 0) AS Total
       FROM Ventas v
      WHERE v.Cliente = Cliente AND v.Mov IN ('Devolucion Venta', 'Dev Electronica') AND v.Estatus = 'CONCLUIDO') NotasCredito
  WHERE Total > 0 //

@@ -5,10 +5,11 @@ Namespace Logistics
     Public Class CobroTests
 
         ' The payment screen: the sale's record, an amount in the first free form of payment, saved.
-        Private Shared Sub Cobrar(id As Integer, formaPago As String, importe As Decimal, Optional slot As Integer = 1)
+        Private Shared Sub Cobrar(id As Integer, formaPago As String, importe As Decimal, Optional slot As Integer = 1, Optional referencia As String = Nothing)
             Dim ds As DataSet = VentaCobro.GetRecord(id)
             ds.Tables("VentaCobro").Rows(0)("FormaCobro" & slot) = formaPago
             ds.Tables("VentaCobro").Rows(0)("Importe" & slot) = importe
+            ds.Tables("VentaCobro").Rows(0)("Referencia" & slot) = referencia
             ds.Tables("VentaCobro").Rows(0)("Cajero") = "A001"
             Dim pk As String = CStr(id)
             Assert.True(VentaCobro.SaveRecord(pk, ds))
@@ -51,6 +52,22 @@ Namespace Logistics
             Ventas.RegistraLealtad(id, otorgados, redimidos, 444)
             Assert.Equal(44.0, CDbl(VentaPrueba.Encabezado(id)("PuntosOtorgados")))
             Assert.Equal(444.0, CDbl(Clientes.GetRecord(clave, 1).Tables("Clientes").Rows(0)("SaldoPuntos")))
+        End Sub
+
+        ' A posted return is offered as a credit note until a payment in the credit-note form takes it; a card payment
+        ' whose reference happens to be the note's MovID leaves it whole.
+        <Fact>
+        Public Sub CreditNoteIsOfferedUntilAPaymentTakesIt()
+            Dim mensaje As String = String.Empty
+            Dim devolucion As Integer = VentaPrueba.Nueva("2087", {{"DES-001", 1}}, "Devolucion Venta")
+            Assert.Equal(ProcessResult.Correcto, Ventas.Procesar(devolucion, mensaje, False, False, ""))
+            Dim movID As String = CStr(VentaPrueba.Encabezado(devolucion)("MovID"))
+            Dim nota As Func(Of DataRow()) = Function() Ventas.GetNotasCredito("2087").Tables(0).Select("MovID = '" & movID & "'")
+            Dim id As Integer = VentaPrueba.Nueva("2087", {{"DES-001", 1}})
+            Cobrar(id, "Tarjeta de Credito", 10D, 1, movID)
+            Assert.Equal(58D, CDec(nota()(0)("Total")))
+            Cobrar(id, "Nota de Credito", 48D, 2, movID)
+            Assert.Equal(10D, CDec(nota()(0)("Total")))
         End Sub
 
         <Fact>
