@@ -70,10 +70,10 @@ INSERT INTO Precios (Articulo, ListaPrecios, Precio, PrecioAsociado) VALUES
     ('FLETE', 0, 20, NULL), ('FLETE', 1, 20, NULL), ('FLETE', 2, 20, NULL), ('FLETE', 3, 20, NULL), ('FLETE', 4, 20, NULL);
 
 INSERT INTO Existencias (Almacen, Articulo, Existencia) VALUES
-    ('ALM01', 'TAL-001', 10), ('ALM02', 'TAL-001', 5),
-    ('ALM01', 'SIE-001', 8), ('ALM02', 'SIE-001', 4),
-    ('ALM01', 'DES-001', 50), ('ALM02', 'DES-001', 20),
-    ('ALM01', 'LIJ-001', 6), ('ALM02', 'LIJ-001', 3);
+    ('ALM01', 'TAL-001', 10), ('ALM02', 'TAL-001', 5), ('01', 'TAL-001', 5),
+    ('ALM01', 'SIE-001', 8), ('ALM02', 'SIE-001', 4), ('01', 'SIE-001', 4),
+    ('ALM01', 'DES-001', 50), ('ALM02', 'DES-001', 20), ('01', 'DES-001', 20),
+    ('ALM01', 'LIJ-001', 6), ('ALM02', 'LIJ-001', 3), ('01', 'LIJ-001', 3);
 
 DELIMITER //
 
