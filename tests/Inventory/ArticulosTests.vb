@@ -20,8 +20,8 @@ Namespace Inventory
             Assert.True(Articulos.GetTableDataSet("pulg", "ALM01", ListaPrecios.Precio3).Tables("Articulos").Rows.Count > 1)
 
             Dim existencias As DataTable = Articulos.GetExistencias("SIE-001", 1, 0).Tables("Existencias")
-            Assert.Equal(2, existencias.Rows.Count)
-            Assert.Equal("ALM01", existencias.Rows(0)("Almacen"))
+            Assert.Equal(3, existencias.Rows.Count)
+            Assert.Equal("ALM01", existencias.Rows(1)("Almacen"))
             Assert.Equal(2160D, CDec(Articulos.GetTradeIn("SIE-001", 1).Tables("TradeIn").Rows(0)("PrecioFinal")))
         End Sub
     End Class

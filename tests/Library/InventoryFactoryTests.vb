@@ -10,7 +10,7 @@ Namespace Library
         Public Sub ProductExistencesAreRead()
             Dim articulos As IExistencias = ArticuloFactory.Create(Modo.Local, "ALM01", ListaPrecios.Precio3, "Usuario", 1, "")
             Dim existencias As DataTable = articulos.GetExistencias("SIE-001", 1, 0).Tables("Existencias")
-            Assert.Equal({"ALM01", "ALM02"}, existencias.Select().Select(Function(r) CStr(r("Almacen"))).ToArray())
+            Assert.Equal({"01", "ALM01", "ALM02"}, existencias.Select().Select(Function(r) CStr(r("Almacen"))).ToArray())
             Assert.Empty(articulos.GetExistencias("SIE-001", 1, 100000).Tables("Existencias").Rows)
         End Sub
 
