@@ -294,5 +294,7 @@ INSERT INTO DetalleJornada (Jornada, Dia, Entrada, Salida, KNComida) VALUES
     ('MATUTINO', 4, '09:00', '17:00', 1), ('MATUTINO', 5, '09:00', '17:00', 1), ('MATUTINO', 6, '09:00', '14:00', 0),
     ('VESPERTINO', 1, '13:00', '21:00', 1), ('VESPERTINO', 2, '13:00', '21:00', 1), ('VESPERTINO', 3, '13:00', '21:00', 1),
     ('VESPERTINO', 4, '13:00', '21:00', 1), ('VESPERTINO', 5, '13:00', '21:00', 1);
-INSERT INTO Personal (Personal, NombreCompleto, Sucursal, Jornada, Departamento) VALUES
-    (1, 'Juan Perez Lopez', 1, 'MATUTINO', 'Ventas');
+-- The fingerprint is enrolled in the form the DPFP stand-in keeps a template: its header and the SHA-256 of the
+-- finger's name in capitals (here 'Indice derecho'), in base 64.
+INSERT INTO Personal (Personal, NombreCompleto, Sucursal, Jornada, Departamento, FingerPrint) VALUES
+    (1, 'Juan Perez Lopez', 1, 'MATUTINO', 'Ventas', TO_BASE64(CONCAT('DPFPSTUB', UNHEX(SHA2('INDICE DERECHO', 256)))));

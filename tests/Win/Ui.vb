@@ -133,13 +133,15 @@ Namespace Win
             timer.Start()
         End Sub
 
-        ''' <summary>Answers the next message box with its button of that text.</summary>
-        Sub Reply(button As String)
+        ''' <summary>Answers the next message box with its button of that text; or the next input box of that title, with
+        ''' the text typed in.</summary>
+        Sub Reply(button As String, Optional title As String = Nothing, Optional text As String = Nothing)
             Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
-                                       Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                       Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) If(title Is Nothing, f.GetType().Name = "MessageBoxForm", f.Text = title))
                                        If box Is Nothing Then Return
                                        timer.Dispose()
+                                       If text IsNot Nothing Then box.Controls.OfType(Of TextBox)().Single().Text = text
                                        box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
                                    End Sub
             timer.Start()

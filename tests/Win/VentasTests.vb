@@ -167,5 +167,30 @@ Namespace Win
                        End Try
                    End Sub)
         End Sub
+        ' Points (the redemption form of payment) are taken once the redeeming employee's fingerprint verifies: the
+        ' seed's employee 1, finger "Indice derecho"; the payment's reference is the employee.
+        <Fact>
+        Public Sub PointsPaidAfterTheStaffFingerprintVerifies()
+            Ui.Run(Sub()
+                       OpenSales(OperationMode.Local)
+                       Try
+                           Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                           Ui.Answer(Of frmVerifyFingerPrint)(Sub(huella)
+                                                                                                  Ui.Reply("OK", "Lector de huellas", "Indice derecho")
+                                                                                                  huella.VerificationControl1.Controls.OfType(Of Button)().Single().PerformClick()
+                                                                                              End Sub)
+                                                           cobro.CobroDataControl1.cmbFormaPago.Value = "Puntos"
+                                                           cobro.CobroDataControl1.numImporte.Value = 58
+                                                           cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                           Dim pago As DataRow = cobro.CobroDataControl1.DataSet.Tables("VentaCobro").Rows(0)
+                                                           Assert.Equal({"Puntos", "1"}, {pago("FormaCobro1"), pago("Referencia1")})
+                                                           Ui.Command(cobro, "commandManager", "cmdSave")
+                                                       End Sub)
+                           Assert.True(New CobroDataForm With {.SaldoPuntos = 100}.Edit(CStr(Logistics.VentaPrueba.Nueva("1001", {{"DES-001", 1}})), False, False, False, True))
+                       Finally
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
     End Class
 End Namespace
