@@ -1,4 +1,5 @@
 Imports System.Windows.Forms
+Imports Garnevik.PuntoVenta.Library.Common.Logistics
 Imports Garnevik.PuntoVenta.Library.Common.Utilities
 Imports Garnevik.PuntoVenta.Win
 Imports Settings = Garnevik.PuntoVenta.Win.My.MySettings
@@ -33,7 +34,8 @@ Namespace Win
         End Function
 
         ' A ticket: codes typed in txtArticulo (an unknown one adds nothing and says so), a quantity changed in the grid,
-        ' a line deleted from its menu, the totals after each; processed with a cash payment, the list shows it CONCLUIDO.
+        ' a line deleted from its menu, the totals after each; processed with a coupon applied and deleted, then a cash
+        ' payment, the list shows it CONCLUIDO.
         <Theory>
         <InlineData(OperationMode.Local)>
         <InlineData(OperationMode.Remoto)>
@@ -68,11 +70,16 @@ Namespace Win
 
                                    c.cmbAgente.Value = "A001"
                                    Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                                   cobro.CobroDataControl1.txtCupon.Text = "CUPON-0001"
+                                                                   cobro.CobroDataControl1.cmdApply.PerformClick()
+                                                                   Ui.Reply("Yes")
+                                                                   cobro.CobroDataControl1.cmdDeleteCupon.PerformClick()
+                                                                   Assert.Equal("Cupon CUPON-0001 cancelado", cobro.CobroDataControl1.lblAplicacion.Text)
                                                                    cobro.CobroDataControl1.numImporte.Value = 200
                                                                    cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   Ui.Reply("No")
                                                                    Ui.Command(cobro, "commandManager", "cmdSave")
                                                                End Sub)
-                                   Ui.Reply("No")
                                    Ui.Command(f, "commandManager", "cmdProcess")
                                    id = c.PrimaryKey
                                End Sub)
@@ -138,5 +145,52 @@ Namespace Win
                    End Sub)
         End Sub
 
+        ' A card payment on the First Data component (its stand-in): the approved transaction's record holds its values,
+        ' and the voucher reads them back with the sale.
+        <Theory>
+        <InlineData(OperationMode.Local)>
+        <InlineData(OperationMode.Remoto)>
+        Public Sub FirstDataPaymentSavesItsRecord(mode As OperationMode)
+            Ui.Run(Sub()
+                       OpenSales(mode)
+                       Dim component As Process = Process.Start(New ProcessStartInfo("mono", "FirstDataComponent.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                       Try
+                           component.StandardOutput.ReadLine()
+                           Dim pago As New FirstDataIntegration(TipoOperacionPinPad.Venta, Logistics.VentaPrueba.Nueva("2087", {{"DES-001", 1}}), 58.5)
+                           Assert.True(pago.sendRequest(), pago.Message)
+                           Assert.True(pago.SaveRequest())
+                           Dim voucher As DataRow = FirstData.GetReporte(pago.clv_firstdata).Tables("FirstData").Rows(0)
+                           Assert.Equal({pago.Num_autorizacion.Value, pago.Pan.Value, "5850", "Nota"}, {voucher("NumAutorizacion"), voucher("Pan"), voucher("MontoTotal"), voucher("Mov")})
+                       Finally
+                           If Not component.HasExited Then component.Kill()
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
+        ' Points (the redemption form of payment) are taken once the redeeming employee's fingerprint verifies: the
+        ' seed's employee 1, finger "Indice derecho"; the payment's reference is the employee.
+        <Fact>
+        Public Sub PointsPaidAfterTheStaffFingerprintVerifies()
+            Ui.Run(Sub()
+                       OpenSales(OperationMode.Local)
+                       Try
+                           Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                           Ui.Answer(Of frmVerifyFingerPrint)(Sub(huella)
+                                                                                                  Ui.Reply("OK", "Lector de huellas", "Indice derecho")
+                                                                                                  huella.VerificationControl1.Controls.OfType(Of Button)().Single().PerformClick()
+                                                                                              End Sub)
+                                                           cobro.CobroDataControl1.cmbFormaPago.Value = "Puntos"
+                                                           cobro.CobroDataControl1.numImporte.Value = 58
+                                                           cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                           Dim pago As DataRow = cobro.CobroDataControl1.DataSet.Tables("VentaCobro").Rows(0)
+                                                           Assert.Equal({"Puntos", "1"}, {pago("FormaCobro1"), pago("Referencia1")})
+                                                           Ui.Command(cobro, "commandManager", "cmdSave")
+                                                       End Sub)
+                           Assert.True(New CobroDataForm With {.SaldoPuntos = 100}.Edit(CStr(Logistics.VentaPrueba.Nueva("1001", {{"DES-001", 1}})), False, False, False, True))
+                       Finally
+                           CloseSales()
+                       End Try
+                   End Sub)
+        End Sub
     End Class
 End Namespace
