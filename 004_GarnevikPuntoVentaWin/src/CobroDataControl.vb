@@ -358,7 +358,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
                         ' blnCancel is set by the worker when the pinpad charge fails or throws.
                         ' The slot is then left untouched.
                         If blnCancel Then Exit Sub
-                    Case Utilities.TipoIntegracion.Ninguna, Utilities.TipoIntegracion.TerminalBancaria
+                    Case Utilities.TipoIntegracion.NoIntegrado
                         ControlApp.ControlApplication.BallonMsg("Para utilizar una forma de pago Integrada debe indicar en Opciones el tipo de integracion", "", ToolTipIcon.Error)
                         Exit Sub
                 End Select

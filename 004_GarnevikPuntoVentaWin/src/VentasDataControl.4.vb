@@ -410,11 +410,11 @@ Partial Public NotInheritable Class VentasDataControl
 
                 ' Without a terminal integration a card payment cannot be reversed, so the
                 ' cancellation is refused.
-                Case Library.Common.Utilities.TipoIntegracion.None
+                Case Library.Common.Utilities.TipoIntegracion.NoIntegrado
                     strMessage = ControlApp.ControlApplication.AppResources.GetString("SaleErrorCancelPinPad")
                     Return False
 
-                Case Library.Common.Utilities.TipoIntegracion.Bancomer, Library.Common.Utilities.TipoIntegracion.Banorte
+                Case Library.Common.Utilities.TipoIntegracion.Bancomer, Library.Common.Utilities.TipoIntegracion.FirstData
                     Dim objCobro As Library.IDataClass
 
                     objCobro = Library.Logistics.CobroFactory.Create(My.Settings.OperationMode, My.Settings.WebServiceURL)

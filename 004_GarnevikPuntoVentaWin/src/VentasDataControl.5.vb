@@ -134,12 +134,12 @@ Partial Public NotInheritable Class VentasDataControl
                             If SqlValidators.doZeroIfDBNull(dr("Tipo" & i.ToString)) <> 0 Then
                                 If dr("Tipo" & i.ToString) = TipoFormaPago.Tarjeta_de_credito Then
                                     Select Case My.Settings.Integracion
-                                        Case TipoIntegracion.BBVA
+                                        Case TipoIntegracion.Bancomer
                                             ' Referencia must convert to Long. If CLng fails, the
                                             ' Catch shows the message and no further receipts
                                             ' print.
                                             BancomerIntegration.PrintReceipt(CLng(dr("Referencia" & i.ToString)))
-                                        Case TipoIntegracion.BANDPASS
+                                        Case TipoIntegracion.FirstData
                                             FirstDataIntegration.PrintReceipt(CLng(dr("Referencia" & i.ToString)), My.Settings.FirstCopiesVoucher)
                                     End Select
                                 End If

@@ -24,7 +24,7 @@ Partial Public NotInheritable Class VentasDataControl
     Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         Select Case My.Settings.Integracion
-            Case TipoIntegracion.ECR
+            Case TipoIntegracion.Bancomer
                 Dim bncm As New BancomerIntegration(TipoTransaccion.CancelacionVenta, CType(e.Argument, CobroInfo).Referencia, PrimaryKey, CType(e.Argument, CobroInfo).Importe, TipoMesesSinIntereses.SinPromocion)
                 Try
                     ' In this single-line If, everything after Else (balloon, flag, Return) runs
@@ -40,7 +40,7 @@ Partial Public NotInheritable Class VentasDataControl
 
                 End Try
 
-            Case TipoIntegracion.PinPad
+            Case TipoIntegracion.FirstData
                 '   firstdata
 
                 Try

@@ -338,7 +338,7 @@ Public NotInheritable Class VentasGridEXView
         Me.cmdMovSeparator9.Visible = Me.cmdServicio.Visible
 
         'Bancomer Commands
-        cmdLoadKeys.Enabled = ((My.Settings.Integracion = TipoIntegracion.BancomerApplinet) And (ControlApp.ControlApplication.KeysLoaded = False))
+        cmdLoadKeys.Enabled = ((My.Settings.Integracion = TipoIntegracion.Bancomer) And (ControlApp.ControlApplication.KeysLoaded = False))
     End Sub
 
     Private Sub GridEX_MouseDown(sender As Object, e As MouseEventArgs) Handles GridEX.MouseDown

@@ -690,7 +690,7 @@ Partial Public NotInheritable Class frmMain
                                         , "", ToolTipIcon.Error)
                     End Try
 
-                Case Utilities.TipoIntegracion.Prosa
+                Case Utilities.TipoIntegracion.FirstData
                     Try
                         ResetStatusBarInfo(ControlApp.ControlApplication.AppResources.GetString("PinPadLoading"))
                     Catch ex As Exception

@@ -158,15 +158,17 @@ Namespace Win
                            Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
                            Ui.Answer(Of frmOptions)(Sub(f)
                                                         Assert.True(f.optRemoto.Checked)
+                                                        Assert.Equal({"NoIntegrado", "Bancomer", "Verifone", "FirstData"},
+                                                                     f.cmbIntegracion.Items.Cast(Of Object).Select(Function(i) f.cmbIntegracion.GetItemText(i)))
                                                         Assert.Equal({TipoIntegracion.Bancomer, ListaPrecios.Precio3, 1},
                                                                      {f.cmbIntegracion.SelectedItem, f.cmbListaPrecios.SelectedItem, f.cmbSucursal.Value})
                                                         f.optLocal.Checked = True
-                                                        f.cmbIntegracion.SelectedItem = TipoIntegracion.Verifone
+                                                        f.cmbIntegracion.SelectedItem = TipoIntegracion.FirstData
                                                         f.cmbListaPrecios.SelectedItem = ListaPrecios.Precio4
                                                         f.btnOK.PerformClick()
                                                     End Sub)
                            Ui.Click(main, "cmdOptions")
-                           Assert.Equal({OperationMode.Local, TipoIntegracion.Verifone, ListaPrecios.Precio4, 1}, saved)
+                           Assert.Equal({OperationMode.Local, TipoIntegracion.FirstData, ListaPrecios.Precio4, 1}, saved)
                            Assert.IsType(Of LUsuario)(UsuarioFactory.Create(Settings.Default.OperationMode, "admin", "admin", Settings.Default.WebServiceURL))
                        Finally
                            RemoveHandler Settings.Default.SettingsSaving, saving

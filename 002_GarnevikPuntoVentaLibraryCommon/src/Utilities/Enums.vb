@@ -228,17 +228,7 @@ Namespace Utilities
         ''' </summary>
         Bancomer
         Verifone
-        None = NoIntegrado
-        Ninguna = NoIntegrado
-        TerminalBancaria = NoIntegrado
-        BBVA = Bancomer
-        BancomerApplinet = Bancomer
-        ECR = Bancomer
         FirstData = 3
-        Banorte = FirstData
-        PinPad = FirstData
-        BANDPASS = FirstData
-        Prosa = FirstData
 
     End Enum
 
