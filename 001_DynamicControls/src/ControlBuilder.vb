@@ -16,6 +16,7 @@ Public Class ControlBuilder
                                   ByVal Name As String) As Windows.Forms.Control
         Dim ret As Control
         Dim objType As Type = Type.GetType(FullReference)
+        If objType Is Nothing Then objType = GetType(Control).Assembly.GetType(FullReference)
         ret = Assembly.GetAssembly(objType).CreateInstance(objType.FullName())
         ' GetParameters finds each control by this name, so names must be unique within the panel.
         ret.Name = Name
