@@ -150,6 +150,9 @@ Public Class DynamicPanel
     End Property
 
     Private Sub OnParametersSourceChange()
+        For idx As Integer = TableControls.Controls.Count - 1 To 0 Step -1
+            TableControls.Controls(idx).Dispose()
+        Next
         TableControls.Controls.Clear()
         ' One row per parameter plus one more; five parameters give six rows.
         TableControls.RowCount = mParametersSource.Rows.Count + 1
