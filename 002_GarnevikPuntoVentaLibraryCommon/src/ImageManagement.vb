@@ -38,11 +38,11 @@ Public Class ImageManagement
     Public Shared Function GetImageFromPath(path As String, ByRef foto As Byte()) As Bitmap
 
         Try
-            Dim fs As New FileStream(path, FileMode.Open)
+            Dim fs As New FileStream(path, FileMode.Open, FileAccess.Read)
             Dim file As New FileInfo(path)
             Dim numBytes As Long = Convert.ToInt32(file.Length)
 
-            Dim data As Byte() = New Byte(numBytes) {}
+            Dim data As Byte() = New Byte(numBytes - 1) {}
 
             fs.Read(data, 0, numBytes)
             fs.Close()
