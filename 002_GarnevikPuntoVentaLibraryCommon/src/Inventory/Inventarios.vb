@@ -274,7 +274,7 @@ Public Class Inventarios
         Dim cmd As DbCommand = db.GetStoredProcCommand("POSSPInventariosOpcionesAfectar")
         db.AddInParameter(cmd, "@ID", DbType.Int32, PrimaryKey)
 
-        Dim rdr As IDataReader = db.ExecuteReader(cmd)
+        Using rdr As IDataReader = db.ExecuteReader(cmd)
         ' Only the first row is read. With no rows, the default OpcionesAfectar is returned.
         While rdr.Read()
             oOpcionesAfectar.Accion = rdr("Accion")
@@ -284,6 +284,7 @@ Public Class Inventarios
             oOpcionesAfectar.GeneraMov = doZeroStringIfDBNull(rdr("GeneraMov"))
             Exit While
         End While
+        End Using
 
         Return oOpcionesAfectar
     End Function
