@@ -531,8 +531,7 @@ Public Class Clientes
             db.AddOutParameter(dbCommand, "@Disponible", DbType.Int32, Integer.MaxValue)
 
             db.ExecuteScalar(dbCommand)
-            ' A DBNull @Disponible fails this conversion. The catch below then returns False and
-            ' leaves Disponible unchanged.
+            ' A DBNull @Disponible fails this conversion, and the catch below passes the error on.
             Disponible = db.GetParameterValue(dbCommand, "@Disponible")
 
             If Disponible = 0 Then
@@ -541,9 +540,8 @@ Public Class Clientes
                 Return False
             End If
         Catch ex As Exception
-            ' An error returns False, the same as a nonzero Disponible. A caller that branches on
-            ' Disponible sees whatever value it held before the call.
-            Return False
+            ' An error is passed on to the caller, so it is never taken for a completed check.
+            Throw
         End Try
     End Function
 
@@ -559,8 +557,8 @@ Public Class Clientes
 
             Return Disponible
         Catch ex As Exception
-            ' On failure this returns 0, which cannot be told apart from a real zero result.
-            Return 0
+            ' On failure the error is passed on, so it is not mistaken for a real zero result.
+            Throw
         End Try
     End Function
 
@@ -574,9 +572,9 @@ Public Class Clientes
         tarjeta = tarjeta.Replace(" ", "")
 
         ' And evaluates both sides from left to right. So Disponible > 0 reads the value the call
-        ' has just written through ByRef. The call returns False for any nonzero Disponible and on
-        ' errors, so this branch runs when the check reported a positive Disponible. Only on this
-        ' path is the card validated before saving.
+        ' has just written through ByRef. The call returns False for any nonzero Disponible, so this
+        ' branch runs when the check reported a positive Disponible. Only on this path is the card
+        ' validated before saving.
         If Not AltaClienteFrecuenteVirtual(Sucursal, cliente, Disponible) And Disponible > 0 Then
             If ValidaTarjeta(cliente, tarjeta, strMessage) Then
                 For Each drw As DataRow In ds.Tables(TableName).Rows    'Prefija la tarjeta al Cliente.
