@@ -173,6 +173,7 @@ Public Class Cupones
         db.AddInParameter(dbCommand, "@aplicado", DbType.Boolean, "aplicado", DataRowVersion.Current)
         db.AddInParameter(dbCommand, "@fecha_aplicacion", DbType.DateTime, "fecha_aplicacion", DataRowVersion.Current)
         db.AddOutParameter(dbCommand, "@" & cPrimaryKey, DbType.Int64, 32)
+        dbCommand.Parameters("@" & cPrimaryKey).SourceColumn = cPrimaryKey
 
         Return dbCommand
     End Function
