@@ -53,7 +53,7 @@ Public Class DireccionesEntrega
     Public Shared Function GetTableDataSet(ByVal Cliente As String, Optional ByVal tableName As String = "DireccionesEntrega") As DataSet
         Try
             Dim ds As DataSet = New DataSet()
-            GetTableDataSet(ds, Cliente, tableName)
+            LoadTable(ds, Cliente, tableName)
             Return CType(Utility.UnspecifyDataSet(ds), DataSet)
         Catch e As Exception
             If ExceptionPolicy.HandleException(e, "Exception Policy") Then
@@ -63,14 +63,18 @@ Public Class DireccionesEntrega
         End Try
     End Function
 
+    Private Shared Sub LoadTable(ByVal ds As DataSet, ByVal Cliente As String, ByVal tableName As String)
+        Dim db As Database = DatabaseFactory.CreateDatabase()
+        Dim dbCommand As DbCommand = db.GetStoredProcCommand("POSSPDireccionesEntregaSelect")
+        ' Cliente is sent here as Unicode text, while the write and delete commands send it as
+        ' fixed-length non-Unicode.
+        db.AddInParameter(dbCommand, "@Cliente", DbType.String, Cliente)
+        db.LoadDataSet(dbCommand, ds, tableName)
+    End Sub
+
     Public Shared Sub GetTableDataSet(ByRef ds As DataSet, ByVal Cliente As String, Optional ByVal tableName As String = "DireccionesEntrega")
         Try
-            Dim db As Database = DatabaseFactory.CreateDatabase()
-            Dim dbCommand As DbCommand = db.GetStoredProcCommand("POSSPDireccionesEntregaSelect")
-            ' Cliente is sent here as Unicode text, while the write and delete commands send it as
-            ' fixed-length non-Unicode.
-            db.AddInParameter(dbCommand, "@Cliente", DbType.String, Cliente)
-            db.LoadDataSet(dbCommand, ds, tableName)
+            LoadTable(ds, Cliente, tableName)
         Catch e As Exception
             If ExceptionPolicy.HandleException(e, "Exception Policy") Then
                 Throw
