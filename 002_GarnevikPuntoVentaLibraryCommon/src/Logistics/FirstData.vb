@@ -107,7 +107,7 @@ Namespace Logistics
             db.AddInParameter(cmd, "@response", System.Data.DbType.AnsiString, "response", DataRowVersion.Current)
             db.AddInParameter(cmd, "@Operacion", System.Data.DbType.AnsiString, "Operacion", DataRowVersion.Current)
             db.AddInParameter(cmd, "@Resultado", System.Data.DbType.AnsiString, "Resultado", DataRowVersion.Current)
-            db.AddInParameter(cmd, "@InfoTrasnsaccion", System.Data.DbType.AnsiString, "InfoTrasnsaccion", DataRowVersion.Current)
+            db.AddInParameter(cmd, "@InfoTrasnsaccion", System.Data.DbType.AnsiString, "InfoTransaccion", DataRowVersion.Current)
             db.AddInParameter(cmd, "@ModoIngreso", System.Data.DbType.AnsiString, "ModoIngreso", DataRowVersion.Current)
             db.AddInParameter(cmd, "@Banco", System.Data.DbType.AnsiString, "Banco", DataRowVersion.Current)
             db.AddInParameter(cmd, "@Afiliacion", System.Data.DbType.AnsiString, "Afiliacion", DataRowVersion.Current)
