@@ -146,6 +146,7 @@ Namespace Logistics
             db.AddInParameter(dbcInsertCommand, "@sp_aplicacion", DbType.AnsiString, "sp_aplicacion", DataRowVersion.Current)
             ' The insert procedure reports the new key through this output parameter.
             db.AddOutParameter(dbcInsertCommand, "@clv_promocion", DbType.Int64, 32)
+            dbcInsertCommand.Parameters("@clv_promocion").SourceColumn = cPrimaryKey
 
             Return dbcInsertCommand
         End Function
