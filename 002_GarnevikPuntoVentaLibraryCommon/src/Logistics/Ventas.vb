@@ -349,7 +349,7 @@ Public Class Ventas
 
         db.AddInParameter(dbCommand, "@ID", DbType.Int32, PrimaryKey)
 
-        Dim dr As IDataReader = db.ExecuteReader(dbCommand)
+        Using dr As IDataReader = db.ExecuteReader(dbCommand)
 
         ' Only the first row is used. If the procedure returns no rows, the object comes back as
         ' constructed, without Accion or Base.
@@ -362,6 +362,7 @@ Public Class Ventas
             objOpcionesAfectar.GeneraMovimiento = CBool(SqlValidators.doFalseIfDBNull(dr("GeneraMovimiento")))
             Exit Do
         Loop
+        End Using
 
         Return objOpcionesAfectar
     End Function
@@ -426,7 +427,7 @@ Public Class Ventas
 
                 Using image As New MemoryStream()
                     QRCode.BarCodeImage.Save(image, System.Drawing.Imaging.ImageFormat.Png)
-                    row("QRCode") = image.GetBuffer()
+                    row("QRCode") = image.ToArray()
                 End Using
             Next
         Catch ex As Exception
