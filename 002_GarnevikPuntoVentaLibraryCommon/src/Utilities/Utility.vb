@@ -50,7 +50,7 @@ Public Class Utility
     ''' MailFrom is only the display name. The sender address is fixed.
     ''' </summary>
     Public Shared Function SendEmail(ByVal MailTo As String, ByVal MailName As String, ByVal body As String, ByVal subject As String, Optional ByVal MailCC As String = "", Optional ByVal MailFrom As String = "GARNEVIK Notification Address") As Boolean
-        Dim MySMTPMailClient As System.Net.Mail.SmtpClient
+        Dim MySMTPMailClient As System.Net.Mail.SmtpClient = Nothing
         Dim oMsg As New System.Net.Mail.MailMessage
 
         Try
@@ -77,6 +77,7 @@ Public Class Utility
             Return False
         Finally
             oMsg.Dispose()
+            If MySMTPMailClient IsNot Nothing Then MySMTPMailClient.Dispose()
 
         End Try
     End Function
