@@ -27,7 +27,7 @@ Public Class VentaCFD
         Dim db As Database = DatabaseFactory.CreateDatabase()
         Dim command As DbCommand = db.GetStoredProcCommand("POSSPVentaCFDGenerarXML")
         db.AddInParameter(command, "@ID", DbType.Int32, ID)
-        Dim strXML As IDataReader = db.ExecuteReader(command)
+        Using strXML As IDataReader = db.ExecuteReader(command)
         Dim XML As New StringBuilder
 
         ' The first column of every row in every result set is appended in order with no
@@ -40,6 +40,7 @@ Public Class VentaCFD
         Loop While strXML.NextResult
 
         Return XML.ToString()
+        End Using
     End Function
 
     Private Shared Function GeneraCadenaOriginal(ByVal strXML As XmlDocument, ByVal XSLPath As String) As String
