@@ -15,7 +15,7 @@ Namespace Logistics
                     Return New LFirstData
                 Case Utilities.OperationMode.RemoteMode
                     ' A blank or whitespace-only url is rejected after trimming.
-                    If url.Trim() = "" Then Throw New System.Exception("Para el modo remoto se debe de establecer una URL válida")
+                    If url Is Nothing OrElse url.Trim() = "" Then Throw New System.Exception("Para el modo remoto se debe de establecer una URL válida")
                     Return New RFirstData(url)
                 Case Else
                     Return Nothing
