@@ -18,7 +18,7 @@ Public Class RDashboard
             _Fecha = fecha
             _Sucursal = sucursal
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
