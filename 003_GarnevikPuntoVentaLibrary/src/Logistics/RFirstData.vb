@@ -15,6 +15,7 @@ Public Class RFirstData
             ' endpoint.
             ws = New pos With {.Url = url}
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
