@@ -20,7 +20,7 @@ Public Class RVenta
             ' The price list is kept so record and report reads price detail lines the same way.
             _ListaPrecios = ListaPrecios
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
