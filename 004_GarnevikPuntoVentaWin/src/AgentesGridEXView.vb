@@ -26,7 +26,7 @@ Public NotInheritable Class AgentesGridEXView
                 Dim newForm As New AgentesDataForm
                 ' The wait cursor is dropped before each edit form opens.
                 Cursor.Current = Cursors.Default
-                oChanges = newForm.Edit(CType(oItem.GetRow.Cells(Library.Common.Logistics.Agentes.PrimaryKeyName).Value, String), Me.CanDelete, False, False, True)
+                If newForm.Edit(CType(oItem.GetRow.Cells(Library.Common.Logistics.Agentes.PrimaryKeyName).Value, String), Me.CanDelete, False, False, True) Then oChanges = True
             End If
         Next
 
