@@ -52,7 +52,7 @@ Public MustInherit Class ApplicationFolder
             viewRows = ControlApp.ConfigDataSet.FolderViews.Select("ParentFolder = '" & Me.GetType.FullName & "'")
             If viewRows.Length > 0 Then
                 For Each viewRow As ConfigDataSet.FolderViewsRow In viewRows
-                    Dim View As New FolderView(viewRow.ViewName, viewRow.ContentViewType, viewRow.LayoutName, Find(viewRow.ParentFolder))
+                    Dim View As New FolderView(viewRow.ViewName, viewRow.ContentViewType, viewRow.LayoutName, Me)
                     View.ReadingPaneLocation = viewRow.ReadingPaneLocation
                     mViews.Add(View)
                 Next
@@ -101,7 +101,7 @@ Public MustInherit Class ApplicationFolder
     Protected Overridable Sub CreateContentViewControl()
         If Not CurrentView Is Nothing Then
             mContentViewControl = CreateContentViewControl(CurrentView.ContentViewType)
-            mContentViewControl.LoadSettings()
+            If Not mContentViewControl Is Nothing Then mContentViewControl.LoadSettings()
         End If
     End Sub
     Protected Overridable Sub ReleaseContentView()
@@ -276,7 +276,7 @@ Public MustInherit Class ApplicationFolder
                     If Not mContentViewControl Is Nothing Then
                         ' The cached control is kept when the new view uses the same control type.
                         ' Otherwise it is released and rebuilt on next access.
-                        If Not mContentViewControl.GetType Is GetTypeOfView(Value.ContentViewType) Then
+                        If Value Is Nothing OrElse Not mContentViewControl.GetType Is GetTypeOfView(Value.ContentViewType) Then
                             ReleaseContentView()
                         End If
                     End If
