@@ -90,8 +90,8 @@ Public Class BancomerIntegration
         Me.Importe = Importe
         Me.dsBancomer = Me.IProxyBancomer.CreateRecord(clv_bancomer, Me.Sucursal, Me.Operador, CodigoTransaccion)
         ' The requested code is replaced by Devolucion, on a fresh record, only when the stored
-        ' fecha is before hoy and falls on a different day of the month.
-        If CDate(Me.DataRowView("fecha")) < CDate(Me.DataRowView("hoy")) AndAlso CDate(Me.DataRowView("fecha")).Day <> CDate(Me.DataRowView("hoy")).Day Then
+        ' fecha falls on an earlier calendar date than hoy.
+        If CDate(Me.DataRowView("fecha")).Date < CDate(Me.DataRowView("hoy")).Date Then
             Me.CodigoTransaccion = TipoTransaccion.Devolucion
             Me.dsBancomer = Me.IProxyBancomer.CreateRecord(-1, Me.Sucursal, Me.Operador, CodigoTransaccion)
         End If
@@ -588,10 +588,11 @@ Public Class BancomerIntegration
             _Message = Me.proxy.ClsResponse.C16_Leyenda
             Return True
         Catch ex As Exception
+            _Message = ex.Message
             Return False
         Finally
-            ' Runs on every path, including exceptions. On an exception _Message keeps its earlier
-            ' value, empty for a new instance.
+            ' Runs on every path, including exceptions. On an exception _Message holds the
+            ' exception text.
             Me.DataRowView("leyenda") = _Message
         End Try
     End Function
@@ -637,9 +638,10 @@ Public Class BancomerIntegration
     ''' </summary>
     Public Shared Sub PrintReceipt(ByVal clv_bancomer As Long)
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
+        Dim reporteBancomer As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
         Try
             Dim IProxyBancomer As Garnevik.PuntoVenta.Library.IPinpadIntegration = Library.Logistics.BancomerFactory.Create(My.Settings.OperationMode, My.Settings.WebServiceURL)
-            Dim reporteBancomer As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            reporteBancomer = New CrystalDecisions.CrystalReports.Engine.ReportDocument
             reporteBancomer.Load(Path.Combine(My.Settings.ReportsPath, "crPagareBancomer.rpt"))
             Dim dsVouchers As DataSet
 
@@ -655,7 +657,7 @@ Public Class BancomerIntegration
 
                 LugarParametro1 = reporteBancomer.DataDefinition.ParameterFields
                 Numerocopias = LugarParametro1.Item("TipoCopia")
-                ValorparaStored1 = Numerocopias.CurrentValues
+                ValorparaStored1 = New ParameterValues
                 Valordeparametro1 = New ParameterDiscreteValue
 
                 ' Only copies 1 to 3 get a label.
@@ -678,6 +680,8 @@ Public Class BancomerIntegration
             ' Errors are shown as a balloon and not rethrown, so the cursor reset below always
             ' runs.
             ControlApp.ControlApplication.BallonMsg(ex.Message, "", ToolTipIcon.Error)
+        Finally
+            If reporteBancomer IsNot Nothing Then reporteBancomer.Dispose()
         End Try
         Windows.Forms.Cursor.Current = Cursors.Default
 
