@@ -282,6 +282,8 @@ Public NotInheritable Class ClientesDataControl
             Else
                 Me.ErrorProvider1.SetError(Me.txtEmail, String.Empty)
             End If
+        Else
+            Me.ErrorProvider1.SetError(Me.txtEmail, String.Empty)
         End If
     End Sub
 
@@ -360,7 +362,7 @@ Public NotInheritable Class ClientesDataControl
             Case Keys.F6
                 ' Same guard as in CellEdited: F6 does nothing while the postal code cell is null
                 ' or blank.
-                If Not IsDBNull(row.Cells("CodigoPostal").Value) Then
+                If row IsNot Nothing AndAlso Not IsDBNull(row.Cells("CodigoPostal").Value) Then
                     If CType(row.Cells("CodigoPostal").Value, String).Trim() <> String.Empty Then
                         AutoCompletaCodigoPostal(row.Cells("CodigoPostal").Value, ICliente, row.Cells("Colonia").Value, row.Cells("Delegacion").Value, row.Cells("Poblacion").Value, row.Cells("Estado").Value, False)
                     End If
@@ -375,7 +377,7 @@ Public NotInheritable Class ClientesDataControl
             Exit Sub
         End If
 
-        Dim frm As New frmEnroll
+        Using frm As New frmEnroll
 
         Select Case frm.ShowDialog()
             Case DialogResult.OK
@@ -394,6 +396,7 @@ Public NotInheritable Class ClientesDataControl
                 Me.txtAsociado.Text = String.Empty
                 Exit Sub
         End Select
+        End Using
 
         Me.cmdBiometrico.Enabled = CType(dsAsociado.Tables(Clientes.AsociadosTableName).Rows.Count < Me.DataRowView("PersonasAutorizadas"), Boolean)
 
@@ -403,7 +406,7 @@ Public NotInheritable Class ClientesDataControl
         Select Case Me.grdAsociados.HitTest
             Case GridArea.Cell, GridArea.FilterRow
                 Cursor.Current = Cursors.WaitCursor
-                Dim frm As New frmEnroll
+                Using frm As New frmEnroll
 
                 Select Case frm.ShowDialog()
                     Case DialogResult.OK
@@ -413,6 +416,7 @@ Public NotInheritable Class ClientesDataControl
                     Case Else
                         Exit Sub
                 End Select
+                End Using
                 ' Commits the edited fingerprint cells into dsAsociado, which SaveData later
                 ' enrols.
                 Me.grdAsociados.UpdateData()
@@ -424,7 +428,7 @@ Public NotInheritable Class ClientesDataControl
     End Sub
 
     Private Sub btnEmailCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailCliente.Click
-        Dim frm As New frmClienteEmail
+        Using frm As New frmClienteEmail
         ' Pre-fills the dialog with the current email.
         frm.txtNewEmail.Text = lblEmailActivo.Text
 
@@ -457,6 +461,7 @@ Public NotInheritable Class ClientesDataControl
                     MessageBox.Show(ControlApplication.AppResources.GetString("InvalidEmail"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
         End Select
+        End Using
     End Sub
 
 End Class
