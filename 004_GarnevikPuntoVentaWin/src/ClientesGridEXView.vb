@@ -16,9 +16,9 @@ Public NotInheritable Class ClientesGridEXView
             If selectedGridItem.RowType = RowType.Record Then
                 Dim ClientesF As New ClientesDataForm
                 Cursor.Current = Cursors.Default
-                ' Result is overwritten for each record, so only the last dialog decides whether
-                ' the grid refreshes.
-                Result = ClientesF.Edit(selectedGridItem.GetRow().Cells(Library.Common.Logistics.Clientes.PrimaryKeyName).Value, CanDelete, False, False, True)
+                ' Result stays True once any dialog saves, so the grid refreshes if any record
+                ' was changed.
+                Result = ClientesF.Edit(selectedGridItem.GetRow().Cells(Library.Common.Logistics.Clientes.PrimaryKeyName).Value, CanDelete, False, False, True) OrElse Result
 
             End If
         Next
@@ -98,7 +98,7 @@ Public NotInheritable Class ClientesGridEXView
         If Row IsNot Nothing AndAlso Row.RowType = RowType.Record Then
             Select Case cmdKey
                 Case cmdClienteDefault.Key
-                    My.Settings.ClienteDefault = Row.Cells(Library.Common.Logistics.Clientes.PrimaryKeyName).Value
+                    My.Settings.ClienteDefault = Row.Cells(Library.Common.Logistics.Clientes.PrimaryKeyName).Value.ToString.Trim
             End Select
         End If
     End Sub
