@@ -135,7 +135,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
             End If
 
             Cursor.Current = Cursors.WaitCursor
-            Dim frm As New frmVerifyFingerPrint
+            Using frm As New frmVerifyFingerPrint
             With frm
                 .dsFingerPrint = dsReloj
                 .TipoTableName = Personal.TableName
@@ -149,6 +149,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
                 strMensaje = "No se pudo validar la identidad del Personal correspondiente."
                 Return False
             End If
+            End Using
         Else
             Return True
         End If
@@ -310,7 +311,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
         Dim intVeces As Integer = 1
         Dim bolDisp As Boolean
         ' Finds the slot (1 to 5) for this payment. Posicion wraps from 5 back to 1, and intVeces
-        ' counts the visits; the loop stops once intVeces reaches 10. When boolCierre is False,
+        ' counts the visits; the loop stops once intVeces reaches 11. When boolCierre is False,
         ' the first empty slot on the first lap is taken. When it is True, a slot already holding
         ' the same method is reused at any point, and an empty slot is accepted only from the
         ' second lap on (intVeces > 5). That way a repeated method is merged before a new slot is
@@ -333,7 +334,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
 
             ' If ListCierre is still False when the count runs out, no slot was free or matching,
             ' and the add is refused below.
-            bolDisp = ListCierre Or intVeces = 10 'cerrar cuando se haya recorrido
+            bolDisp = ListCierre Or intVeces = 11 'cerrar cuando se haya recorrido
         Loop Until bolDisp = True
 
         If Not ListCierre Then
@@ -530,7 +531,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
         opt3Meses.Enabled = chkFinanciamiento.Checked AndAlso CBool(ControlApp.ControlApplication.Catalogos.GetItem(CatalogoEnum.ConfAppNet, "1")("Meses3"))
         opt6Meses.Enabled = chkFinanciamiento.Checked AndAlso CBool(ControlApp.ControlApplication.Catalogos.GetItem(CatalogoEnum.ConfAppNet, "1")("Meses6"))
         opt12Meses.Enabled = chkFinanciamiento.Checked AndAlso CBool(ControlApp.ControlApplication.Catalogos.GetItem(CatalogoEnum.ConfAppNet, "1")("Meses12"))
-        opt3Meses.Checked = chkFinanciamiento.Checked
+        opt3Meses.Checked = chkFinanciamiento.Checked AndAlso opt3Meses.Enabled
     End Sub
 
     Private Sub chkFinanciamiento_KeyDown(sender As Object, e As KeyEventArgs) Handles chkFinanciamiento.KeyDown
@@ -554,15 +555,16 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
                 Dim vPosicion As String = CStr(CType(sender, Janus.Windows.EditControls.UIButton).Tag)
 
                 Dim Row As DataRow
+                Dim TipoSlot As TipoFormaPago = mTipoForma
                 If vPosicion <> String.Empty Then
                     ' The slot number comes from the button's Tag ("1" to "5"). The method's Tipo
-                    ' decides whether a pinpad cancellation is needed. This assignment also
-                    ' changes mTipoForma, which the add command uses.
+                    ' decides whether a pinpad cancellation is needed. It is held locally, so
+                    ' mTipoForma, which the add command uses, is left as it was.
                     Row = ControlApp.ControlApplication.Catalogos.GetCatalog(CatalogoEnum.FormaPago).Select(FormasPago.ValueMember & " ='" & DataRowView.Row.Item("FormaCobro" & vPosicion) & "'")(0)
                     If Not Row Is Nothing Then
-                        mTipoForma = CInt(Row("Tipo"))
+                        TipoSlot = CInt(Row("Tipo"))
                     End If
-                    Select Case mTipoForma
+                    Select Case TipoSlot
                         Case TipoFormaPago.TarjetaDeCredito
                             Select Case My.Settings.Integracion
                                 Case Utilities.TipoIntegracion.Bancomer, Utilities.TipoIntegracion.FirstData
@@ -570,6 +572,7 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
                                     ProgressDialog.Caption = "Procesando cancelación de pago en PinPad..."
                                     ' The slot number is passed as the worker argument so the
                                     ' worker can read that slot's Referencia and Importe.
+                                    blnCancel = False
                                     BackgroundWorker2.RunWorkerAsync(vPosicion)
                                     ProgressDialog.ShowDialog()
 
@@ -780,6 +783,10 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' Runs on the thread that started the worker. Closing the dialog here releases the blocked
         ' ShowDialog in the caller.
+        If e.Error IsNot Nothing Then
+            ControlApp.ControlApplication.BallonMsg(e.Error.Message, "", ToolTipIcon.Warning)
+            Me.blnCancel = True
+        End If
         ProgressDialog.Close()
     End Sub
 
@@ -834,6 +841,10 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            ControlApp.ControlApplication.BallonMsg(e.Error.Message, "", ToolTipIcon.Warning)
+            Me.blnCancel = True
+        End If
         ProgressDialog.Close()
     End Sub
 End Class
