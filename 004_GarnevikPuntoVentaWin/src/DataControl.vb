@@ -187,8 +187,7 @@ Public Class DataControl
         Try
             EditMode = DataFormEditMode.Delete
             CurrencyManager.RemoveAt(0)
-            SaveData()
-            Return True
+            Return SaveData()
         Catch Ex As Exception
             strMessage = Ex.Message
             Return False
