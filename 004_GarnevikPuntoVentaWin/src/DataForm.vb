@@ -184,6 +184,7 @@ Public Class DataForm
                     mPrimaryKey = DataControl.GetFromOrigen()
                     Me.mEditMode = DataFormEditMode.Edit
                     StartEdition()
+                    DataControl.IsProcessing = False
                     Return False
                 Case ProcessResult.Cancelado
                     DataControl.IsProcessing = False
@@ -367,6 +368,8 @@ Public Class DataForm
 
 
                 Cursor.Current = Cursors.WaitCursor
+
+                If Me.mEditMode = DataFormEditMode.AddNew Then Me.PrimaryKey = DataControl.PrimaryKey
 
                 If Me.PrimaryKey.Trim <> String.Empty Then
 
