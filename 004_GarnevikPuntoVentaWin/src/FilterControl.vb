@@ -147,7 +147,7 @@ Public Class FilterControl
                         Case "Janus.Windows.GridEX.EditControls.NumericEditBox"
                             If Trim(CType(c, Janus.Windows.GridEX.EditControls.NumericEditBox).Text) <> String.Empty Then
                                 ' The numeric value is emitted unquoted.
-                                str &= IIf(str = String.Empty, " ", IIf(chkInclusiveSearch.Checked, " AND", " OR")) & " " & c.Tag & " = " & Trim(CStr(CType(c, Janus.Windows.GridEX.EditControls.NumericEditBox).Value))
+                                str &= IIf(str = String.Empty, " ", IIf(chkInclusiveSearch.Checked, " AND", " OR")) & " " & c.Tag & " = " & Trim(Convert.ToString(CType(c, Janus.Windows.GridEX.EditControls.NumericEditBox).Value, System.Globalization.CultureInfo.InvariantCulture))
                                 mBaseFilter.ControlValuesCollection.Add(New ControlValues(c.Tag, Trim(CStr(CType(c, Janus.Windows.GridEX.EditControls.NumericEditBox).Value))))
                             End If
                         Case "Janus.Windows.EditControls.UICheckBox"
