@@ -338,6 +338,7 @@ Public Class FirstDataIntegration
     Public Function SendMessage(ByVal Tokens As List(Of Token)) As List(Of Token)
         Dim strResponse As String = String.Empty
         Dim FDC As New TcpClient
+        Try
         ' The terminal helper listens on loopback port 7070. If it is not running, Connect throws
         ' to the caller.
         FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
@@ -353,17 +354,24 @@ Public Class FirstDataIntegration
             Dim writen_buffer = Encoding.ASCII.GetBytes(requestString)
             firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
 
-            ' The array has ReceiveBufferSize + 1 bytes. Only one Read is done, so the reply must
-            ' arrive in a single read. Bytes not filled stay zero and are decoded as NUL
-            ' characters.
+            ' The array has ReceiveBufferSize + 1 bytes. Reads continue until the reply ends with
+            ' CRLF or the helper closes the connection, and only the bytes received are decoded.
             Dim readed_buffer(FDC.ReceiveBufferSize) As Byte
-            firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
+            Dim readed As Integer = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
+            Dim sbResponse As New StringBuilder
+            While readed > 0
+                sbResponse.Append(Encoding.ASCII.GetString(readed_buffer, 0, readed))
+                If sbResponse.ToString.EndsWith(vbCrLf) Then Exit While
+                readed = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
+            End While
 
-            strResponse = Encoding.ASCII.GetString(readed_buffer)
+            strResponse = sbResponse.ToString
             DataRowView("response") = strResponse.Trim
         End If
 
-        FDC.Close()
+        Finally
+            FDC.Close()
+        End Try
 
         Return DisassambleMessage(strResponse)
     End Function
@@ -374,6 +382,7 @@ Public Class FirstDataIntegration
     ''' </summary>
     Public Sub SendConfirmMessage()
         Dim FDC As New TcpClient
+        Try
         FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
         Dim firstDataStream As NetworkStream = FDC.GetStream()
 
@@ -384,7 +393,9 @@ Public Class FirstDataIntegration
             firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
         End If
 
-        FDC.Close()
+        Finally
+            FDC.Close()
+        End Try
         Return
     End Sub
 
@@ -416,8 +427,8 @@ Public Class FirstDataIntegration
 
         Dim firstDataTokens As New List(Of Token)
 
-        ' Segments without a colon are dropped: the length prefix, and the tail holding the CRLF
-        ' and buffer padding. The value is only the text between the first and second colon.
+        ' Segments without a colon are dropped: the length prefix, and the tail holding the CRLF.
+        ' The value is only the text between the first and second colon.
         Dim _response As String() = firstDataMessage.Split("|")
 
         For Each tokenString As String In _response
@@ -553,7 +564,7 @@ Public Class FirstDataIntegration
         Try
             Dim ProxyFirstData As IPinpadIntegration = FirstDataFactory.Create(My.Settings.OperationMode, My.Settings.WebServiceURL)
 
-            Dim ReporteActual As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            Using ReporteActual As New CrystalDecisions.CrystalReports.Engine.ReportDocument
 
             Dim file As String = Path.Combine(My.Settings.ReportsPath, "crPagareFirstData.rpt")
             ReporteActual.Load(file)
@@ -587,11 +598,13 @@ Public Class FirstDataIntegration
                         ParamDiscreteValue.Value = "DUPLICADO"
                 End Select
 
+                CurrentValue.Clear()
                 CurrentValue.Add(ParamDiscreteValue)
                 ParamField.ApplyCurrentValues(CurrentValue)
 
                 ReporteActual.PrintToPrinter(1, False, 0, 0)
             Next
+            End Using
 
         Catch ex As Exception
             ' Load, data and printer errors are only shown as a balloon. The wait cursor is still
