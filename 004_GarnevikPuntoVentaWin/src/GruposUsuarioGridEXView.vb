@@ -28,10 +28,10 @@ Public NotInheritable Class GruposUsuarioGridEXView
 
                 ' Normal cursor before the form opens, since the wait cursor would stay over it.
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-                ' BL ends with the result of the last record form only; a refresh follows only if
-                ' that one returns True.
+                ' BL ends True if any record form returns True; a refresh follows only in that
+                ' case.
                 BL = frm.Edit(CStr(gei.GetRow.Cells(Configuration.GruposUsuario.PrimaryKeyName).Value), _
-                              CanDelete, False, False, True)
+                              CanDelete, False, False, True) Or BL
 
             End If
         Next
