@@ -184,7 +184,7 @@ Public NotInheritable Class IncidenciasDataControl
 
     Public Overrides Function DeleteRow(ByRef strMessage As String) As Boolean
         Dim motivo As String = String.Empty
-        Dim _Authorization As New frmAuthorize
+        Using _Authorization As New frmAuthorize
 
         With _Authorization
             .Autorizacion = ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequiredCancel")
@@ -208,6 +208,7 @@ Public NotInheritable Class IncidenciasDataControl
         Else
             Return False
         End If
+        End Using
     End Function
 
     Public Overrides Sub Print(Optional ByVal PrintMode As PrintModeEnum = PrintModeEnum.Preview, Optional ByVal AutomaticPrinting As Boolean = False)
@@ -230,7 +231,7 @@ Public NotInheritable Class IncidenciasDataControl
         Try
 
             Cursor.Current = Cursors.WaitCursor
-            Dim ObjReport As New ReportDocument
+            Using ObjReport As New ReportDocument
 
             Dim _ds As DataSet = CType(IIncidencia, IMovimiento).GetReporte(PrimaryKey)
 
@@ -257,6 +258,7 @@ Public NotInheritable Class IncidenciasDataControl
                     ObjReport.PrintToPrinter(1, False, 0, 0)
 
             End Select
+            End Using
 
         Catch ex As Exception
             ControlApp.ControlApplication.BallonMsg(ex.Message, "", ToolTipIcon.Error)
