@@ -32,9 +32,9 @@ Public NotInheritable Class IncidenciasGridEXView
                     Dim objIncidenciasDataForm As New IncidenciasDataForm
                     ' Default cursor while the edit form is open.
                     Cursor.Current = Cursors.Default
-                    ' Each record gets its own form; only the last one's result decides the
+                    ' Each record gets its own form; any saved record triggers the
                     ' refresh.
-                    bolEdited = objIncidenciasDataForm.Edit(CStr(objGridEXSelectedItem.GetRow.Cells(Incidencias.PrimaryKeyName).Value), Me.CanDelete, False, False, True)
+                    If objIncidenciasDataForm.Edit(CStr(objGridEXSelectedItem.GetRow.Cells(Incidencias.PrimaryKeyName).Value), Me.CanDelete, False, False, True) Then bolEdited = True
                 End If
             Next objGridEXSelectedItem
         Catch ex As Exception
@@ -108,6 +108,7 @@ Public NotInheritable Class IncidenciasGridEXView
         Dim Motivo As String = String.Empty
 
         Dim objfrmAuthorize As New frmAuthorize
+        Try
         With objfrmAuthorize
             .Autorizacion = ControlApp.ControlApplication.AppResources.GetString(autorizacion)
             .TipoAutorizacion = Operacion
@@ -158,6 +159,9 @@ Public NotInheritable Class IncidenciasGridEXView
 
         ' Reached only when every selected row was processed with no message.
         Return Utilities.ProcessResult.OK
+        Finally
+            objfrmAuthorize.Dispose()
+        End Try
 
     End Function
 End Class
