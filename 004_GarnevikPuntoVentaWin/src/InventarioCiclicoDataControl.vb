@@ -122,7 +122,7 @@ Public NotInheritable Class InventarioCiclicoDataControl
     Public Overrides Function ValidateData() As Boolean
         Try
             'Forzar PropertyChanged
-            Me.ValidateChildren()
+            If Not Me.ValidateChildren() Then Return False
 
             Select Case EditMode
                 Case DataFormEditMode.Edit
@@ -257,6 +257,7 @@ Public NotInheritable Class InventarioCiclicoDataControl
                     ' One copy, not collated; a 0 to 0 page range prints all pages.
                     cr.PrintToPrinter(1, False, 0, 0)
             End Select
+            cr.Dispose()
 
         Catch ex As Exception
             ControlApp.ControlApplication.BallonMsg(ex.Message, "", ToolTipIcon.Error)
@@ -307,18 +308,22 @@ Public NotInheritable Class InventarioCiclicoDataControl
         End If
 
         Dim CR As ReportDocument = New ReportDocument()
-        CR.Load(IO.Path.Combine(My.Settings.ReportsPath, crTipoReporte))
-        CR.SetDataSource(dsReporte)
+        Try
+            CR.Load(IO.Path.Combine(My.Settings.ReportsPath, crTipoReporte))
+            CR.SetDataSource(dsReporte)
 
-        Dim objDestination As New DiskFileDestinationOptions
-        objDestination.DiskFileName = FileName
-        Dim options As ExportOptions = CR.ExportOptions()
-        With options
-            .DestinationOptions = objDestination
-            .ExportDestinationType = CrystalDecisions.[Shared].ExportDestinationType.DiskFile
-            .ExportFormatType = CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat
-        End With
-        CR.Export()
+            Dim objDestination As New DiskFileDestinationOptions
+            objDestination.DiskFileName = FileName
+            Dim options As ExportOptions = CR.ExportOptions()
+            With options
+                .DestinationOptions = objDestination
+                .ExportDestinationType = CrystalDecisions.[Shared].ExportDestinationType.DiskFile
+                .ExportFormatType = CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat
+            End With
+            CR.Export()
+        Finally
+            CR.Dispose()
+        End Try
 
         Return FileName
 
@@ -510,12 +515,15 @@ Public NotInheritable Class InventarioCiclicoDataControl
             ' SSL is always on; the sender account from settings also logs in to the server.
             Dim smtp As New System.Net.Mail.SmtpClient(My.Settings.SMTPServer, My.Settings.SMTPPort) With {.Credentials = credentials, .EnableSsl = True}
 
-            smtp.Send(msg)
-            smtp.Dispose()
+            ' Attachments hold their files open until the message is disposed.
+            Try
+                smtp.Send(msg)
+            Finally
+                smtp.Dispose()
+                msg.Dispose()
+            End Try
 
             ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("EmailSuccess") & Space(1) & mailTo, "", ToolTipIcon.Info)
-            ' Attachments hold their files open until the message is disposed.
-            msg.Dispose()
 
         Catch ex As Exception
             ControlApp.ControlApplication.BallonMsg(ControlApp.ControlApplication.AppResources.GetString("ErrorEmail") & vbNewLine & ex.Message, "", ToolTipIcon.[Error])
