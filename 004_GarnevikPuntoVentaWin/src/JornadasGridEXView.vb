@@ -33,13 +33,13 @@ Public NotInheritable Class JornadasGridEXView
                 ' Reset the cursor before each editor opens, so the form does not show the wait
                 ' cursor.
                 System.Windows.Forms.Cursor.Current = Cursors.Default
-                Edited = _Editor.Edit(CType(Item.GetRow.Cells(Jornadas.PrimaryKeyName).Value, String), CanDelete, False, False, True)
+                Edited = _Editor.Edit(CType(Item.GetRow.Cells(Jornadas.PrimaryKeyName).Value, String), CanDelete, False, False, True) Or Edited
             End If
         Next
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
 
-        ' Edited holds only the result of the last record opened, so the reload follows that one.
+        ' Edited is set when any record opened was saved, so the reload follows any of them.
         If Edited Then RefreshData()
     End Sub
 
