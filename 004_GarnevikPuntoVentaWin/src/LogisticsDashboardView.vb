@@ -79,11 +79,13 @@ Public NotInheritable Class LogisticsDashboardView
         Dim row As Janus.Windows.GridEX.GridEXRow = grdReportes.GetRow
         ' Group and header rows, or no current row, do not open the wizard.
         If row IsNot Nothing AndAlso row.RowType = Janus.Windows.GridEX.RowType.Record Then
-            With New frmReportWizard
-                .ChartObject = Me.ChartReportes
-                .clv_reporte = CLng(row.Cells(Library.Common.Configuration.Reportes.PrimaryKeyName).Value)
-                .ShowDialog()
-            End With
+            Using frm As New frmReportWizard
+                With frm
+                    .ChartObject = Me.ChartReportes
+                    .clv_reporte = CLng(row.Cells(Library.Common.Configuration.Reportes.PrimaryKeyName).Value)
+                    .ShowDialog()
+                End With
+            End Using
         End If
     End Sub
 
