@@ -28,6 +28,7 @@ Public Class ObjectBuilder
         ' Type.GetType searches only the calling assembly and mscorlib unless the name is
         ' assembly-qualified.
         Dim mType As Type = System.Type.GetType(FolderName)
+        If mType Is Nothing Then Throw New System.Exception(ControlApp.ControlApplication.AppResources.GetString("FolderExisting") & FolderName)
 
         Return CreateFolder(mType)
 
