@@ -390,7 +390,7 @@ Partial Class UsuariosDataControl
         Me.ErrorProvider1.SetIconPadding(Me.chkPriceSelector, CType(resources.GetObject("chkPriceSelector.IconPadding"), Integer))
         Me.chkPriceSelector.Name = "chkPriceSelector"
         Me.chkPriceSelector.Office2007ColorScheme = Janus.Windows.UI.Office2007ColorScheme.Blue
-        Me.chkPriceSelector.ToolTipText = My.Resources.ApplicationMessages.ConfirmDelete
+        Me.chkPriceSelector.ToolTipText = Me.chkPriceSelector.Text
         Me.chkPriceSelector.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
         '
         'chkAutorizaFletes
