@@ -34,9 +34,9 @@ Public NotInheritable Class UsuariosGridEXView
                 Dim edf As New Win.UsuariosDataForm
                 System.Windows.Forms.Cursor.Current = Cursors.Default
 
-                ' Each selected record opens its own form. Only the last result decides the
+                ' Each selected record opens its own form. Any saved form triggers the
                 ' refresh.
-                Success = edf.Edit(item.GetRow().Cells(Garnevik.PuntoVenta.Library.Common.Configuration.Usuarios.PrimaryKeyName).Value, CanDelete, False, False, True)
+                Success = edf.Edit(item.GetRow().Cells(Garnevik.PuntoVenta.Library.Common.Configuration.Usuarios.PrimaryKeyName).Value, CanDelete, False, False, True) OrElse Success
             End If
         Next
 
