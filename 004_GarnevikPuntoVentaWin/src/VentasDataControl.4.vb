@@ -390,6 +390,7 @@ Partial Public NotInheritable Class VentasDataControl
         Dim strMotivo As String = String.Empty
 
         Dim objFormAuth As New frmAuthorize
+        Dim objUsuario As Object
 
         With objFormAuth
             .Autorizacion = ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequiredCancel")
@@ -399,8 +400,11 @@ Partial Public NotInheritable Class VentasDataControl
                 Case Windows.Forms.DialogResult.OK
                     strMotivo = .Motivo
                 Case Windows.Forms.DialogResult.Cancel
+                    .Dispose()
                     Return False
             End Select
+            objUsuario = .Usuario
+            .Dispose()
         End With
 
         'Verificar si existe algun cobro con PinPad
@@ -463,7 +467,7 @@ Partial Public NotInheritable Class VentasDataControl
 
         ' The sale is cancelled only after every terminal payment was reversed, under the user who
         ' authorized it.
-        If CType(Me.IVenta, Library.IMovimiento).Cancel(Me.PrimaryKey, objFormAuth.Usuario.clv_usuario, strMotivo, strMessage) Then
+        If CType(Me.IVenta, Library.IMovimiento).Cancel(Me.PrimaryKey, objUsuario.clv_usuario, strMotivo, strMessage) Then
 
             'Modificado 2016.12.02
             If Me.mLealtad.Online Then
