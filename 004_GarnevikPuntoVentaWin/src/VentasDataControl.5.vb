@@ -377,6 +377,7 @@ Partial Public NotInheritable Class VentasDataControl
                     vdrow("PrecioListaNeto") = DRArticulo("PrecioListaNeto")
                     Dim PorcComision As Double = 0
                     If cmbComision.SelectedIndex <> -1 Then
+                        cmbComision.DropDownList.Row = cmbComision.SelectedIndex
                         PorcComision = CType(Utilities.SqlValidators.doZeroIfDBNull(cmbComision.DropDownList.GetRow.Cells("Porcentaje").Value), Double)
                     End If
 
