@@ -171,10 +171,12 @@ Partial Public NotInheritable Class VentasDataControl
                             lblCondicion.Text = ControlApp.ControlApplication.AppResources.GetString("TermsDefault")
                         End If
 
-                    Case DataFormEditMode.Edit AndAlso DataRowView("Estatus") = "SINAFECTAR"
+                    Case DataFormEditMode.Edit
                         ' On a changed customer, the customer's terms replace those saved on the
                         ' sale. Otherwise the saved terms remain.
-                        If _Cliente <> Cliente AndAlso _Cliente <> String.Empty Then
+                        If DataRowView("Estatus") <> "SINAFECTAR" Then
+                            lblCondicion.Text = ControlApp.ControlApplication.AppResources.GetString("TermsDefault")
+                        ElseIf _Cliente <> Cliente AndAlso _Cliente <> String.Empty Then
                             lblCondicion.Text = SqlValidators.doZeroStringIfDBNull(drCliente("Condicion"))
                         Else
                             lblCondicion.Text = DataRowView("Condicion")
@@ -450,6 +452,7 @@ Partial Public NotInheritable Class VentasDataControl
                     stpAutorizado.Text = ControlApp.ControlApplication.AppResources.GetString("AuthorizedBy") & Space(1) & _AuthorizedUser.nombre
             End Select
         End With
+        FrmAuto.Dispose()
 
     End Sub
 
