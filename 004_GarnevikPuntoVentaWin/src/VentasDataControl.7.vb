@@ -25,8 +25,8 @@ Partial Public NotInheritable Class VentasDataControl
 
         Select Case My.Settings.Integracion
             Case TipoIntegracion.Bancomer
-                Dim bncm As New BancomerIntegration(TipoTransaccion.CancelacionVenta, CType(e.Argument, CobroInfo).Referencia, PrimaryKey, CType(e.Argument, CobroInfo).Importe, TipoMesesSinIntereses.SinPromocion)
                 Try
+                Dim bncm As New BancomerIntegration(TipoTransaccion.CancelacionVenta, CType(e.Argument, CobroInfo).Referencia, PrimaryKey, CType(e.Argument, CobroInfo).Importe, TipoMesesSinIntereses.SinPromocion)
                     ' In this single-line If, everything after Else (balloon, flag, Return) runs
                     ' only when SendRequest fails. On success the code falls through to the
                     ' receipt check.
@@ -99,6 +99,9 @@ Partial Public NotInheritable Class VentasDataControl
 
     Friend Sub OnEmailCommand()
 
+        Dim M As MailMessage = Nothing
+        Dim E As frmFacturaEmail = Nothing
+
         Try
 
             Cursor.Current = Cursors.WaitCursor
@@ -122,8 +125,8 @@ Partial Public NotInheritable Class VentasDataControl
                 Dim pdfPath As String = ExportPDF(ds)
                 Dim xmlPath As String = ExportXML(ds)
 
-                Dim M As New MailMessage
-                Dim E As New frmFacturaEmail
+                M = New MailMessage
+                E = New frmFacturaEmail
 
                 With M
                     .IsBodyHtml = True
@@ -177,7 +180,8 @@ Partial Public NotInheritable Class VentasDataControl
 
                 Dim NetworkCredential As New System.Net.NetworkCredential(My.Settings.SMTPAccount, My.Settings.SMTPPassword)
 
-                With New SmtpClient(My.Settings.SMTPServer, CInt(My.Settings.SMTPPort))
+                Using smtp As New SmtpClient(My.Settings.SMTPServer, CInt(My.Settings.SMTPPort))
+                With smtp
                     .Credentials = NetworkCredential
                     .EnableSsl = True
                     .Send(M)
@@ -185,6 +189,7 @@ Partial Public NotInheritable Class VentasDataControl
                     ' kept after ShowDialog returns.
                     ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("EmailSuccess") & Space(1) & E.txtParaEmail.Text, "", ToolTipIcon.Info)
                 End With
+                End Using
 
                 ' Disposing the message also disposes its attachments, which releases the exported
                 ' files.
@@ -199,6 +204,8 @@ Partial Public NotInheritable Class VentasDataControl
 
         Catch ex As Exception : ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("ErrorEmail") & vbCrLf & ex.Message, "", ToolTipIcon.Error)
         Finally : Cursor.Current = Cursors.Default
+            If M IsNot Nothing Then M.Dispose()
+            If E IsNot Nothing Then E.Dispose()
 
         End Try
     End Sub
