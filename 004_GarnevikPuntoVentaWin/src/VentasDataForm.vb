@@ -160,9 +160,11 @@ Public NotInheritable Class VentasDataForm
 
                     Else
                         ControlApp.ControlApplication.BallonMsg("La aplicación de puntos fue cancelada por el usuario", , ToolTipIcon.Warning)
+                        f.Dispose()
                         Exit Sub
                     End If
                     usuario = CType(f.Usuario.clv_usuario, Integer)
+                    f.Dispose()
                     f = Nothing
 
                     Dim servicioLoyalty As New policies.loyalty() With {.Url = My.Settings.LoyaltyWebServiceURL}
