@@ -78,15 +78,15 @@ Public NotInheritable Class VentasGridEXView
 
         Dim result As Boolean = False
 
-        ' Each selected record opens its own form, one after another. Only the last form's result
-        ' decides the refresh below.
+        ' Each selected record opens its own form, one after another. Any form returning True
+        ' triggers the refresh below.
         For Each selectedItem As GridEXSelectedItem In GridEX.SelectedItems
             If selectedItem.RowType = RowType.Record Then
                 Dim frmMovimiento As New VentasDataForm()
 
                 ' The wait cursor is reset before the modal form is shown.
                 Cursor.Current = Cursors.Default
-                result = frmMovimiento.Edit(selectedItem.GetRow().Cells(Ventas.PrimaryKeyName).Value, CanDelete, True, True, True)
+                If frmMovimiento.Edit(selectedItem.GetRow().Cells(Ventas.PrimaryKeyName).Value, CanDelete, True, True, True) Then result = True
             End If
         Next
 
@@ -195,19 +195,18 @@ Public NotInheritable Class VentasGridEXView
             Case cmdLoadKeys.Key
                 Try
                     Dim BBVAIntegration As New BancomerIntegration
-                    ' BancomerKeysLoaded is set only when the request succeeds. SaveRequest runs
-                    ' either way, and KeysLoaded becomes True after any attempt that does not
-                    ' throw, so the button is disabled even after a failed request. Only an
-                    ' exception leaves it enabled for a retry.
+                    ' BancomerKeysLoaded and KeysLoaded are set only when the request succeeds.
+                    ' SaveRequest runs either way. A failed request or an exception leaves the
+                    ' button enabled for a retry.
                     If BBVAIntegration.SendRequest Then
                         My.Settings.BancomerKeysLoaded = True
+                        ControlApp.ControlApplication.KeysLoaded = True
                     Else
                         ControlApp.ControlApplication.BallonMsg(BBVAIntegration.Message, "Bancomer Applinet", ToolTipIcon.Warning)
                     End If
 
                     BBVAIntegration.SaveRequest()
 
-                    ControlApp.ControlApplication.KeysLoaded = True
                 Catch ex As Exception
                     ControlApp.ControlApplication.BallonMsg("Ocurrió un error al intentar cargar las llaves de manera manual", "", ToolTipIcon.Error)
                 End Try
