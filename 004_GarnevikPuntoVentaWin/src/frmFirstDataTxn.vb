@@ -13,9 +13,9 @@ Public Class frmFirstDataTxn
             mont = mont / 100
 
             Me.lblOperacion.Text = .Operacion.Value
-            ' A first character of "4" in Info_Transaccion means approved. The value must not be
-            ' empty, or Substring throws.
-            Me.lblResultado.Text = String.Format("{0} {1} - {2}", .Resultado.Value, .Err_Host.Value, IIf(.Info_Transaccion.Value.Substring(0, 1) = "4", "APROBADA", "DECLINADA"))
+            ' A first character of "4" in Info_Transaccion means approved. An empty value counts
+            ' as declined.
+            Me.lblResultado.Text = String.Format("{0} {1} - {2}", .Resultado.Value, .Err_Host.Value, IIf(.Info_Transaccion.Value.StartsWith("4", StringComparison.Ordinal), "APROBADA", "DECLINADA"))
             Me.lblBanco.Text = .Banco.Value
             Me.lblAfiliacion.Text = .Afiliacion.Value
             Me.lblTerminalID.Text = .Terminal_id.Value
@@ -39,7 +39,7 @@ Public Class frmFirstDataTxn
             Me.lblMerchID.Text = .Merch_ID.Value
             ' Aceptar is shown only for approved transactions, so the dialog can return OK only
             ' then.
-            Me.cmdAceptar.Visible = .Info_Transaccion.Value.Substring(0, 1) = "4"
+            Me.cmdAceptar.Visible = .Info_Transaccion.Value.StartsWith("4", StringComparison.Ordinal)
         End With
     End Sub
 
