@@ -155,6 +155,7 @@ Public NotInheritable Class frmKardexArticulo
 
           Preview.Show(GridEXPrintDocument1, Me)
         Catch ex As Exception
+          ControlApp.ControlApplication.BallonMsg(ex.Message, String.Empty, ToolTipIcon.Error)
 
         End Try
 
