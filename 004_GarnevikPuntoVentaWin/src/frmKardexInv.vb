@@ -46,6 +46,7 @@ Public NotInheritable Class frmKardexInv
         If mDataSet Is Nothing Then
             control.Enabled = False
         Else
+            control.Enabled = True
             ' Formatting is turned on only when a format string is given, so the FormatString set
             ' below takes effect.
             control.DataBindings.Add(propertyName, mDataSet, dataMember, IIf(formatString = String.Empty, False, True))
