@@ -97,6 +97,10 @@ Public NotInheritable Class frmLealtad : Inherits System.Windows.Forms.Form
                             End If
                         End If
                         mClienteDataset = ICliente.GetRecord(.ResultKey)
+                        If mClienteDataset.Tables(Library.Common.Logistics.Clientes.TableName).Rows.Count = 0 Then
+                            Me.txtCliente.Text = String.Empty
+                            Exit Sub
+                        End If
                 End Select
                 ' Nombre and Estatus are cast directly, so those columns must not be DBNull. The
                 ' other columns pass through doZeroStringIfDBNull.
@@ -253,6 +257,8 @@ Public NotInheritable Class frmLealtad : Inherits System.Windows.Forms.Form
                     BallonMsg(Process, AppResources.GetString("ErrorProcess"), ToolTipIcon.Error)
                     Return
                 End If
+            Else
+                BallonMsg(AppResources.GetString("ErrorProcess"), , ToolTipIcon.Error)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
