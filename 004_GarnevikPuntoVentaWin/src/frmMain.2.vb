@@ -111,7 +111,7 @@ Partial Public NotInheritable Class frmMain
         ' cell-change events, so CurrentFolder is then set by Tree_CurrentCellChanged rather
         ' than here. An empty tree leaves CurrentFolder unchanged.
         If treeLogistics.Row < 0 Then
-            If treeLogistics.RowCount >= 1 Then treeLogistics.Row = 1
+            If treeLogistics.RowCount >= 1 Then treeLogistics.Row = 0
         Else
             CurrentFolder = CType(treeLogistics.GetRow.DataRow, ApplicationFolder)
         End If
@@ -119,7 +119,7 @@ Partial Public NotInheritable Class frmMain
 
     Private Sub OnInventoryPanelSelected()
         If treeInventory.Row < 0 Then
-            If treeInventory.RowCount >= 1 Then treeInventory.Row = 1
+            If treeInventory.RowCount >= 1 Then treeInventory.Row = 0
         Else
             CurrentFolder = CType(treeInventory.GetRow.DataRow, ApplicationFolder)
         End If
@@ -129,7 +129,7 @@ Partial Public NotInheritable Class frmMain
 #Region "Catalogs panel"
     Private Sub OnCatalogsPanelSelected()
         If treeCatalogs.Row < 0 Then
-            If treeCatalogs.RowCount >= 1 Then treeCatalogs.Row = 1
+            If treeCatalogs.RowCount >= 1 Then treeCatalogs.Row = 0
         Else
             CurrentFolder = CType(treeCatalogs.GetRow.DataRow, ApplicationFolder)
         End If
@@ -139,7 +139,7 @@ Partial Public NotInheritable Class frmMain
 #Region "Configuration panel"
     Private Sub OnConfigurationPanelSelected()
         If treeConfiguration.Row < 0 Then
-            If treeConfiguration.RowCount >= 1 Then treeConfiguration.Row = 1
+            If treeConfiguration.RowCount >= 1 Then treeConfiguration.Row = 0
         Else
             CurrentFolder = CType(treeConfiguration.GetRow.DataRow, ApplicationFolder)
         End If
