@@ -631,6 +631,13 @@ Partial Public NotInheritable Class frmMain
         ' Clearing the current folder first saves and unloads it before the root folder list is
         ' cleared and rebuilt. It also removes the view and its merged ribbon.
         Me.CurrentFolder = Nothing
+        If Not mCurrentFolder Is Nothing Then
+            ' The folder could not save its pending data, but it belongs to the previous session.
+            previewPager.ChildControl = Nothing
+            mCurrentFolder.Unload()
+            mCurrentFolder = Nothing
+            Me.OnCurrentFolderChanged()
+        End If
 
         cmdNavigationPanel.Enabled = configured
         uipNavigator.Closed = Not configured
@@ -917,9 +924,11 @@ Partial Public NotInheritable Class frmMain
                 ControlApp.AppSettings().FormHeight = Me.Height
             End If
             ControlApp.AppSettings().FormWindowState = CInt(Me.WindowState)
-            ' Any exception here, including from a missing current folder, is swallowed by the
-            ' catch below. In that case SaveAppSettings is skipped.
-            ControlApp.AppSettings().CurrentFolderName = Me.CurrentFolder.FolderName
+            ' Any exception here is swallowed by the catch below. In that case SaveAppSettings
+            ' is skipped.
+            If Not Me.CurrentFolder Is Nothing Then
+                ControlApp.AppSettings().CurrentFolderName = Me.CurrentFolder.FolderName
+            End If
             ControlApp.SaveAppSettings()
 
         Catch ex As Exception
