@@ -227,6 +227,7 @@ Partial Public NotInheritable Class frmMain
           Dim form As New frmPassword
           Dim Result As DialogResult
           Result = form.ShowDialog()
+          form.Dispose()
           If Result <> System.Windows.Forms.DialogResult.OK Then
             Exit Sub
           End If
