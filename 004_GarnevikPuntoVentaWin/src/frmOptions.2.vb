@@ -26,9 +26,9 @@ Partial Public NotInheritable Class frmOptions
     Private Sub GetDatabaseList()
         Try
             doc = New XmlDocument
-            ' The bare file name resolves against the current working directory, not the
-            ' executable's folder. An assembly named App reads App.exe.config.
-            doc.Load(System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & ".exe.config")
+            ' The file name resolves against the application's base directory. An assembly
+            ' named App reads App.exe.config.
+            doc.Load(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & ".exe.config"))
             Dim tmpStCollection As New System.Collections.Specialized.StringCollection
             Dim connectionStrings As XmlNodeList = doc.SelectNodes("//connectionStrings/add")
             For Each node1 As XmlNode In connectionStrings
@@ -81,9 +81,9 @@ Partial Public NotInheritable Class frmOptions
 
         'Save File
         If blnReboot Then
-            ' Overwrites the config file at the same relative path, with a UTF-8 byte order mark.
+            ' Overwrites the config file at the same path, with a UTF-8 byte order mark.
             ' Indented formatting re-lays out the whole file, not just the changed attribute.
-            Dim writer As New Xml.XmlTextWriter(System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & ".exe.config", System.Text.Encoding.UTF8)
+            Dim writer As New Xml.XmlTextWriter(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & ".exe.config"), System.Text.Encoding.UTF8)
             writer.Formatting = Xml.Formatting.Indented
             doc.WriteTo(writer)
             writer.Close()
