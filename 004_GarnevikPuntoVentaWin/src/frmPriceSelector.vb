@@ -57,11 +57,19 @@ Public NotInheritable Class frmPriceSelector
         Me.optPrecio5.Enabled = Not IsDBNull(_drArticulo("Precio5"))
         Select Case My.Settings.ListaPrecios
             Case ListaPrecios.PrecioLista
-                Me.optPrecioLista.Checked = True
+                If Me.optPrecioLista.Enabled Then
+                    Me.optPrecioLista.Checked = True
+                Else
+                    Me.optPrecio3.Checked = True
+                End If
             Case ListaPrecios.Precio3
                 Me.optPrecio3.Checked = True
             Case ListaPrecios.Precio4
-                Me.optPrecio4.Checked = True
+                If Me.optPrecio4.Enabled Then
+                    Me.optPrecio4.Checked = True
+                Else
+                    Me.optPrecio3.Checked = True
+                End If
             ' Any other setting value falls back to Precio3.
             Case Else
                 Me.optPrecio3.Checked = True
