@@ -51,7 +51,7 @@ Public NotInheritable Class frmReportPreview
             ' Unchecking the other view keeps only one of the two view commands shown as checked.
             Case "rcmdActualSize"
                 Me.rcmdOnePage.Checked = False
-                Me.crViewer.Zoom(1)
+                Me.crViewer.Zoom(100)
 
             Case "rcmdOnePage"
                 Me.rcmdActualSize.Checked = False
