@@ -119,7 +119,7 @@ Public NotInheritable Class frmReportWizard
             Select Case e.Command.Key
                 Case Me.cmdPrint.Key
 
-                    Dim reporte = New ReportDocument
+                    Using reporte As New ReportDocument
                     reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
                     reporte.SetDataSource(data)
 
@@ -161,6 +161,7 @@ Public NotInheritable Class frmReportWizard
                             .ShowDialog(lblReporte.Text)
                         End With
                     End If
+                    End Using
                 Case Me.cmdGraph.Key
                     ' The chart is the one supplied through ChartObject. The form closes straight
                     ' after, so the caller reads the result through that property.
@@ -175,10 +176,11 @@ Public NotInheritable Class frmReportWizard
                     ' commands are visible. Types other than Report and Chart export nothing.
                     Select Case mReportMode
                         Case Library.ReportModeEnum.Report
-                            Dim reporte = New ReportDocument
+                            Using reporte As New ReportDocument
                             reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
                             reporte.SetDataSource(data)
                             Me.OnExportPDFCommand(reporte)
+                            End Using
                         Case Library.ReportModeEnum.Chart
                             ChartInitializer.ConfigureChart(Me.mChart, data, Me._clv_reporte, "")
                             Me.OnExportPDFCommand(Me.mChart)
