@@ -18,9 +18,8 @@ Public NotInheritable Class InventarioCiclicoGridEXView
                 Dim InventarioForm As New Garnevik.PuntoVenta.Win.InventarioCiclicoDataForm
 
                 Cursor.Current = Cursors.Default
-                ' EditOK is overwritten per record, so only the last row's result decides whether
-                ' the list refreshes.
-                EditOK = InventarioForm.Edit(CStr(row.GetRow.Cells.Item(Library.Common.Inventory.InventariosCiclicos.PrimaryKeyName).Value), CanDelete, True, True, True)
+                ' EditOK stays True once any record is saved, so the list refreshes if any was.
+                EditOK = InventarioForm.Edit(CStr(row.GetRow.Cells.Item(Library.Common.Inventory.InventariosCiclicos.PrimaryKeyName).Value), CanDelete, True, True, True) Or EditOK
 
             End If
 

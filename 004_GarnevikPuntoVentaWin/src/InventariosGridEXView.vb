@@ -60,8 +60,8 @@ Public NotInheritable Class InventariosGridEXView
     End Sub
 
     ''' <summary>
-    ''' One edit form opens per selected record row; ok keeps only the result of the last one, and
-    ''' that alone decides the refresh.
+    ''' One edit form opens per selected record row; ok is True once any of them is saved, and
+    ''' that decides the refresh.
     ''' </summary>
     Public Overrides Sub Edit()
         Cursor.Current = Cursors.WaitCursor
@@ -74,7 +74,7 @@ Public NotInheritable Class InventariosGridEXView
                 ' The wait cursor is cleared before each form so it does not show while the user
                 ' edits.
                 Cursor.Current = Cursors.Default
-                ok = factura.Edit(CStr(row.GetRow.Cells(Library.Common.Inventory.Inventarios.PrimaryKeyName).Value), CanDelete, True, True, True)
+                ok = factura.Edit(CStr(row.GetRow.Cells(Library.Common.Inventory.Inventarios.PrimaryKeyName).Value), CanDelete, True, True, True) Or ok
             End If
         Next
         Cursor.Current = Cursors.Default
