@@ -42,6 +42,7 @@ Public Class RReportes
             ws = New proxy.pos With {.Url = url}
             _clv_reporte = clv_reporte
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -80,6 +80,7 @@ Public Class RGrupoUsuario
         Try
             ws = New proxy.pos With {.Url = url}
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -130,6 +130,7 @@ Namespace Configuration
             Try
                 ws = New proxy.pos With {.Url = url}
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 

@@ -67,6 +67,7 @@ Namespace HumanResources
             Try
                 ws = New proxy.pos With {.Url = url}
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 

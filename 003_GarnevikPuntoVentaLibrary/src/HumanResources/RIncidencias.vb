@@ -18,6 +18,7 @@ Namespace HumanResources
             Try
                 ws = New proxy.pos With {.Url = url}
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 
@@ -89,6 +90,7 @@ Namespace HumanResources
                 ws = New proxy.pos With {.Url = url}
                 _Sucursal = sucursal
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 

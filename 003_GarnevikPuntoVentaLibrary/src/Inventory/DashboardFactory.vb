@@ -69,7 +69,7 @@ Namespace Inventory
                 _Fecha = fecha
                 _Sucursal = sucursal
             Catch ex As Exception
-
+                Throw
             End Try
 
         End Sub

@@ -15,7 +15,7 @@ Public Class RAgente
             ws = New pos With {.Url = url}
             _sucursal = sucursal
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

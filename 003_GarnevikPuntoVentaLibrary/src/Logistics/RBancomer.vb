@@ -14,6 +14,7 @@ Public Class RBancomer
         Try
             ws = New pos With {.Url = url}
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -18,6 +18,7 @@ Public Class RCliente
             ' caller's branch after it.
             _sucursal = Sucursal
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -12,6 +12,7 @@ Public Class RCobro
         Try
             ws = New pos With {.Url = url}
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -14,7 +14,7 @@ Public Class RCupon
         Try
             ws = New pos With {.Url = url}
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
