@@ -269,6 +269,7 @@ Public Class GruposUsuario
         db.AddInParameter(sqlInsert, "@selector_precios", DbType.Boolean, "selector_precios", DataRowVersion.Current)
 
         db.AddOutParameter(sqlInsert, "@clv_grupousuario", DbType.Int64, 32)
+        sqlInsert.Parameters("@clv_grupousuario").SourceColumn = cPrimaryKey
 
         Return sqlInsert
 

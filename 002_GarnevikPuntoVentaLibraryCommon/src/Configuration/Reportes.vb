@@ -152,6 +152,7 @@ Public Class Reportes
     db.AddInParameter(dbCmd, "@clv_tiporeporte", DbType.Int64, "clv_tiporeporte", DataRowVersion.Current)
     '
     db.AddOutParameter(dbCmd, "@clv_reporte", DbType.Int64, 32)
+    dbCmd.Parameters("@clv_reporte").SourceColumn = cPrimaryKey
     '
     Return dbCmd
     '

@@ -298,6 +298,7 @@ Public Class Usuarios
         db.AddInParameter(sqlInsert, "@selector_precios", DbType.Boolean, "selector_precios", DataRowVersion.Current)
 
         db.AddOutParameter(sqlInsert, "@clv_usuario", DbType.Int64, 32)
+        sqlInsert.Parameters("@clv_usuario").SourceColumn = cPrimaryKey
 
         Return sqlInsert
 

@@ -133,6 +133,7 @@ Namespace Logistics
             db.AddInParameter(cmd, "@ErrHost", System.Data.DbType.AnsiString, "ErrHost", DataRowVersion.Current)
             ' The procedure hands the new record's key back through this output parameter.
             db.AddOutParameter(cmd, "@clv_firstdata", System.Data.DbType.Int64, 32)
+            cmd.Parameters("@clv_firstdata").SourceColumn = cPrimaryKey
             Return cmd
         End Function
 
