@@ -206,7 +206,7 @@ Partial Class GruposUsuarioDataControl
         Me.ErrorProvider1.SetIconPadding(Me.chkPriceSelector, CType(resources.GetObject("chkPriceSelector.IconPadding"), Integer))
         Me.chkPriceSelector.Name = "chkPriceSelector"
         Me.chkPriceSelector.Office2007ColorScheme = Janus.Windows.UI.Office2007ColorScheme.Black
-        Me.chkPriceSelector.ToolTipText = My.Resources.ApplicationMessages.ConfirmDelete
+        Me.chkPriceSelector.ToolTipText = Me.chkPriceSelector.Text
         Me.chkPriceSelector.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
         '
         'Label2
