@@ -390,7 +390,7 @@ Partial Public NotInheritable Class VentasDataControl
         Dim strMotivo As String = String.Empty
 
         Dim objFormAuth As New frmAuthorize
-        Dim objUsuario As Object
+        Dim objUsuario As Library.Configuration.ISecurity
 
         With objFormAuth
             .Autorizacion = ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequiredCancel")
