@@ -26,7 +26,7 @@ Partial Public NotInheritable Class VentasDataControl
         Select Case My.Settings.Integracion
             Case TipoIntegracion.Bancomer
                 Try
-                Dim bncm As New BancomerIntegration(TipoTransaccion.CancelacionVenta, CType(e.Argument, CobroInfo).Referencia, PrimaryKey, CType(e.Argument, CobroInfo).Importe, TipoMesesSinIntereses.SinPromocion)
+                    Dim bncm As New BancomerIntegration(TipoTransaccion.CancelacionVenta, CType(e.Argument, CobroInfo).Referencia, PrimaryKey, CType(e.Argument, CobroInfo).Importe, TipoMesesSinIntereses.SinPromocion)
                     ' In this single-line If, everything after Else (balloon, flag, Return) runs
                     ' only when SendRequest fails. On success the code falls through to the
                     ' receipt check.
