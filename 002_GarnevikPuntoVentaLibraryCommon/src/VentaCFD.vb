@@ -28,18 +28,18 @@ Public Class VentaCFD
         Dim command As DbCommand = db.GetStoredProcCommand("POSSPVentaCFDGenerarXML")
         db.AddInParameter(command, "@ID", DbType.Int32, ID)
         Using strXML As IDataReader = db.ExecuteReader(command)
-        Dim XML As New StringBuilder
+            Dim XML As New StringBuilder
 
-        ' The first column of every row in every result set is appended in order with no
-        ' separator. This joins text spread across rows or result sets back into one document.
-        ' With no rows the result is an empty string.
-        Do
-            While strXML.Read
-                XML.Append(strXML(0))
-            End While
-        Loop While strXML.NextResult
+            ' The first column of every row in every result set is appended in order with no
+            ' separator. This joins text spread across rows or result sets back into one document.
+            ' With no rows the result is an empty string.
+            Do
+                While strXML.Read
+                    XML.Append(strXML(0))
+                End While
+            Loop While strXML.NextResult
 
-        Return XML.ToString()
+            Return XML.ToString()
         End Using
     End Function
 

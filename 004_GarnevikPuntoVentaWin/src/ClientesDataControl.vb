@@ -379,23 +379,23 @@ Public NotInheritable Class ClientesDataControl
 
         Using frm As New frmEnroll
 
-        Select Case frm.ShowDialog()
-            Case DialogResult.OK
-                Dim row As DataRow = dsAsociado.Tables(Clientes.AsociadosTableName).NewRow
-                row("clv_fingerprint") = -1
-                row("cliente") = Me.PrimaryKey
-                row("nombre") = Me.txtAsociado.Text.Trim
-                row("fingerprint") = frm.mTemplate
-                row("clv_usuario") = frm.clv_usuario
-                row("fecha") = Now
-                dsAsociado.Tables(Clientes.AsociadosTableName).Rows.Add(row)
-                ' Clears the name, ready for the next associate. Cancelling the dialog clears it
-                ' too.
-                Me.txtAsociado.Text = ""
-            Case Else
-                Me.txtAsociado.Text = String.Empty
-                Exit Sub
-        End Select
+            Select Case frm.ShowDialog()
+                Case DialogResult.OK
+                    Dim row As DataRow = dsAsociado.Tables(Clientes.AsociadosTableName).NewRow
+                    row("clv_fingerprint") = -1
+                    row("cliente") = Me.PrimaryKey
+                    row("nombre") = Me.txtAsociado.Text.Trim
+                    row("fingerprint") = frm.mTemplate
+                    row("clv_usuario") = frm.clv_usuario
+                    row("fecha") = Now
+                    dsAsociado.Tables(Clientes.AsociadosTableName).Rows.Add(row)
+                    ' Clears the name, ready for the next associate. Cancelling the dialog clears it
+                    ' too.
+                    Me.txtAsociado.Text = ""
+                Case Else
+                    Me.txtAsociado.Text = String.Empty
+                    Exit Sub
+            End Select
         End Using
 
         Me.cmdBiometrico.Enabled = CType(dsAsociado.Tables(Clientes.AsociadosTableName).Rows.Count < Me.DataRowView("PersonasAutorizadas"), Boolean)
@@ -408,14 +408,14 @@ Public NotInheritable Class ClientesDataControl
                 Cursor.Current = Cursors.WaitCursor
                 Using frm As New frmEnroll
 
-                Select Case frm.ShowDialog()
-                    Case DialogResult.OK
-                        Dim row As GridEXRow = Me.grdAsociados.GetRow
-                        row.Cells("fingerprint").Value = frm.mTemplate
-                        row.Cells("clv_usuario").Value = frm.clv_usuario
-                    Case Else
-                        Exit Sub
-                End Select
+                    Select Case frm.ShowDialog()
+                        Case DialogResult.OK
+                            Dim row As GridEXRow = Me.grdAsociados.GetRow
+                            row.Cells("fingerprint").Value = frm.mTemplate
+                            row.Cells("clv_usuario").Value = frm.clv_usuario
+                        Case Else
+                            Exit Sub
+                    End Select
                 End Using
                 ' Commits the edited fingerprint cells into dsAsociado, which SaveData later
                 ' enrols.
@@ -429,38 +429,38 @@ Public NotInheritable Class ClientesDataControl
 
     Private Sub btnEmailCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailCliente.Click
         Using frm As New frmClienteEmail
-        ' Pre-fills the dialog with the current email.
-        frm.txtNewEmail.Text = lblEmailActivo.Text
+            ' Pre-fills the dialog with the current email.
+            frm.txtNewEmail.Text = lblEmailActivo.Text
 
-        Select Case frm.ShowDialog()
-            Case DialogResult.OK And Not String.IsNullOrEmpty(frm.txtNewEmail.Text)
-                If IsValidEmailFormat(frm.txtNewEmail.Text) Then
-                    If MessageBox.Show(ControlApplication.AppResources.GetString("ClientEmailMsgBox"), String.Empty, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = DialogResult.OK Then
-                        Dim msg As String = String.Empty
+            Select Case frm.ShowDialog()
+                Case DialogResult.OK And Not String.IsNullOrEmpty(frm.txtNewEmail.Text)
+                    If IsValidEmailFormat(frm.txtNewEmail.Text) Then
+                        If MessageBox.Show(ControlApplication.AppResources.GetString("ClientEmailMsgBox"), String.Empty, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = DialogResult.OK Then
+                            Dim msg As String = String.Empty
 
-                        'Habilitar cursor en forma de espera
-                        Cursor.Current = Cursors.WaitCursor
-                        ' The email change goes to the loyalty service at once, keyed by
-                        ' txtCliente.Text. It does not wait for SaveData, and it stays even if the
-                        ' form is later cancelled.
-                        If CType(ICliente, ILealtad).ReactivaMembresia(Me.txtCliente.Text, frm.txtNewEmail.Text, msg) Then
+                            'Habilitar cursor en forma de espera
+                            Cursor.Current = Cursors.WaitCursor
+                            ' The email change goes to the loyalty service at once, keyed by
+                            ' txtCliente.Text. It does not wait for SaveData, and it stays even if the
+                            ' form is later cancelled.
+                            If CType(ICliente, ILealtad).ReactivaMembresia(Me.txtCliente.Text, frm.txtNewEmail.Text, msg) Then
 
-                            ' The label is updated only after the service reports success. On
-                            ' failure msg holds the reason.
-                            Me.lblEmailActivo.Text = frm.txtNewEmail.Text
-                            Me.lblEmailActivo.Refresh()
+                                ' The label is updated only after the service reports success. On
+                                ' failure msg holds the reason.
+                                Me.lblEmailActivo.Text = frm.txtNewEmail.Text
+                                Me.lblEmailActivo.Refresh()
 
-                            MessageBox.Show(ControlApplication.AppResources.GetString("ClientEmailVIPChanged"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            Cursor.Current = Cursors.Default
-                        Else
-                            MessageBox.Show(msg, String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Cursor.Current = Cursors.Default
+                                MessageBox.Show(ControlApplication.AppResources.GetString("ClientEmailVIPChanged"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                                Cursor.Current = Cursors.Default
+                            Else
+                                MessageBox.Show(msg, String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                Cursor.Current = Cursors.Default
+                            End If
                         End If
+                    Else
+                        MessageBox.Show(ControlApplication.AppResources.GetString("InvalidEmail"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End If
-                Else
-                    MessageBox.Show(ControlApplication.AppResources.GetString("InvalidEmail"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                End If
-        End Select
+            End Select
         End Using
     End Sub
 

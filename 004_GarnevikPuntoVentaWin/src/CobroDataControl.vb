@@ -136,19 +136,19 @@ Public NotInheritable Class CobroDataControl : Inherits DataControl
 
             Cursor.Current = Cursors.WaitCursor
             Using frm As New frmVerifyFingerPrint
-            With frm
-                .dsFingerPrint = dsReloj
-                .TipoTableName = Personal.TableName
-                .PrimaryKeyName = Personal.PrimaryKeyName
-                .lblNombre.Text = "Utilice el lector biometrico para capturar la huella del Personal que reliza la Redención"
-            End With
-            If frm.ShowDialog = DialogResult.OK Then
-                Referencia = frm.PrimaryKey
-                Return True
-            Else
-                strMensaje = "No se pudo validar la identidad del Personal correspondiente."
-                Return False
-            End If
+                With frm
+                    .dsFingerPrint = dsReloj
+                    .TipoTableName = Personal.TableName
+                    .PrimaryKeyName = Personal.PrimaryKeyName
+                    .lblNombre.Text = "Utilice el lector biometrico para capturar la huella del Personal que reliza la Redención"
+                End With
+                If frm.ShowDialog = DialogResult.OK Then
+                    Referencia = frm.PrimaryKey
+                    Return True
+                Else
+                    strMensaje = "No se pudo validar la identidad del Personal correspondiente."
+                    Return False
+                End If
             End Using
         Else
             Return True

@@ -339,35 +339,35 @@ Public Class FirstDataIntegration
         Dim strResponse As String = String.Empty
         Dim FDC As New TcpClient
         Try
-        ' The terminal helper listens on loopback port 7070. If it is not running, Connect throws
-        ' to the caller.
-        FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
-        Dim firstDataStream As NetworkStream = FDC.GetStream()
+            ' The terminal helper listens on loopback port 7070. If it is not running, Connect throws
+            ' to the caller.
+            FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
+            Dim firstDataStream As NetworkStream = FDC.GetStream()
 
-        If firstDataStream.CanWrite And firstDataStream.CanRead Then
-            Dim requestString = AssambleMessage(Tokens)
+            If firstDataStream.CanWrite And firstDataStream.CanRead Then
+                Dim requestString = AssambleMessage(Tokens)
 
-            ' The request is stored on the row before it is sent, so it is recorded even if the
-            ' exchange then fails.
-            DataRowView("request") = requestString
+                ' The request is stored on the row before it is sent, so it is recorded even if the
+                ' exchange then fails.
+                DataRowView("request") = requestString
 
-            Dim writen_buffer = Encoding.ASCII.GetBytes(requestString)
-            firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
+                Dim writen_buffer = Encoding.ASCII.GetBytes(requestString)
+                firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
 
-            ' The array has ReceiveBufferSize + 1 bytes. Reads continue until the reply ends with
-            ' CRLF or the helper closes the connection, and only the bytes received are decoded.
-            Dim readed_buffer(FDC.ReceiveBufferSize) As Byte
-            Dim readed As Integer = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
-            Dim sbResponse As New StringBuilder
-            While readed > 0
-                sbResponse.Append(Encoding.ASCII.GetString(readed_buffer, 0, readed))
-                If sbResponse.ToString.EndsWith(vbCrLf) Then Exit While
-                readed = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
-            End While
+                ' The array has ReceiveBufferSize + 1 bytes. Reads continue until the reply ends with
+                ' CRLF or the helper closes the connection, and only the bytes received are decoded.
+                Dim readed_buffer(FDC.ReceiveBufferSize) As Byte
+                Dim readed As Integer = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
+                Dim sbResponse As New StringBuilder
+                While readed > 0
+                    sbResponse.Append(Encoding.ASCII.GetString(readed_buffer, 0, readed))
+                    If sbResponse.ToString.EndsWith(vbCrLf) Then Exit While
+                    readed = firstDataStream.Read(readed_buffer, 0, FDC.ReceiveBufferSize)
+                End While
 
-            strResponse = sbResponse.ToString
-            DataRowView("response") = strResponse.Trim
-        End If
+                strResponse = sbResponse.ToString
+                DataRowView("response") = strResponse.Trim
+            End If
 
         Finally
             FDC.Close()
@@ -383,15 +383,15 @@ Public Class FirstDataIntegration
     Public Sub SendConfirmMessage()
         Dim FDC As New TcpClient
         Try
-        FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
-        Dim firstDataStream As NetworkStream = FDC.GetStream()
+            FDC.Connect(New IPEndPoint(IPAddress.Parse("127.0.0.1"), 7070))
+            Dim firstDataStream As NetworkStream = FDC.GetStream()
 
-        If firstDataStream.CanWrite And firstDataStream.CanRead Then
-            Dim message = AssambleMessage(ConfirmTokens)
+            If firstDataStream.CanWrite And firstDataStream.CanRead Then
+                Dim message = AssambleMessage(ConfirmTokens)
 
-            Dim writen_buffer = Encoding.ASCII.GetBytes(message)
-            firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
-        End If
+                Dim writen_buffer = Encoding.ASCII.GetBytes(message)
+                firstDataStream.Write(writen_buffer, 0, writen_buffer.Length)
+            End If
 
         Finally
             FDC.Close()
@@ -566,44 +566,44 @@ Public Class FirstDataIntegration
 
             Using ReporteActual As New CrystalDecisions.CrystalReports.Engine.ReportDocument
 
-            Dim file As String = Path.Combine(My.Settings.ReportsPath, "crPagareFirstData.rpt")
-            ReporteActual.Load(file)
+                Dim file As String = Path.Combine(My.Settings.ReportsPath, "crPagareFirstData.rpt")
+                ReporteActual.Load(file)
 
-            Dim rscor As DataSet = ProxyFirstData.GetReporte(clv_firstdata)
+                Dim rscor As DataSet = ProxyFirstData.GetReporte(clv_firstdata)
 
-            ReporteActual.SetDataSource(rscor)
+                ReporteActual.SetDataSource(rscor)
 
-            ' Copy 1 is the customer's, copy 2 the merchant's, and any further copy is labelled a
-            ' duplicate. Zero or fewer copies prints nothing.
-            For i As Integer = 1 To intCopies
+                ' Copy 1 is the customer's, copy 2 the merchant's, and any further copy is labelled a
+                ' duplicate. Zero or fewer copies prints nothing.
+                For i As Integer = 1 To intCopies
 
-                Dim Param As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinitions
-                Dim ParamField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition
-                Dim CurrentValue As CrystalDecisions.Shared.ParameterValues
-                Dim ParamDiscreteValue As CrystalDecisions.Shared.ParameterDiscreteValue
+                    Dim Param As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinitions
+                    Dim ParamField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition
+                    Dim CurrentValue As CrystalDecisions.Shared.ParameterValues
+                    Dim ParamDiscreteValue As CrystalDecisions.Shared.ParameterDiscreteValue
 
-                ' The report must define a "TipoCopia" parameter. It is set again before each copy
-                ' so each printout gets its own label.
-                Param = ReporteActual.DataDefinition.ParameterFields
-                ParamField = Param.Item("TipoCopia")
-                CurrentValue = ParamField.CurrentValues
-                ParamDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
+                    ' The report must define a "TipoCopia" parameter. It is set again before each copy
+                    ' so each printout gets its own label.
+                    Param = ReporteActual.DataDefinition.ParameterFields
+                    ParamField = Param.Item("TipoCopia")
+                    CurrentValue = ParamField.CurrentValues
+                    ParamDiscreteValue = New CrystalDecisions.Shared.ParameterDiscreteValue
 
-                Select Case i
-                    Case 1
-                        ParamDiscreteValue.Value = "ORIGINAL CLIENTE"
-                    Case 2
-                        ParamDiscreteValue.Value = "COPIA COMERCIO"
-                    Case Else
-                        ParamDiscreteValue.Value = "DUPLICADO"
-                End Select
+                    Select Case i
+                        Case 1
+                            ParamDiscreteValue.Value = "ORIGINAL CLIENTE"
+                        Case 2
+                            ParamDiscreteValue.Value = "COPIA COMERCIO"
+                        Case Else
+                            ParamDiscreteValue.Value = "DUPLICADO"
+                    End Select
 
-                CurrentValue.Clear()
-                CurrentValue.Add(ParamDiscreteValue)
-                ParamField.ApplyCurrentValues(CurrentValue)
+                    CurrentValue.Clear()
+                    CurrentValue.Add(ParamDiscreteValue)
+                    ParamField.ApplyCurrentValues(CurrentValue)
 
-                ReporteActual.PrintToPrinter(1, False, 0, 0)
-            Next
+                    ReporteActual.PrintToPrinter(1, False, 0, 0)
+                Next
             End Using
 
         Catch ex As Exception

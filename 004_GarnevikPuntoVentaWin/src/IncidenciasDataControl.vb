@@ -186,28 +186,28 @@ Public NotInheritable Class IncidenciasDataControl
         Dim motivo As String = String.Empty
         Using _Authorization As New frmAuthorize
 
-        With _Authorization
-            .Autorizacion = ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequiredCancel")
-            .TipoAutorizacion = Garnevik.PuntoVenta.Library.Common.Utilities.TipoOperacion.Cancelacion
-            .id = PrimaryKey
+            With _Authorization
+                .Autorizacion = ControlApp.ControlApplication.AppResources.GetString("AuthorizationRequiredCancel")
+                .TipoAutorizacion = Garnevik.PuntoVenta.Library.Common.Utilities.TipoOperacion.Cancelacion
+                .id = PrimaryKey
 
-            ' Cancel in the authorization dialog leaves the record untouched and returns False.
-            Select Case .ShowDialog()
-                Case Windows.Forms.DialogResult.OK
-                    motivo = .Motivo
-                Case Windows.Forms.DialogResult.Cancel
-                    Return False
-            End Select
+                ' Cancel in the authorization dialog leaves the record untouched and returns False.
+                Select Case .ShowDialog()
+                    Case Windows.Forms.DialogResult.OK
+                        motivo = .Motivo
+                    Case Windows.Forms.DialogResult.Cancel
+                        Return False
+                End Select
 
-        End With
+            End With
 
-        ' The cancellation is recorded under the user who authorized it in the dialog, together
-        ' with the reason typed there.
-        If CType(IIncidencia, IMovimiento).Cancel(PrimaryKey, _Authorization.Usuario.clv_usuario, motivo, strMessage) = True Then
-            Return True
-        Else
-            Return False
-        End If
+            ' The cancellation is recorded under the user who authorized it in the dialog, together
+            ' with the reason typed there.
+            If CType(IIncidencia, IMovimiento).Cancel(PrimaryKey, _Authorization.Usuario.clv_usuario, motivo, strMessage) = True Then
+                Return True
+            Else
+                Return False
+            End If
         End Using
     End Function
 
@@ -233,31 +233,31 @@ Public NotInheritable Class IncidenciasDataControl
             Cursor.Current = Cursors.WaitCursor
             Using ObjReport As New ReportDocument
 
-            Dim _ds As DataSet = CType(IIncidencia, IMovimiento).GetReporte(PrimaryKey)
+                Dim _ds As DataSet = CType(IIncidencia, IMovimiento).GetReporte(PrimaryKey)
 
 
-            With ObjReport
-                .Load(IO.Path.Combine(My.Settings.ReportsPath, Report))
-                .SetDataSource(_ds)
-            End With
+                With ObjReport
+                    .Load(IO.Path.Combine(My.Settings.ReportsPath, Report))
+                    .SetDataSource(_ds)
+                End With
 
-            ' The cursor is reset here before a preview dialog opens, and again after the Try so
-            ' an exception does not leave the wait cursor.
-            Cursor.Current = Cursors.Default
+                ' The cursor is reset here before a preview dialog opens, and again after the Try so
+                ' an exception does not leave the wait cursor.
+                Cursor.Current = Cursors.Default
 
-            Select Case PrintMode
+                Select Case PrintMode
 
-                Case PrintModeEnum.Preview
-                    Dim Reporte As New frmReportPreview
-                    Reporte.crViewer.ReportSource = ObjReport
-                    Reporte.ShowDialog(DataRowView.Item("ID"))
+                    Case PrintModeEnum.Preview
+                        Dim Reporte As New frmReportPreview
+                        Reporte.crViewer.ReportSource = ObjReport
+                        Reporte.ShowDialog(DataRowView.Item("ID"))
 
-                Case PrintModeEnum.ToPrinter
+                    Case PrintModeEnum.ToPrinter
 
-                    ' One copy, uncollated; start and end page 0 print all pages.
-                    ObjReport.PrintToPrinter(1, False, 0, 0)
+                        ' One copy, uncollated; start and end page 0 print all pages.
+                        ObjReport.PrintToPrinter(1, False, 0, 0)
 
-            End Select
+                End Select
             End Using
 
         Catch ex As Exception

@@ -109,56 +109,56 @@ Public NotInheritable Class IncidenciasGridEXView
 
         Dim objfrmAuthorize As New frmAuthorize
         Try
-        With objfrmAuthorize
-            .Autorizacion = ControlApp.ControlApplication.AppResources.GetString(autorizacion)
-            .TipoAutorizacion = Operacion
-            ' Only the current row is passed, although every selected row is processed.
-            .id = Me.CurrentPrimaryKey
+            With objfrmAuthorize
+                .Autorizacion = ControlApp.ControlApplication.AppResources.GetString(autorizacion)
+                .TipoAutorizacion = Operacion
+                ' Only the current row is passed, although every selected row is processed.
+                .id = Me.CurrentPrimaryKey
 
-            Select Case .TipoAutorizacion
-                Case Utilities.TipoOperacion.CANCELAR
-                    .lblAutorizacion.Text = ControlApp.ControlApplication.AppResources.GetString("CancelPermission")
-                Case Utilities.TipoOperacion.AUTORIZAR
-                    .lblAutorizacion.Text = ControlApp.ControlApplication.AppResources.GetString("AuthorizePermission")
-            End Select
+                Select Case .TipoAutorizacion
+                    Case Utilities.TipoOperacion.CANCELAR
+                        .lblAutorizacion.Text = ControlApp.ControlApplication.AppResources.GetString("CancelPermission")
+                    Case Utilities.TipoOperacion.AUTORIZAR
+                        .lblAutorizacion.Text = ControlApp.ControlApplication.AppResources.GetString("AuthorizePermission")
+                End Select
 
-            ' Any result other than OK or Cancel continues with an empty reason.
-            Select Case .ShowDialog()
-                Case System.Windows.Forms.DialogResult.OK
-                    Motivo = .Motivo
-                Case System.Windows.Forms.DialogResult.Cancel
-                    Return Utilities.ProcessResult.CANCELED
-            End Select
-        End With
-        Dim strPrimaryKeyName As String = String.Empty
-        Dim objGriEXSelectedItem As GridEXSelectedItem
-        For Each objGriEXSelectedItem In GridEX.SelectedItems
-            strPrimaryKeyName = CStr(objGriEXSelectedItem.GetRow.Cells(Incidencias.PrimaryKeyName).Value)
-
-            Select Case Operacion
-                Case Utilities.TipoOperacion.CANCELAR
-                    DirectCast(IIncidencia, Library.IMovimiento).Cancel(CInt(strPrimaryKeyName), objfrmAuthorize.Usuario.clv_usuario, Motivo, strMessage)
-                Case Utilities.TipoOperacion.AUTORIZAR
-                    Dim ErrorMessage As String = String.Empty
-                    ' A failed check stops at this row; rows already authorized stay authorized.
-                    If Not DirectCast(IIncidencia, Library.IMovimiento).Validate(CInt(strPrimaryKeyName), ErrorMessage, 0, -1L) Then
-                        ControlApp.ControlApplication.BallonMsg(ErrorMessage, "", ToolTipIcon.Warning)
+                ' Any result other than OK or Cancel continues with an empty reason.
+                Select Case .ShowDialog()
+                    Case System.Windows.Forms.DialogResult.OK
+                        Motivo = .Motivo
+                    Case System.Windows.Forms.DialogResult.Cancel
                         Return Utilities.ProcessResult.CANCELED
-                    End If
-                    DirectCast(IIncidencia, Library.IMovimiento).Process(CInt(strPrimaryKeyName), strMessage, False, False, Motivo)
-                Case Else
+                End Select
+            End With
+            Dim strPrimaryKeyName As String = String.Empty
+            Dim objGriEXSelectedItem As GridEXSelectedItem
+            For Each objGriEXSelectedItem In GridEX.SelectedItems
+                strPrimaryKeyName = CStr(objGriEXSelectedItem.GetRow.Cells(Incidencias.PrimaryKeyName).Value)
+
+                Select Case Operacion
+                    Case Utilities.TipoOperacion.CANCELAR
+                        DirectCast(IIncidencia, Library.IMovimiento).Cancel(CInt(strPrimaryKeyName), objfrmAuthorize.Usuario.clv_usuario, Motivo, strMessage)
+                    Case Utilities.TipoOperacion.AUTORIZAR
+                        Dim ErrorMessage As String = String.Empty
+                        ' A failed check stops at this row; rows already authorized stay authorized.
+                        If Not DirectCast(IIncidencia, Library.IMovimiento).Validate(CInt(strPrimaryKeyName), ErrorMessage, 0, -1L) Then
+                            ControlApp.ControlApplication.BallonMsg(ErrorMessage, "", ToolTipIcon.Warning)
+                            Return Utilities.ProcessResult.CANCELED
+                        End If
+                        DirectCast(IIncidencia, Library.IMovimiento).Process(CInt(strPrimaryKeyName), strMessage, False, False, Motivo)
+                    Case Else
+                        Return Utilities.ProcessResult.CANCELED
+                End Select
+
+                'Si se rompe por un error?
+                If Not String.IsNullOrEmpty(strMessage) Then
+                    ControlApp.ControlApplication.BallonMsg(strMessage, "", ToolTipIcon.Info)
                     Return Utilities.ProcessResult.CANCELED
-            End Select
+                End If
+            Next objGriEXSelectedItem
 
-            'Si se rompe por un error?
-            If Not String.IsNullOrEmpty(strMessage) Then
-                ControlApp.ControlApplication.BallonMsg(strMessage, "", ToolTipIcon.Info)
-                Return Utilities.ProcessResult.CANCELED
-            End If
-        Next objGriEXSelectedItem
-
-        ' Reached only when every selected row was processed with no message.
-        Return Utilities.ProcessResult.OK
+            ' Reached only when every selected row was processed with no message.
+            Return Utilities.ProcessResult.OK
         Finally
             objfrmAuthorize.Dispose()
         End Try

@@ -181,14 +181,14 @@ Partial Public NotInheritable Class VentasDataControl
                 Dim NetworkCredential As New System.Net.NetworkCredential(My.Settings.SMTPAccount, My.Settings.SMTPPassword)
 
                 Using smtp As New SmtpClient(My.Settings.SMTPServer, CInt(My.Settings.SMTPPort))
-                With smtp
-                    .Credentials = NetworkCredential
-                    .EnableSsl = True
-                    .Send(M)
-                    ' Reading the dialog's text box still works here because the form object is
-                    ' kept after ShowDialog returns.
-                    ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("EmailSuccess") & Space(1) & E.txtParaEmail.Text, "", ToolTipIcon.Info)
-                End With
+                    With smtp
+                        .Credentials = NetworkCredential
+                        .EnableSsl = True
+                        .Send(M)
+                        ' Reading the dialog's text box still works here because the form object is
+                        ' kept after ShowDialog returns.
+                        ControlApplication.BallonMsg(ControlApplication.AppResources.GetString("EmailSuccess") & Space(1) & E.txtParaEmail.Text, "", ToolTipIcon.Info)
+                    End With
                 End Using
 
                 ' Disposing the message also disposes its attachments, which releases the exported

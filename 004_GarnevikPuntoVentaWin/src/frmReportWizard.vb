@@ -120,47 +120,47 @@ Public NotInheritable Class frmReportWizard
                 Case Me.cmdPrint.Key
 
                     Using reporte As New ReportDocument
-                    reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
-                    reporte.SetDataSource(data)
+                        reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
+                        reporte.SetDataSource(data)
 
-                    Dim copies As Integer
+                        Dim copies As Integer
 
-                    ' Copies start from NoCopias, and the print dialog may change them before
-                    ' printing.
-                    If Me._to_printer Then
+                        ' Copies start from NoCopias, and the print dialog may change them before
+                        ' printing.
+                        If Me._to_printer Then
 
-                        copies = My.Settings.NoCopias
+                            copies = My.Settings.NoCopias
 
-                        '--Prepara print dialog para su uso
-                        Cursor.Current = Cursors.Default
-                        With PrintDialog1
-                            .PrinterSettings.Copies = copies
+                            '--Prepara print dialog para su uso
                             Cursor.Current = Cursors.Default
+                            With PrintDialog1
+                                .PrinterSettings.Copies = copies
+                                Cursor.Current = Cursors.Default
 
-                            Select Case .ShowDialog()
-                                Case DialogResult.Cancel
-                                    Cursor.Current = Cursors.Default
-                                    ' Returning inside the Try still runs the Finally block, so
-                                    ' the cursor is reset on cancel.
-                                    Return
-                            End Select
+                                Select Case .ShowDialog()
+                                    Case DialogResult.Cancel
+                                        Cursor.Current = Cursors.Default
+                                        ' Returning inside the Try still runs the Finally block, so
+                                        ' the cursor is reset on cancel.
+                                        Return
+                                End Select
 
-                            copies = .PrinterSettings.Copies
-                            reporte.PrintOptions.PrinterName = .PrinterSettings.PrinterName
-                        End With
+                                copies = .PrinterSettings.Copies
+                                reporte.PrintOptions.PrinterName = .PrinterSettings.PrinterName
+                            End With
 
-                        ' Each call prints a single copy, so the report is sent once per requested
-                        ' copy. A count of zero prints nothing.
-                        For i = 1 To copies
-                            reporte.PrintToPrinter(1, False, 0, 0)
-                        Next
-                    Else
-                        With New frmReportPreview
-                            .crViewer.ReportSource = CType(reporte, Object)
-                            Cursor.Current = Cursors.Default
-                            .ShowDialog(lblReporte.Text)
-                        End With
-                    End If
+                            ' Each call prints a single copy, so the report is sent once per requested
+                            ' copy. A count of zero prints nothing.
+                            For i = 1 To copies
+                                reporte.PrintToPrinter(1, False, 0, 0)
+                            Next
+                        Else
+                            With New frmReportPreview
+                                .crViewer.ReportSource = CType(reporte, Object)
+                                Cursor.Current = Cursors.Default
+                                .ShowDialog(lblReporte.Text)
+                            End With
+                        End If
                     End Using
                 Case Me.cmdGraph.Key
                     ' The chart is the one supplied through ChartObject. The form closes straight
@@ -177,9 +177,9 @@ Public NotInheritable Class frmReportWizard
                     Select Case mReportMode
                         Case Library.ReportModeEnum.Report
                             Using reporte As New ReportDocument
-                            reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
-                            reporte.SetDataSource(data)
-                            Me.OnExportPDFCommand(reporte)
+                                reporte.Load(IO.Path.Combine(My.Settings.ReportsPath, Me._reportpath))
+                                reporte.SetDataSource(data)
+                                Me.OnExportPDFCommand(reporte)
                             End Using
                         Case Library.ReportModeEnum.Chart
                             ChartInitializer.ConfigureChart(Me.mChart, data, Me._clv_reporte, "")

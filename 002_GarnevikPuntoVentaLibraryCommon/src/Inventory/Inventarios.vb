@@ -275,15 +275,15 @@ Public Class Inventarios
         db.AddInParameter(cmd, "@ID", DbType.Int32, PrimaryKey)
 
         Using rdr As IDataReader = db.ExecuteReader(cmd)
-        ' Only the first row is read. With no rows, the default OpcionesAfectar is returned.
-        While rdr.Read()
-            oOpcionesAfectar.Accion = rdr("Accion")
-            oOpcionesAfectar.Base = rdr("Base")
-            oOpcionesAfectar.HasToPrint = CBool(doFalseIfDBNull(rdr("HasToPrint")))
-            oOpcionesAfectar.GeneraMovimiento = CBool(doFalseIfDBNull(rdr("GeneraMovimiento")))
-            oOpcionesAfectar.GeneraMov = doZeroStringIfDBNull(rdr("GeneraMov"))
-            Exit While
-        End While
+            ' Only the first row is read. With no rows, the default OpcionesAfectar is returned.
+            While rdr.Read()
+                oOpcionesAfectar.Accion = rdr("Accion")
+                oOpcionesAfectar.Base = rdr("Base")
+                oOpcionesAfectar.HasToPrint = CBool(doFalseIfDBNull(rdr("HasToPrint")))
+                oOpcionesAfectar.GeneraMovimiento = CBool(doFalseIfDBNull(rdr("GeneraMovimiento")))
+                oOpcionesAfectar.GeneraMov = doZeroStringIfDBNull(rdr("GeneraMov"))
+                Exit While
+            End While
         End Using
 
         Return oOpcionesAfectar

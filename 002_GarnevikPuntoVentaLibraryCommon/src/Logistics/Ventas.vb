@@ -351,17 +351,17 @@ Public Class Ventas
 
         Using dr As IDataReader = db.ExecuteReader(dbCommand)
 
-        ' Only the first row is used. If the procedure returns no rows, the object comes back as
-        ' constructed, without Accion or Base.
-        Do While dr.Read
-            objOpcionesAfectar.GeneraCFD = CBool(SqlValidators.doFalseIfDBNull(dr("GeneraCFD")))
-            objOpcionesAfectar.Accion = CStr(dr("Accion"))
-            objOpcionesAfectar.Base = CStr(dr("Base"))
-            objOpcionesAfectar.HasToPrint = CBool(SqlValidators.doFalseIfDBNull(dr("HasToPrint")))
-            objOpcionesAfectar.OtorgaPuntos = CBool(SqlValidators.doFalseIfDBNull(dr("OtorgaPuntos")))
-            objOpcionesAfectar.GeneraMovimiento = CBool(SqlValidators.doFalseIfDBNull(dr("GeneraMovimiento")))
-            Exit Do
-        Loop
+            ' Only the first row is used. If the procedure returns no rows, the object comes back as
+            ' constructed, without Accion or Base.
+            Do While dr.Read
+                objOpcionesAfectar.GeneraCFD = CBool(SqlValidators.doFalseIfDBNull(dr("GeneraCFD")))
+                objOpcionesAfectar.Accion = CStr(dr("Accion"))
+                objOpcionesAfectar.Base = CStr(dr("Base"))
+                objOpcionesAfectar.HasToPrint = CBool(SqlValidators.doFalseIfDBNull(dr("HasToPrint")))
+                objOpcionesAfectar.OtorgaPuntos = CBool(SqlValidators.doFalseIfDBNull(dr("OtorgaPuntos")))
+                objOpcionesAfectar.GeneraMovimiento = CBool(SqlValidators.doFalseIfDBNull(dr("GeneraMovimiento")))
+                Exit Do
+            Loop
         End Using
 
         Return objOpcionesAfectar
