@@ -1,6 +1,6 @@
 ' Stand-in for Enterprise Library's Data block: the members that 002 calls, doing the work through
 ' MySqlConnector against MariaDB. The default database comes from the program's .config in the shape
-' that 004 frmOptions.2.vb reads and writes: <dataConfiguration defaultDatabase="X"/> and
+' that 004 frmOptions.Handlers.vb reads and writes: <dataConfiguration defaultDatabase="X"/> and
 ' <connectionStrings><add name="X" connectionString="..."/></connectionStrings>.
 Imports System.Collections.Concurrent
 Imports System.Xml
