@@ -18,5 +18,5 @@ sed -i "s/Port=[0-9]*;/Port=3310;/" "$server/PosServer.exe.config"
 mono "$server/PosServer.exe" 8810 >"$data/posserver.log" 2>&1 &
 echo $! >"$data/ws.pid"
 for _ in $(seq 1 60); do (exec 3<>/dev/tcp/127.0.0.1/8810) 2>/dev/null && break; sleep 0.5; done
-cd 004_GarnevikPuntoVentaWin/src/bin/Debug/net48
+cd GarnevikPuntoVentaWin/src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then mono GarnevikPuntoVentaWin.exe; else xvfb-run -a mono GarnevikPuntoVentaWin.exe; fi
