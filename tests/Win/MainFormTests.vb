@@ -62,6 +62,23 @@ Namespace Win
                            Ui.Click(main, "rcbClose")
                            Assert.False(ControlApplication.isUserLogged)
                            Assert.IsType(Of LoginFolder)(main.CurrentFolder)
+
+                           ' Signing out of Máximos y mínimos with a minimum typed over the maximum: the edit can't be saved, yet
+                           ' the login folder replaces that folder and its view.
+                           Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
+                           main.CurrentFolder = ControlApp.RootFolder.InventoryFolder.Folders(GetType(ArticulosFolder))
+                           Dim maxmin As ArticulosGridEXView = DirectCast(main.CurrentContentView, ArticulosGridEXView)
+                           maxmin.ArticulosFilterControl1.txtArticulo.Text = "DES-001"
+                           maxmin.ArticulosFilterControl1.cmdSearch.PerformClick()
+                           Dim grid As DataGridView = maxmin.Controls.Find("GridEX", True).Single().Controls.OfType(Of DataGridView)().First()
+                           grid.CurrentCell = grid.Rows(0).Cells("Minimo")
+                           grid.BeginEdit(True)
+                           grid.EditingControl.Text = "999999"
+                           grid.NotifyCurrentCellDirty(True)
+                           Ui.Click(main, "rcbClose")
+                           Assert.Equal(Ui.Message("SaveError"), Ui.Balloon())
+                           Assert.IsType(Of LoginFolder)(main.CurrentFolder)
+                           Assert.IsType(Of LoginDashboardView)(main.CurrentContentView)
                        Finally
                            main.Close()
                            Settings.Default.OperationMode = OperationMode.Remoto
