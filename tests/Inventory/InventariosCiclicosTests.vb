@@ -70,7 +70,9 @@ Namespace Inventory
             Assert.Equal("No se cancela un inventario CANCELADO", mensaje)
         End Sub
 
-        ' A new count from the folder's New (InventariosFolder.AddNew): the remark typed is saved with it.
+        ' A new count from the folder's New (InventariosFolder.AddNew): with its warehouse cleared the form refuses the
+        ' save itself (the record does not go to the database, whose error would show); with a warehouse, the remark
+        ' typed is saved with it.
         <Fact>
         Public Sub RemarkOfANewCountIsSaved()
             Win.Ui.Run(Sub()
@@ -79,13 +81,20 @@ Namespace Inventory
                            Dim main As frmMain = Win.Ui.Start()
                            Try
                                Win.Ui.LogIn(DirectCast(main.CurrentContentView, LoginDashboardView), "admin", "admin")
-                               Dim id As String = Nothing
+                               Dim id As String = Nothing, sinAlmacen As String() = Nothing
                                Win.Ui.Answer(Of InventarioCiclicoDataForm)(Sub(f)
+                                                                               ' The first warehouse of the list, chosen and cleared (under Mono a list combo clears from its first item only).
+                                                                               f.InventarioCiclicoDataControl1.cmbAlmacen.Value = "01"
+                                                                               f.InventarioCiclicoDataControl1.cmbAlmacen.SelectedIndex = -1
+                                                                               Win.Ui.Command(f, "commandManager", "cmdSave")
+                                                                               sinAlmacen = {f.InventarioCiclicoDataControl1.PrimaryKey, Win.Ui.Balloon()}
+                                                                               f.InventarioCiclicoDataControl1.cmbAlmacen.Value = "ALM01"
                                                                                f.InventarioCiclicoDataControl1.txtObservaciones.Text = "Pasillo 3"
                                                                                Win.Ui.Command(f, "commandManager", "cmdSave")
                                                                                id = f.InventarioCiclicoDataControl1.PrimaryKey
                                                                            End Sub)
                                Call New InventarioCiclicoDataForm().Edit(String.Empty, True, True, True, True)
+                               Assert.Equal({"-1", ""}, sinAlmacen)
                                Assert.Equal("Pasillo 3", InventariosCiclicos.GetRecord(CInt(id)).Tables(0).Rows(0)("Observaciones"))
                            Finally
                                main.Close()

@@ -119,10 +119,12 @@ Namespace Win
             Return True
         End Function
 
-        ''' <summary>Closes a form as its user would: a data form by its Cancel command.</summary>
+        ''' <summary>Closes a form as its user would: a data form by its Cancel command, the price selector by OK.</summary>
         Private Shared Sub Close(f As Form)
             Dim cancel As ToolStripItem = Command(f, "cmdCancel")
-            If TypeOf f Is DataForm AndAlso cancel IsNot Nothing Then
+            If TypeOf f Is frmPriceSelector Then
+                DirectCast(f, frmPriceSelector).cmdOK.PerformClick()
+            ElseIf TypeOf f Is DataForm AndAlso cancel IsNot Nothing Then
                 Try
                     cancel.PerformClick()
                 Catch ex As ArgumentNullException
@@ -224,8 +226,15 @@ Namespace Win
                     Dim f As New frmKardexArticulo With {.Articulo = "TAL-001", .Almacen = "ALM01", .Cantidad = 1}
                     f.ShowKardex()
                 Case "frmPriceSelector"
-                    Dim f As New frmPriceSelector With {.drArticulo = Articulos.GetRecord("TAL-001", "Usuario", ListaPrecios.Precio3, 1, "ALM01", 0).Tables("Articulos").Rows(0)}
+                    ' The station's list is Precio4 and the article has no Precio4: OK gives its Precio3.
+                    Dim articulo As DataRow = Articulos.GetRecord("TAL-001", "Usuario", ListaPrecios.Precio3, 1, "ALM01", 0).Tables("Articulos").Rows(0)
+                    articulo("Precio4") = DBNull.Value
+                    Dim lista As ListaPrecios = Settings.Default.ListaPrecios
+                    Settings.Default.ListaPrecios = ListaPrecios.Precio4
+                    Dim f As New frmPriceSelector With {.drArticulo = articulo}
+                    Settings.Default.ListaPrecios = lista
                     f.ShowDialog()
+                    Assert.Equal(1350.0, f.Precio)
                 Case "frmTradeIn"
                     Dim f As New frmTradeIn With {.DataSource = DirectCast(ArticuloFactory.Create(OperationMode.Local, "ALM01", "3", "Usuario", 1, ""), ITradeIn).GetTradeIn("TAL-001", 1)}
                     f.ShowDialog()
