@@ -6,7 +6,7 @@ Namespace Logistics
     ''' <summary>A sale as VentasDataControl builds it: the empty record "-1", one line per article from
     ''' Articulos.GetRecord, the totals the screen computes, saved through Ventas.SaveRecord.</summary>
     Friend Module VentaPrueba
-        Friend Function Nueva(cliente As String, lineas As Object(,), Optional mov As String = "Nota", Optional enviarA As Object = Nothing) As Integer
+        Friend Function Nueva(cliente As String, lineas As Object(,), Optional mov As String = "Nota", Optional enviarA As Object = Nothing, Optional condicion As String = "Contado") As Integer
             Dim ds As DataSet = Ventas.GetRecord(-1)
             DetalleVenta.GetTableDataSet(ds, -1, ListaPrecios.Precio3, 1)
             Dim venta As DataRow = ds.Tables("Ventas").NewRow()
@@ -19,7 +19,7 @@ Namespace Logistics
             venta("Sucursal") = 1
             venta("ListaPrecios") = ListaPrecios.Precio3
             venta("UsoCFDI") = "G01"
-            venta("Condicion") = "Contado"
+            venta("Condicion") = condicion
             Dim importe, impuestos As Double
             For i As Integer = 0 To lineas.GetLength(0) - 1
                 Dim articulo As DataRow = Articulos.GetRecord(CStr(lineas(i, 0)), "Usuario", ListaPrecios.Precio3, 1, "ALM01", importe).Tables("Articulos").Rows(0)

@@ -35,7 +35,7 @@ Namespace Win
 
         ' A ticket: codes typed in txtArticulo (an unknown one adds nothing and says so), a quantity changed in the grid,
         ' a line deleted from its menu, the totals after each; processed with a coupon applied and deleted, then a cash
-        ' payment, the list shows it CONCLUIDO.
+        ' payment, the list shows it CONCLUIDO. An unposted sale saved on other terms opens from the list with them.
         <Theory>
         <InlineData(OperationMode.Local)>
         <InlineData(OperationMode.Remoto)>
@@ -90,14 +90,26 @@ Namespace Win
                                .cmdSearch.PerformClick()
                            End With
                            Assert.Equal("CONCLUIDO", view.DataSource.Tables("Ventas").Select("ID = " & id).Single()("Estatus"))
+
+                           ' An unposted sale saved on other terms than the default opens from the list with its own terms.
+                           Dim credito As Integer = Logistics.VentaPrueba.Nueva("2087", {{"DES-001", 1}}, condicion:="Credito 30 dias")
+                           view.VentasFilterControl1.cmdSearch.PerformClick()
+                           view.GridSelectedItem = CStr(credito)
+                           Dim condicion As String = Nothing
+                           Ui.Answer(Of VentasDataForm)(Sub(f)
+                                                            condicion = f.VentasDataControl1.lblCondicion.Text
+                                                            Ui.Command(f, "commandManager", "cmdCancel")
+                                                        End Sub)
+                           view.Edit()
+                           Assert.Equal("Credito 30 dias", condicion)
                        Finally
                            CloseSales()
                        End Try
                    End Sub)
         End Sub
 
-        ' A ticket paid by card on the Bancomer pin pad, then cancelled with a supervisor's authorization: the pin pad
-        ' reverses the payment and the list shows the ticket CANCELADO.
+        ' A ticket paid in parts, two by card on the Bancomer pin pad and three in other forms, then cancelled with a
+        ' supervisor's authorization: the pin pad reverses the card payments and the list shows the ticket CANCELADO.
         <Fact>
         Public Sub CardTicketCancelled()
             Ui.Run(Sub()
@@ -110,9 +122,15 @@ Namespace Win
                                    Add(f.VentasDataControl1, "DP-14")
                                    f.VentasDataControl1.cmbAgente.Value = "A001"
                                    Ui.Answer(Of CobroDataForm)(Sub(cobro)
-                                                                   cobro.CobroDataControl1.cmbFormaPago.Value = "Tarjeta de Credito"
-                                                                   cobro.CobroDataControl1.numImporte.Value = 58
-                                                                   cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   ' Two card charges, a cheque and a debit card take slots 1 to 4; the rest in cash goes to slot 5.
+                                                                   For Each pago In {("Tarjeta de Credito", 10), ("Tarjeta de Credito", 10), ("Cheque", 10), ("Tarjeta de Debito", 10), ("Efectivo", 18)}
+                                                                       cobro.CobroDataControl1.cmbFormaPago.Value = pago.Item1
+                                                                       cobro.CobroDataControl1.txtReferencia.Text = "4711"
+                                                                       cobro.CobroDataControl1.numImporte.Value = pago.Item2
+                                                                       cobro.CobroDataControl1.cmdAdd.PerformClick()
+                                                                   Next
+                                                                   Dim slots As DataRow = cobro.CobroDataControl1.DataSet.Tables("VentaCobro").Rows(0)
+                                                                   Assert.Equal(New Object() {"Efectivo", 18D}, {slots("FormaCobro5"), slots("Importe5")})
                                                                    Ui.Command(cobro, "commandManager", "cmdSave")
                                                                End Sub)
                                    Ui.Reply("No")
@@ -146,7 +164,8 @@ Namespace Win
         End Sub
 
         ' A card payment on the First Data component (its stand-in): the approved transaction's record holds its values,
-        ' and the voucher reads them back with the sale.
+        ' and the voucher reads them back with the sale. Asked from the payment screen before any, the last transaction
+        ' shows as declined.
         <Theory>
         <InlineData(OperationMode.Local)>
         <InlineData(OperationMode.Remoto)>
@@ -156,6 +175,20 @@ Namespace Win
                        Dim component As Process = Process.Start(New ProcessStartInfo("mono", "FirstDataComponent.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                        Try
                            component.StandardOutput.ReadLine()
+                           ' The last transaction asked for on the payment screen before there is any: the dialog shows it declined.
+                           Settings.Default.Integracion = TipoIntegracion.FirstData
+                           Dim resultado As String = Nothing
+                           Ui.Answer(Of CobroDataForm)(Sub(cobro)
+                                                           Ui.Answer(Of frmFirstDataTxn)(Sub(txn)
+                                                                                             resultado = txn.lblResultado.Text
+                                                                                             txn.cmdCancelar.PerformClick()
+                                                                                         End Sub)
+                                                           Ui.Command(cobro, "commandManager", "cmdFirstData")
+                                                           Ui.Command(cobro, "commandManager", "cmdCancel")
+                                                       End Sub)
+                           Call New CobroDataForm().Edit(CStr(Logistics.VentaPrueba.Nueva("2087", {{"DES-001", 1}})), False, False, False, True)
+                           Assert.Equal("15  - DECLINADA", resultado)
+
                            Dim pago As New FirstDataIntegration(TipoOperacionPinPad.Venta, Logistics.VentaPrueba.Nueva("2087", {{"DES-001", 1}}), 58.5)
                            Assert.True(pago.sendRequest(), pago.Message)
                            Assert.True(pago.SaveRequest())
@@ -163,6 +196,7 @@ Namespace Win
                            Assert.Equal({pago.Num_autorizacion.Value, pago.Pan.Value, "5850", "Nota"}, {voucher("NumAutorizacion"), voucher("Pan"), voucher("MontoTotal"), voucher("Mov")})
                        Finally
                            If Not component.HasExited Then component.Kill()
+                           Settings.Default.Integracion = TipoIntegracion.NoIntegrado
                            CloseSales()
                        End Try
                    End Sub)
