@@ -24,7 +24,9 @@ CREATE TABLE Inventarios (
     AlmacenDestino VARCHAR(10) NULL,
     Observaciones VARCHAR(500) NULL,
     Sucursal INT NOT NULL,
-    Origen INT NULL
+    Origen INT NULL,
+    CanceladoPor BIGINT NULL,
+    MotivoCancelacion VARCHAR(255) NULL
 );
 
 CREATE TABLE DetalleInventario (
@@ -294,7 +296,7 @@ END //
 
 -- Without the requesting branch (Inventarios.Save) an unposted movement is deleted; with it (Cancelar, 0 = any
 -- branch) the movement is cancelled and the stock it moved comes back.
-CREATE PROCEDURE POSSPInventariosDelete(IN ID INT, IN SucursalPeticion INT)
+CREATE PROCEDURE POSSPInventariosDelete(IN ID INT, IN SucursalPeticion INT, IN clv_usuario BIGINT, IN Motivo VARCHAR(255))
 BEGIN
     DECLARE vEstatus VARCHAR(15);
     DECLARE vSucursal INT;
@@ -321,7 +323,7 @@ BEGIN
             DECLARE EXIT HANDLER FOR SQLEXCEPTION BEGIN ROLLBACK; RESIGNAL; END;
             START TRANSACTION;
             CALL POSSPInventariosDeshace(ID);
-            UPDATE Inventarios i SET i.Estatus = 'CANCELADO' WHERE i.ID = ID;
+            UPDATE Inventarios i SET i.Estatus = 'CANCELADO', i.CanceladoPor = clv_usuario, i.MotivoCancelacion = Motivo WHERE i.ID = ID;
             COMMIT;
         END;
     END IF;

@@ -64,8 +64,8 @@ Namespace Inventory
             Assert.Equal("SINAFECTAR", Inventarios.GetRecord(id).Tables("Inventarios").Rows(0)("Estatus"))
         End Sub
 
-        ' Cancelling gives the stock back and the product's kardex shows both; an unposted movement is deleted
-        ' (Inventarios.Save, the one-parameter form), a posted one is not.
+        ' Cancelling gives the stock back and records the user and the reason, and the product's kardex shows
+        ' both; an unposted movement is deleted (Inventarios.Save, the one-parameter form), a posted one is not.
         <Fact>
         Public Sub PostedExitIsCancelledAndTheKardexShowsIt()
             Dim antes As Double = Existencia("ALM01"), mensaje As String = ""
@@ -74,8 +74,14 @@ Namespace Inventory
             Assert.Equal(antes - 1, Existencia("ALM01"))
             Assert.False(Inventarios.Cancelar(id, 1, "", mensaje, 2))
             Assert.Equal("El movimiento es de otra sucursal", mensaje)
-            Assert.True(Inventarios.Cancelar(id, 1, "", mensaje, 1))
+            Assert.True(Inventarios.Cancelar(id, 1, "Dañado", mensaje, 1))
             Assert.Equal(antes, Existencia("ALM01"))
+            ' the user and the reason are recorded with the cancellation
+            Dim db = Microsoft.Practices.EnterpriseLibrary.Data.DatabaseFactory.CreateDatabase()
+            Dim cmd = db.GetStoredProcCommand("SELECT CONCAT(CanceladoPor, ' ', MotivoCancelacion) FROM Inventarios WHERE ID = @ID")
+            cmd.CommandType = CommandType.Text
+            db.AddInParameter(cmd, "@ID", DbType.Int32, id)
+            Assert.Equal("1 Dañado", db.ExecuteScalar(cmd))
             Assert.False(Inventarios.Cancelar(id, 1, "", mensaje))
             Assert.Equal("El movimiento ya esta cancelado", mensaje)
 

@@ -337,7 +337,8 @@ Public Class Inventarios
     End Function
 
     ''' <summary>
-    ''' Cancelling runs the delete procedure with the requesting branch. Sucursal defaults to 0.
+    ''' Cancelling runs the delete procedure with the requesting branch, the user and the reason.
+    ''' Sucursal defaults to 0.
     ''' Failures return False with the message and are not passed to the exception policy.
     ''' </summary>
     Public Shared Function Cancelar(ByVal PrimaryKey As Integer, ByVal clv_usuario As Int64, ByVal Motivo As String, ByRef strMensaje As String, Optional ByVal Sucursal As Integer = 0) As Boolean
@@ -347,6 +348,8 @@ Public Class Inventarios
             Dim cmd As DbCommand = db.GetStoredProcCommand("POSSPInventariosDelete")
             db.AddInParameter(cmd, "@ID", DbType.Int32, PrimaryKey)
             db.AddInParameter(cmd, "@SucursalPeticion", DbType.Int32, Sucursal)
+            db.AddInParameter(cmd, "@clv_usuario", DbType.Int64, clv_usuario)
+            db.AddInParameter(cmd, "@Motivo", DbType.String, Motivo)
 
             db.ExecuteNonQuery(cmd)
             Return True
